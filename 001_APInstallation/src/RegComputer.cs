@@ -1,0 +1,198 @@
+using System;
+using System.Linq;
+using System.IO;
+using System.Configuration.Install;
+using System.Collections.Specialized;
+using System.Diagnostics;
+using AP_Crypt;
+using Microsoft.VisualBasic;
+using Microsoft.Win32;
+
+using AP_Licence;
+
+namespace AP_Installation
+{
+  /// <summary>
+  /// Регистрация программы для текущего пользователя.
+  /// </summary>
+  public class RegComputer
+  {
+    //=========================================================================||
+    // Имя файла с лицензионной информацией.
+    //=========================================================================||
+    private string LicenceFileName = "Licence.lic";
+    //=========================================================================||
+    // Имя файла с ключем доступа.
+    //=========================================================================||
+    private string LicenceKeyName = "Licence.key";
+    //=========================================================================||
+    // Имя файла с местоположением третьей версии программного продукта.
+    //=========================================================================||
+    private string LocationFileName = "vl.loc";
+    //=========================================================================||
+    // Имя файла с персональной регистрационной информацией.
+    //=========================================================================||
+    private string UserFileName = "user";
+    //=========================================================================||
+    // Имя приложения для регистрации клиентов.
+    //=========================================================================||
+    private string UserRegisterName = "AP_UserRegister.exe";
+    //=========================================================================||
+    // Имя ключа в реестре, содержащего зарегестрированное имя пользователя.
+    //=========================================================================||
+    private string RegKeyName = "UserName";
+
+    public RegComputer()
+    {
+
+    }
+
+    //=========================================================================||
+    // Выполнение программы регистрации.
+    //=========================================================================||
+    public void Executer(StringDictionary Parameters, AP_Licence.Checker.EditionType Edition)
+    {
+      string LicenceDir = Parameters["InstallerDir"];
+      string RegLocation = Parameters["RegLocation"];
+      string TargetDir = Parameters["TargetDir"];
+
+      if (string.IsNullOrEmpty(LicenceDir))  { throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1005); }
+      if (string.IsNullOrEmpty(RegLocation)) { throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1006); }
+      if (string.IsNullOrEmpty(TargetDir))   { throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1007); }
+
+      if (!File.Exists(LicenceDir + this.LocationFileName))
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1011, LicenceDir + this.LocationFileName));
+      }
+
+      string LicenceLocation;
+
+      try
+      {
+        LicenceLocation = Checker.Get_VL_Location(LicenceDir + this.LocationFileName);
+      }
+      catch (Exception ex)
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1012, ex.Message));
+      }
+
+      if (!Directory.Exists(LicenceLocation))
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1011, LicenceLocation));
+      }
+
+      if (!File.Exists(LicenceLocation + this.LicenceFileName))
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1010, LicenceLocation + this.LicenceFileName));
+      }
+
+      if (!File.Exists(LicenceLocation + this.LicenceKeyName))
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1010, LicenceLocation + this.LicenceKeyName));
+      }
+
+      //=======================================================================||
+      // Проверка лицензии по командному параметру.
+      //=======================================================================||
+      Checker CurLicence = new Checker(LicenceLocation + this.LicenceFileName, LicenceLocation + this.LicenceKeyName);
+
+      try
+      {
+        CurLicence.Check_Licence();
+      }
+      catch (Exception ex)
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1013, ex.Message));
+      }
+
+      //=======================================================================||
+      // Получении количества разрешенных для регистрации пользователей легким
+      // или промышленным приложением.
+      //=======================================================================||
+      int UserCount = CurLicence.UserCount;
+
+      //=======================================================================||
+      // Получение имени текущего пользователя из автопрофиля.
+      //=======================================================================||
+      string[] LocArray = Strings.Split(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "\\", -1, CompareMethod.Binary);
+
+      if (LocArray.Count() == 0)
+      {
+        throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1014);
+      }
+
+      string HardLicenceName;
+
+      try
+      {
+        HardLicenceName = LocArray[LocArray.Count() - 3];
+      }
+      catch (Exception)
+      {
+        throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1014);
+      }
+
+      if (HardLicenceName == "")
+      {
+        throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1014);
+      }
+
+      //=======================================================================||
+      // Шифрование строки аппаратной регистрации.
+      //=======================================================================||
+      string EncryptHardRegister = DesCrypt.EncryptString(HardLicenceName, CryptKey.ComputerName);
+
+      //=======================================================================||
+      // Проверка наличия файла с регистрационной информацией пользователя.
+      //=======================================================================||
+      if (!File.Exists(LicenceLocation + this.UserFileName))
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1010, LicenceLocation + this.UserFileName));
+      }
+
+      //=======================================================================||
+      // Проверка наличия приложения регистрации пользователя.
+      //=======================================================================||
+      if (!File.Exists(TargetDir + this.UserRegisterName))
+      {
+        throw new System.Configuration.Install.InstallException(string.Format(My.Resources.AP_Installation_Message.Error1010, TargetDir + this.UserRegisterName));
+      }
+
+
+      //=======================================================================||
+      // Выполнение приложения регистрации пользователя.
+      //=======================================================================||
+      string ExecParams = string.Empty;
+      ExecParams = ExecParams + System.Convert.ToInt32(1).ToString() + Strings.Space(1);
+      ExecParams = ExecParams + "\"" + LicenceLocation + this.UserFileName + "\"" + Strings.Space(1);
+      ExecParams = ExecParams + "\"" + EncryptHardRegister + "\"" + Strings.Space(1);
+      ExecParams = ExecParams + "\"" + Edition.ToString() + "\"" + Strings.Space(1);
+      ExecParams = ExecParams + UserCount.ToString();
+
+      Process UserReg = System.Diagnostics.Process.Start(TargetDir + this.UserRegisterName, ExecParams);
+      UserReg.WaitForExit();
+
+      if (UserReg.ExitCode == -1)
+      {
+        throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1015);
+      }
+
+      //=======================================================================||
+      // Регистрация пользователя в реестре.
+      //=======================================================================||
+      try
+      {
+        RegistryKey OpKey = null;
+
+        OpKey = Registry.CurrentUser.CreateSubKey(RegLocation);
+
+        OpKey.SetValue(this.RegKeyName, EncryptHardRegister);
+        OpKey.Flush();
+      }
+      catch (Exception)
+      {
+        throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1016);
+      }
+    }
+  }
+}

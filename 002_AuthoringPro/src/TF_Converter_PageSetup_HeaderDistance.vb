@@ -1,0 +1,39 @@
+Option Strict Off
+Option Explicit On
+Imports System.Xml.Serialization
+Imports Microsoft.Office.Interop
+
+<Serializable()> Public Class TF_Converter_PageSetup_HeaderDistance
+    Inherits TF_Converter_PageSetup
+
+    ''' <summary>
+    ''' Distance in points, as Word's PageSetup reports it. The detail converts it to the display
+    ''' unit.
+    ''' </summary>
+    Public Value As Single
+
+    ''' <summary>
+    ''' Unlike the tray and alignment items, this writes the captured Value back instead of the
+    ''' template's distance.
+    ''' </summary>
+    Overrides Sub PageSetup_FunctionExecuter()
+        Section.PageSetup.HeaderDistance = Value
+    End Sub
+    ReadOnly Overrides Property pDetail() As String
+        Get
+            Return String.Format(My.Resources.AP_Message.String588, PointToStringDisplayUnit(Value))        'ヘッダー/フッター	上部余白位置	「" & PointToStringDisplayUnit(Value) & "」
+        End Get
+    End Property
+    ReadOnly Overrides Property pMessage() As String
+        Get
+            Return My.Resources.AP_Message.String589        '上部余白位置は、移行対象外です。デフォルト設定値を適用します。
+        End Get
+    End Property
+    Public Sub New()
+    End Sub
+    Public Sub New(ByVal ErrorLevel As TF_Checker.TF_Checker_ErrorLevel, ByVal Section As Word.Section, ByVal Value As Single)
+        MyBase.New(ErrorLevel, Section)
+        Me.Value = Value
+    End Sub
+
+End Class

@@ -1,0 +1,76 @@
+''' <summary>
+''' Finding about a style's word-wrap paragraph option. Value holds the Boolean setting that the
+''' message reports.
+''' </summary>
+<Serializable()> _
+Public Class TF_Converter_Paragraph_WordWrap
+    Inherits TF_Converter_Paragraph
+
+    Public Value As Boolean
+
+#Region "Serializable"
+#End Region
+
+#Region "Initial"
+#End Region
+
+#Region "Public Property"
+    Overrides ReadOnly Property pDetail() As String
+        Get
+            ' Range is Nothing when the finding was built from a style name alone, so the
+            ' style-level text is used. Otherwise the text for a paragraph in the document is
+            ' used.
+            If IsNothing(Range) Then
+                If Value = True Then
+                    pDetail = String.Format(My.Resources.AP_Message.String978, StyleName)
+                Else
+                    pDetail = String.Format(My.Resources.AP_Message.String979, StyleName)
+                End If
+            Else
+                If Value = True Then
+                    pDetail = String.Format(My.Resources.AP_Message.String980, StyleName)
+                Else
+                    pDetail = String.Format(My.Resources.AP_Message.String981, StyleName)
+                End If
+            End If
+        End Get
+    End Property
+
+    Overrides ReadOnly Property pMessage() As String
+        Get
+            If IsNothing(Range) Then
+                pMessage = String.Format(My.Resources.AP_Message.String982, StyleName)
+            Else
+                pMessage = String.Format(My.Resources.AP_Message.String983, StyleName)
+            End If
+        End Get
+    End Property
+#End Region
+
+#Region "Public Function"
+#End Region
+
+#Region "Private Sub"
+#End Region
+
+#Region "Private Function"
+#End Region
+
+    Public Sub New()
+
+    End Sub
+
+    Public Sub New(ByVal ErrorLevel As TF_Checker.TF_Checker_ErrorLevel, ByVal Range As Microsoft.Office.Interop.Word.Range, ByVal StyleName As String, ByVal Value As Boolean)
+        MyBase.New(ErrorLevel, Range, StyleName)
+        Me.Value = Value
+    End Sub
+
+    ''' <summary>
+    ''' Style-level form: no Range is passed to the base, so pDetail and pMessage keep their style
+    ''' wording.
+    ''' </summary>
+    Public Sub New(ByVal ErrorLevel As TF_Checker.TF_Checker_ErrorLevel, ByVal StyleName As String, ByVal Value As Boolean)
+        MyBase.New(ErrorLevel, StyleName)
+        Me.Value = Value
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmFindReplacePattern
+    Inherits System.Windows.Forms.Form
+
+End Class

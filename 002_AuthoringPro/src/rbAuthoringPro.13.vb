@@ -1,0 +1,4 @@
+Partial Public Class rbAuthoringPro
+    Inherits Microsoft.Office.Tools.Ribbon.OfficeRibbon
+
+End Class

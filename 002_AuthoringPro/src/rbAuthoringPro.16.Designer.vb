@@ -1,0 +1,3 @@
+Partial Class rbAuthoringPro
+    Inherits Microsoft.Office.Tools.Ribbon.OfficeRibbon
+End Class

@@ -1,0 +1,589 @@
+Imports Microsoft.Office.Tools.Ribbon
+Partial Public Class rbAuthoringPro
+    Inherits Microsoft.Office.Tools.Ribbon.OfficeRibbon
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart5()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(rbAuthoringPro))
+        Me.btnS1_Symbol25.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol26, "btnS1_Symbol26")
+        Me.btnS1_Symbol26.Image = Nothing
+        Me.btnS1_Symbol26.Name = "btnS1_Symbol26"
+        Me.btnS1_Symbol26.ShowImage = True
+        Me.btnS1_Symbol26.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol27, "btnS1_Symbol27")
+        Me.btnS1_Symbol27.Image = Nothing
+        Me.btnS1_Symbol27.Name = "btnS1_Symbol27"
+        Me.btnS1_Symbol27.ShowImage = True
+        Me.btnS1_Symbol27.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol28, "btnS1_Symbol28")
+        Me.btnS1_Symbol28.Image = Nothing
+        Me.btnS1_Symbol28.Name = "btnS1_Symbol28"
+        Me.btnS1_Symbol28.ShowImage = True
+        Me.btnS1_Symbol28.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol29, "btnS1_Symbol29")
+        Me.btnS1_Symbol29.Image = Nothing
+        Me.btnS1_Symbol29.Name = "btnS1_Symbol29"
+        Me.btnS1_Symbol29.ShowImage = True
+        Me.btnS1_Symbol29.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol30, "btnS1_Symbol30")
+        Me.btnS1_Symbol30.Image = Nothing
+        Me.btnS1_Symbol30.Name = "btnS1_Symbol30"
+        Me.btnS1_Symbol30.ShowImage = True
+        Me.btnS1_Symbol30.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol31, "btnS1_Symbol31")
+        Me.btnS1_Symbol31.Image = Nothing
+        Me.btnS1_Symbol31.Name = "btnS1_Symbol31"
+        Me.btnS1_Symbol31.ShowImage = True
+        Me.btnS1_Symbol31.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol32, "btnS1_Symbol32")
+        Me.btnS1_Symbol32.Image = Nothing
+        Me.btnS1_Symbol32.Name = "btnS1_Symbol32"
+        Me.btnS1_Symbol32.ShowImage = True
+        Me.btnS1_Symbol32.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol33, "btnS1_Symbol33")
+        Me.btnS1_Symbol33.Image = Nothing
+        Me.btnS1_Symbol33.Name = "btnS1_Symbol33"
+        Me.btnS1_Symbol33.ShowImage = True
+        Me.btnS1_Symbol33.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol34, "btnS1_Symbol34")
+        Me.btnS1_Symbol34.Image = Nothing
+        Me.btnS1_Symbol34.Name = "btnS1_Symbol34"
+        Me.btnS1_Symbol34.ShowImage = True
+        Me.btnS1_Symbol34.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol35, "btnS1_Symbol35")
+        Me.btnS1_Symbol35.Image = Nothing
+        Me.btnS1_Symbol35.Name = "btnS1_Symbol35"
+        Me.btnS1_Symbol35.ShowImage = True
+        Me.btnS1_Symbol35.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol36, "btnS1_Symbol36")
+        Me.btnS1_Symbol36.Image = Nothing
+        Me.btnS1_Symbol36.Name = "btnS1_Symbol36"
+        Me.btnS1_Symbol36.ShowImage = True
+        Me.btnS1_Symbol36.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol37, "btnS1_Symbol37")
+        Me.btnS1_Symbol37.Image = Nothing
+        Me.btnS1_Symbol37.Name = "btnS1_Symbol37"
+        Me.btnS1_Symbol37.ShowImage = True
+        Me.btnS1_Symbol37.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol38, "btnS1_Symbol38")
+        Me.btnS1_Symbol38.Image = Nothing
+        Me.btnS1_Symbol38.Name = "btnS1_Symbol38"
+        Me.btnS1_Symbol38.ShowImage = True
+        Me.btnS1_Symbol38.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol39, "btnS1_Symbol39")
+        Me.btnS1_Symbol39.Image = Nothing
+        Me.btnS1_Symbol39.Name = "btnS1_Symbol39"
+        Me.btnS1_Symbol39.ShowImage = True
+        Me.btnS1_Symbol39.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol40, "btnS1_Symbol40")
+        Me.btnS1_Symbol40.Image = Nothing
+        Me.btnS1_Symbol40.Name = "btnS1_Symbol40"
+        Me.btnS1_Symbol40.ShowImage = True
+        Me.btnS1_Symbol40.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol41, "btnS1_Symbol41")
+        Me.btnS1_Symbol41.Image = Nothing
+        Me.btnS1_Symbol41.Name = "btnS1_Symbol41"
+        Me.btnS1_Symbol41.ShowImage = True
+        Me.btnS1_Symbol41.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol42, "btnS1_Symbol42")
+        Me.btnS1_Symbol42.Image = Nothing
+        Me.btnS1_Symbol42.Name = "btnS1_Symbol42"
+        Me.btnS1_Symbol42.ShowImage = True
+        Me.btnS1_Symbol42.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol43, "btnS1_Symbol43")
+        Me.btnS1_Symbol43.Image = Nothing
+        Me.btnS1_Symbol43.Name = "btnS1_Symbol43"
+        Me.btnS1_Symbol43.ShowImage = True
+        Me.btnS1_Symbol43.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol44, "btnS1_Symbol44")
+        Me.btnS1_Symbol44.Image = Nothing
+        Me.btnS1_Symbol44.Name = "btnS1_Symbol44"
+        Me.btnS1_Symbol44.ShowImage = True
+        Me.btnS1_Symbol44.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol45, "btnS1_Symbol45")
+        Me.btnS1_Symbol45.Image = Nothing
+        Me.btnS1_Symbol45.Name = "btnS1_Symbol45"
+        Me.btnS1_Symbol45.ShowImage = True
+        Me.btnS1_Symbol45.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol46, "btnS1_Symbol46")
+        Me.btnS1_Symbol46.Image = Nothing
+        Me.btnS1_Symbol46.Name = "btnS1_Symbol46"
+        Me.btnS1_Symbol46.ShowImage = True
+        Me.btnS1_Symbol46.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol47, "btnS1_Symbol47")
+        Me.btnS1_Symbol47.Image = Nothing
+        Me.btnS1_Symbol47.Name = "btnS1_Symbol47"
+        Me.btnS1_Symbol47.ShowImage = True
+        Me.btnS1_Symbol47.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol48, "btnS1_Symbol48")
+        Me.btnS1_Symbol48.Image = Nothing
+        Me.btnS1_Symbol48.Name = "btnS1_Symbol48"
+        Me.btnS1_Symbol48.ShowImage = True
+        Me.btnS1_Symbol48.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol49, "btnS1_Symbol49")
+        Me.btnS1_Symbol49.Image = Nothing
+        Me.btnS1_Symbol49.Name = "btnS1_Symbol49"
+        Me.btnS1_Symbol49.ShowImage = True
+        Me.btnS1_Symbol49.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol50, "btnS1_Symbol50")
+        Me.btnS1_Symbol50.Image = Nothing
+        Me.btnS1_Symbol50.Name = "btnS1_Symbol50"
+        Me.btnS1_Symbol50.ShowImage = True
+        Me.btnS1_Symbol50.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol51, "btnS1_Symbol51")
+        Me.btnS1_Symbol51.Image = Nothing
+        Me.btnS1_Symbol51.Name = "btnS1_Symbol51"
+        Me.btnS1_Symbol51.ShowImage = True
+        Me.btnS1_Symbol51.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol52, "btnS1_Symbol52")
+        Me.btnS1_Symbol52.Image = Nothing
+        Me.btnS1_Symbol52.Name = "btnS1_Symbol52"
+        Me.btnS1_Symbol52.ShowImage = True
+        Me.btnS1_Symbol52.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol53, "btnS1_Symbol53")
+        Me.btnS1_Symbol53.Image = Nothing
+        Me.btnS1_Symbol53.Name = "btnS1_Symbol53"
+        Me.btnS1_Symbol53.ShowImage = True
+        Me.btnS1_Symbol53.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol54, "btnS1_Symbol54")
+        Me.btnS1_Symbol54.Image = Nothing
+        Me.btnS1_Symbol54.Name = "btnS1_Symbol54"
+        Me.btnS1_Symbol54.ShowImage = True
+        Me.btnS1_Symbol54.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol55, "btnS1_Symbol55")
+        Me.btnS1_Symbol55.Image = Nothing
+        Me.btnS1_Symbol55.Name = "btnS1_Symbol55"
+        Me.btnS1_Symbol55.ShowImage = True
+        Me.btnS1_Symbol55.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol56, "btnS1_Symbol56")
+        Me.btnS1_Symbol56.Image = Nothing
+        Me.btnS1_Symbol56.Name = "btnS1_Symbol56"
+        Me.btnS1_Symbol56.ShowImage = True
+        Me.btnS1_Symbol56.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol57, "btnS1_Symbol57")
+        Me.btnS1_Symbol57.Image = Nothing
+        Me.btnS1_Symbol57.Name = "btnS1_Symbol57"
+        Me.btnS1_Symbol57.ShowImage = True
+        Me.btnS1_Symbol57.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol58, "btnS1_Symbol58")
+        Me.btnS1_Symbol58.Image = Nothing
+        Me.btnS1_Symbol58.Name = "btnS1_Symbol58"
+        Me.btnS1_Symbol58.ShowImage = True
+        Me.btnS1_Symbol58.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol59, "btnS1_Symbol59")
+        Me.btnS1_Symbol59.Image = Nothing
+        Me.btnS1_Symbol59.Name = "btnS1_Symbol59"
+        Me.btnS1_Symbol59.ShowImage = True
+        Me.btnS1_Symbol59.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol60, "btnS1_Symbol60")
+        Me.btnS1_Symbol60.Image = Nothing
+        Me.btnS1_Symbol60.Name = "btnS1_Symbol60"
+        Me.btnS1_Symbol60.ShowImage = True
+        Me.btnS1_Symbol60.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol61, "btnS1_Symbol61")
+        Me.btnS1_Symbol61.Image = Nothing
+        Me.btnS1_Symbol61.Name = "btnS1_Symbol61"
+        Me.btnS1_Symbol61.ShowImage = True
+        Me.btnS1_Symbol61.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol62, "btnS1_Symbol62")
+        Me.btnS1_Symbol62.Image = Nothing
+        Me.btnS1_Symbol62.Name = "btnS1_Symbol62"
+        Me.btnS1_Symbol62.ShowImage = True
+        Me.btnS1_Symbol62.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol63, "btnS1_Symbol63")
+        Me.btnS1_Symbol63.Image = Nothing
+        Me.btnS1_Symbol63.Name = "btnS1_Symbol63"
+        Me.btnS1_Symbol63.ShowImage = True
+        Me.btnS1_Symbol63.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol64, "btnS1_Symbol64")
+        Me.btnS1_Symbol64.Image = Nothing
+        Me.btnS1_Symbol64.Name = "btnS1_Symbol64"
+        Me.btnS1_Symbol64.ShowImage = True
+        Me.btnS1_Symbol64.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol65, "btnS1_Symbol65")
+        Me.btnS1_Symbol65.Image = Nothing
+        Me.btnS1_Symbol65.Name = "btnS1_Symbol65"
+        Me.btnS1_Symbol65.ShowImage = True
+        Me.btnS1_Symbol65.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol66, "btnS1_Symbol66")
+        Me.btnS1_Symbol66.Image = Nothing
+        Me.btnS1_Symbol66.Name = "btnS1_Symbol66"
+        Me.btnS1_Symbol66.ShowImage = True
+        Me.btnS1_Symbol66.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol67, "btnS1_Symbol67")
+        Me.btnS1_Symbol67.Image = Nothing
+        Me.btnS1_Symbol67.Name = "btnS1_Symbol67"
+        Me.btnS1_Symbol67.ShowImage = True
+        Me.btnS1_Symbol67.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol68, "btnS1_Symbol68")
+        Me.btnS1_Symbol68.Image = Nothing
+        Me.btnS1_Symbol68.Name = "btnS1_Symbol68"
+        Me.btnS1_Symbol68.ShowImage = True
+        Me.btnS1_Symbol68.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol69, "btnS1_Symbol69")
+        Me.btnS1_Symbol69.Image = Nothing
+        Me.btnS1_Symbol69.Name = "btnS1_Symbol69"
+        Me.btnS1_Symbol69.ShowImage = True
+        Me.btnS1_Symbol69.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol70, "btnS1_Symbol70")
+        Me.btnS1_Symbol70.Image = Nothing
+        Me.btnS1_Symbol70.Name = "btnS1_Symbol70"
+        Me.btnS1_Symbol70.ShowImage = True
+        Me.btnS1_Symbol70.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol71, "btnS1_Symbol71")
+        Me.btnS1_Symbol71.Image = Nothing
+        Me.btnS1_Symbol71.Name = "btnS1_Symbol71"
+        Me.btnS1_Symbol71.ShowImage = True
+        Me.btnS1_Symbol71.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol72, "btnS1_Symbol72")
+        Me.btnS1_Symbol72.Image = Nothing
+        Me.btnS1_Symbol72.Name = "btnS1_Symbol72"
+        Me.btnS1_Symbol72.ShowImage = True
+        Me.btnS1_Symbol72.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol73, "btnS1_Symbol73")
+        Me.btnS1_Symbol73.Image = Nothing
+        Me.btnS1_Symbol73.Name = "btnS1_Symbol73"
+        Me.btnS1_Symbol73.ShowImage = True
+        Me.btnS1_Symbol73.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol74, "btnS1_Symbol74")
+        Me.btnS1_Symbol74.Image = Nothing
+        Me.btnS1_Symbol74.Name = "btnS1_Symbol74"
+        Me.btnS1_Symbol74.ShowImage = True
+        Me.btnS1_Symbol74.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol75, "btnS1_Symbol75")
+        Me.btnS1_Symbol75.Image = Nothing
+        Me.btnS1_Symbol75.Name = "btnS1_Symbol75"
+        Me.btnS1_Symbol75.ShowImage = True
+        Me.btnS1_Symbol75.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol76, "btnS1_Symbol76")
+        Me.btnS1_Symbol76.Image = Nothing
+        Me.btnS1_Symbol76.Name = "btnS1_Symbol76"
+        Me.btnS1_Symbol76.ShowImage = True
+        Me.btnS1_Symbol76.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol77, "btnS1_Symbol77")
+        Me.btnS1_Symbol77.Image = Nothing
+        Me.btnS1_Symbol77.Name = "btnS1_Symbol77"
+        Me.btnS1_Symbol77.ShowImage = True
+        Me.btnS1_Symbol77.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol78, "btnS1_Symbol78")
+        Me.btnS1_Symbol78.Image = Nothing
+        Me.btnS1_Symbol78.Name = "btnS1_Symbol78"
+        Me.btnS1_Symbol78.ShowImage = True
+        Me.btnS1_Symbol78.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol79, "btnS1_Symbol79")
+        Me.btnS1_Symbol79.Image = Nothing
+        Me.btnS1_Symbol79.Name = "btnS1_Symbol79"
+        Me.btnS1_Symbol79.ShowImage = True
+        Me.btnS1_Symbol79.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol80, "btnS1_Symbol80")
+        Me.btnS1_Symbol80.Image = Nothing
+        Me.btnS1_Symbol80.Name = "btnS1_Symbol80"
+        Me.btnS1_Symbol80.ShowImage = True
+        Me.btnS1_Symbol80.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol81, "btnS1_Symbol81")
+        Me.btnS1_Symbol81.Image = Nothing
+        Me.btnS1_Symbol81.Name = "btnS1_Symbol81"
+        Me.btnS1_Symbol81.ShowImage = True
+        Me.btnS1_Symbol81.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol82, "btnS1_Symbol82")
+        Me.btnS1_Symbol82.Image = Nothing
+        Me.btnS1_Symbol82.Name = "btnS1_Symbol82"
+        Me.btnS1_Symbol82.ShowImage = True
+        Me.btnS1_Symbol82.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol83, "btnS1_Symbol83")
+        Me.btnS1_Symbol83.Image = Nothing
+        Me.btnS1_Symbol83.Name = "btnS1_Symbol83"
+        Me.btnS1_Symbol83.ShowImage = True
+        Me.btnS1_Symbol83.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol84, "btnS1_Symbol84")
+        Me.btnS1_Symbol84.Image = Nothing
+        Me.btnS1_Symbol84.Name = "btnS1_Symbol84"
+        Me.btnS1_Symbol84.ShowImage = True
+        Me.btnS1_Symbol84.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol85, "btnS1_Symbol85")
+        Me.btnS1_Symbol85.Image = Nothing
+        Me.btnS1_Symbol85.Name = "btnS1_Symbol85"
+        Me.btnS1_Symbol85.ShowImage = True
+        Me.btnS1_Symbol85.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol86, "btnS1_Symbol86")
+        Me.btnS1_Symbol86.Image = Nothing
+        Me.btnS1_Symbol86.Name = "btnS1_Symbol86"
+        Me.btnS1_Symbol86.ShowImage = True
+        Me.btnS1_Symbol86.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol87, "btnS1_Symbol87")
+        Me.btnS1_Symbol87.Image = Nothing
+        Me.btnS1_Symbol87.Name = "btnS1_Symbol87"
+        Me.btnS1_Symbol87.ShowImage = True
+        Me.btnS1_Symbol87.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol88, "btnS1_Symbol88")
+        Me.btnS1_Symbol88.Image = Nothing
+        Me.btnS1_Symbol88.Name = "btnS1_Symbol88"
+        Me.btnS1_Symbol88.ShowImage = True
+        Me.btnS1_Symbol88.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol89, "btnS1_Symbol89")
+        Me.btnS1_Symbol89.Image = Nothing
+        Me.btnS1_Symbol89.Name = "btnS1_Symbol89"
+        Me.btnS1_Symbol89.ShowImage = True
+        Me.btnS1_Symbol89.Tag = Nothing
+        resources.ApplyResources(Me.btnS1_Symbol90, "btnS1_Symbol90")
+        Me.btnS1_Symbol90.Image = Nothing
+        Me.btnS1_Symbol90.Name = "btnS1_Symbol90"
+        Me.btnS1_Symbol90.ShowImage = True
+        Me.btnS1_Symbol90.Tag = Nothing
+        resources.ApplyResources(Me.mnSymbols2, "mnSymbols2")
+        Me.mnSymbols2.Image = Nothing
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol1)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol2)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol3)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol4)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol5)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol6)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol7)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol8)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol9)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol10)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol11)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol12)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol13)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol14)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol15)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol16)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol17)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol18)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol19)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol20)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol21)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol22)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol23)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol24)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol25)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol26)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol27)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol28)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol29)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol30)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol31)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol32)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol33)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol34)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol35)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol36)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol37)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol38)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol39)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol40)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol41)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol42)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol43)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol44)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol45)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol46)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol47)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol48)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol49)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol50)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol51)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol52)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol53)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol54)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol55)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol56)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol57)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol58)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol59)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol60)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol61)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol62)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol63)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol64)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol65)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol66)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol67)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol68)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol69)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol70)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol71)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol72)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol73)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol74)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol75)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol76)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol77)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol78)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol79)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol80)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol81)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol82)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol83)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol84)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol85)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol86)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol87)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol88)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol89)
+        Me.mnSymbols2.Items.Add(Me.btnS2_Symbol90)
+        Me.mnSymbols2.Name = "mnSymbols2"
+        Me.mnSymbols2.OfficeImageId = "SymbolsDialog"
+        Me.mnSymbols2.ShowImage = True
+        Me.mnSymbols2.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol1, "btnS2_Symbol1")
+        Me.btnS2_Symbol1.Image = Nothing
+        Me.btnS2_Symbol1.Name = "btnS2_Symbol1"
+        Me.btnS2_Symbol1.ShowImage = True
+        Me.btnS2_Symbol1.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol2, "btnS2_Symbol2")
+        Me.btnS2_Symbol2.Image = Nothing
+        Me.btnS2_Symbol2.Name = "btnS2_Symbol2"
+        Me.btnS2_Symbol2.ShowImage = True
+        Me.btnS2_Symbol2.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol3, "btnS2_Symbol3")
+        Me.btnS2_Symbol3.Image = Nothing
+        Me.btnS2_Symbol3.Name = "btnS2_Symbol3"
+        Me.btnS2_Symbol3.ShowImage = True
+        Me.btnS2_Symbol3.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol4, "btnS2_Symbol4")
+        Me.btnS2_Symbol4.Image = Nothing
+        Me.btnS2_Symbol4.Name = "btnS2_Symbol4"
+        Me.btnS2_Symbol4.ShowImage = True
+        Me.btnS2_Symbol4.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol5, "btnS2_Symbol5")
+        Me.btnS2_Symbol5.Image = Nothing
+        Me.btnS2_Symbol5.Name = "btnS2_Symbol5"
+        Me.btnS2_Symbol5.ShowImage = True
+        Me.btnS2_Symbol5.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol6, "btnS2_Symbol6")
+        Me.btnS2_Symbol6.Image = Nothing
+        Me.btnS2_Symbol6.Name = "btnS2_Symbol6"
+        Me.btnS2_Symbol6.ShowImage = True
+        Me.btnS2_Symbol6.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol7, "btnS2_Symbol7")
+        Me.btnS2_Symbol7.Image = Nothing
+        Me.btnS2_Symbol7.Name = "btnS2_Symbol7"
+        Me.btnS2_Symbol7.ShowImage = True
+        Me.btnS2_Symbol7.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol8, "btnS2_Symbol8")
+        Me.btnS2_Symbol8.Image = Nothing
+        Me.btnS2_Symbol8.Name = "btnS2_Symbol8"
+        Me.btnS2_Symbol8.ShowImage = True
+        Me.btnS2_Symbol8.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol9, "btnS2_Symbol9")
+        Me.btnS2_Symbol9.Image = Nothing
+        Me.btnS2_Symbol9.Name = "btnS2_Symbol9"
+        Me.btnS2_Symbol9.ShowImage = True
+        Me.btnS2_Symbol9.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol10, "btnS2_Symbol10")
+        Me.btnS2_Symbol10.Image = Nothing
+        Me.btnS2_Symbol10.Name = "btnS2_Symbol10"
+        Me.btnS2_Symbol10.ShowImage = True
+        Me.btnS2_Symbol10.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol11, "btnS2_Symbol11")
+        Me.btnS2_Symbol11.Image = Nothing
+        Me.btnS2_Symbol11.Name = "btnS2_Symbol11"
+        Me.btnS2_Symbol11.ShowImage = True
+        Me.btnS2_Symbol11.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol12, "btnS2_Symbol12")
+        Me.btnS2_Symbol12.Image = Nothing
+        Me.btnS2_Symbol12.Name = "btnS2_Symbol12"
+        Me.btnS2_Symbol12.ShowImage = True
+        Me.btnS2_Symbol12.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol13, "btnS2_Symbol13")
+        Me.btnS2_Symbol13.Image = Nothing
+        Me.btnS2_Symbol13.Name = "btnS2_Symbol13"
+        Me.btnS2_Symbol13.ShowImage = True
+        Me.btnS2_Symbol13.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol14, "btnS2_Symbol14")
+        Me.btnS2_Symbol14.Image = Nothing
+        Me.btnS2_Symbol14.Name = "btnS2_Symbol14"
+        Me.btnS2_Symbol14.ShowImage = True
+        Me.btnS2_Symbol14.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol15, "btnS2_Symbol15")
+        Me.btnS2_Symbol15.Image = Nothing
+        Me.btnS2_Symbol15.Name = "btnS2_Symbol15"
+        Me.btnS2_Symbol15.ShowImage = True
+        Me.btnS2_Symbol15.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol16, "btnS2_Symbol16")
+        Me.btnS2_Symbol16.Image = Nothing
+        Me.btnS2_Symbol16.Name = "btnS2_Symbol16"
+        Me.btnS2_Symbol16.ShowImage = True
+        Me.btnS2_Symbol16.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol17, "btnS2_Symbol17")
+        Me.btnS2_Symbol17.Image = Nothing
+        Me.btnS2_Symbol17.Name = "btnS2_Symbol17"
+        Me.btnS2_Symbol17.ShowImage = True
+        Me.btnS2_Symbol17.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol18, "btnS2_Symbol18")
+        Me.btnS2_Symbol18.Image = Nothing
+        Me.btnS2_Symbol18.Name = "btnS2_Symbol18"
+        Me.btnS2_Symbol18.ShowImage = True
+        Me.btnS2_Symbol18.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol19, "btnS2_Symbol19")
+        Me.btnS2_Symbol19.Image = Nothing
+        Me.btnS2_Symbol19.Name = "btnS2_Symbol19"
+        Me.btnS2_Symbol19.ShowImage = True
+        Me.btnS2_Symbol19.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol20, "btnS2_Symbol20")
+        Me.btnS2_Symbol20.Image = Nothing
+        Me.btnS2_Symbol20.Name = "btnS2_Symbol20"
+        Me.btnS2_Symbol20.ShowImage = True
+        Me.btnS2_Symbol20.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol21, "btnS2_Symbol21")
+        Me.btnS2_Symbol21.Image = Nothing
+        Me.btnS2_Symbol21.Name = "btnS2_Symbol21"
+        Me.btnS2_Symbol21.ShowImage = True
+        Me.btnS2_Symbol21.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol22, "btnS2_Symbol22")
+        Me.btnS2_Symbol22.Image = Nothing
+        Me.btnS2_Symbol22.Name = "btnS2_Symbol22"
+        Me.btnS2_Symbol22.ShowImage = True
+        Me.btnS2_Symbol22.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol23, "btnS2_Symbol23")
+        Me.btnS2_Symbol23.Image = Nothing
+        Me.btnS2_Symbol23.Name = "btnS2_Symbol23"
+        Me.btnS2_Symbol23.ShowImage = True
+        Me.btnS2_Symbol23.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol24, "btnS2_Symbol24")
+        Me.btnS2_Symbol24.Image = Nothing
+        Me.btnS2_Symbol24.Name = "btnS2_Symbol24"
+        Me.btnS2_Symbol24.ShowImage = True
+        Me.btnS2_Symbol24.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol25, "btnS2_Symbol25")
+        Me.btnS2_Symbol25.Image = Nothing
+        Me.btnS2_Symbol25.Name = "btnS2_Symbol25"
+        Me.btnS2_Symbol25.ShowImage = True
+        Me.btnS2_Symbol25.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol26, "btnS2_Symbol26")
+        Me.btnS2_Symbol26.Image = Nothing
+        Me.btnS2_Symbol26.Name = "btnS2_Symbol26"
+        Me.btnS2_Symbol26.ShowImage = True
+        Me.btnS2_Symbol26.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol27, "btnS2_Symbol27")
+        Me.btnS2_Symbol27.Image = Nothing
+        Me.btnS2_Symbol27.Name = "btnS2_Symbol27"
+        Me.btnS2_Symbol27.ShowImage = True
+        Me.btnS2_Symbol27.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol28, "btnS2_Symbol28")
+        Me.btnS2_Symbol28.Image = Nothing
+        Me.btnS2_Symbol28.Name = "btnS2_Symbol28"
+        Me.btnS2_Symbol28.ShowImage = True
+        Me.btnS2_Symbol28.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol29, "btnS2_Symbol29")
+        Me.btnS2_Symbol29.Image = Nothing
+        Me.btnS2_Symbol29.Name = "btnS2_Symbol29"
+        Me.btnS2_Symbol29.ShowImage = True
+        Me.btnS2_Symbol29.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol30, "btnS2_Symbol30")
+        Me.btnS2_Symbol30.Image = Nothing
+        Me.btnS2_Symbol30.Name = "btnS2_Symbol30"
+        Me.btnS2_Symbol30.ShowImage = True
+        Me.btnS2_Symbol30.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol31, "btnS2_Symbol31")
+        Me.btnS2_Symbol31.Image = Nothing
+        Me.btnS2_Symbol31.Name = "btnS2_Symbol31"
+        Me.btnS2_Symbol31.ShowImage = True
+        Me.btnS2_Symbol31.Tag = Nothing
+        resources.ApplyResources(Me.btnS2_Symbol32, "btnS2_Symbol32")
+        Me.btnS2_Symbol32.Image = Nothing
+    End Sub
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class rbAuthoringPro
+    Inherits Microsoft.Office.Tools.Ribbon.OfficeRibbon
+
+End Class

@@ -1,0 +1,180 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ucCheckerEditor
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl はコンポーネント一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    'Windows フォーム デザイナを使用して変更できます。  
+    'コード エディタを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ucCheckerEditor))
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.EditorDataGridView = New System.Windows.Forms.DataGridView()
+        Me.txtButtonName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.chkVisible = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.txtLabelName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.imgIcon = New System.Windows.Forms.DataGridViewImageColumn()
+        Me.llblSettingChecker = New System.Windows.Forms.DataGridViewLinkColumn()
+        Me.clmCheckStartType = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.clmCheckLogSaveLocation = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cmbSaveLogSubFolderName = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.txtKeyTip = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmHintText = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Hint = New System.Windows.Forms.ToolTip(Me.components)
+        CType(Me.EditorDataGridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'EditorDataGridView
+        '
+        Me.EditorDataGridView.AccessibleDescription = Nothing
+        Me.EditorDataGridView.AccessibleName = Nothing
+        Me.EditorDataGridView.AllowUserToAddRows = False
+        Me.EditorDataGridView.AllowUserToDeleteRows = False
+        Me.EditorDataGridView.AllowUserToResizeColumns = False
+        Me.EditorDataGridView.AllowUserToResizeRows = False
+        resources.ApplyResources(Me.EditorDataGridView, "EditorDataGridView")
+        Me.EditorDataGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.EditorDataGridView.BackgroundColor = System.Drawing.SystemColors.ControlLightLight
+        Me.EditorDataGridView.BackgroundImage = Nothing
+        Me.EditorDataGridView.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.EditorDataGridView.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle4.BackColor = System.Drawing.Color.Honeydew
+        DataGridViewCellStyle4.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        DataGridViewCellStyle4.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.EditorDataGridView.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.EditorDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.EditorDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.txtButtonName, Me.chkVisible, Me.txtLabelName, Me.imgIcon, Me.llblSettingChecker, Me.clmCheckStartType, Me.clmCheckLogSaveLocation, Me.cmbSaveLogSubFolderName, Me.txtKeyTip, Me.clmHintText})
+        Me.EditorDataGridView.Font = Nothing
+        Me.EditorDataGridView.MultiSelect = False
+        Me.EditorDataGridView.Name = "EditorDataGridView"
+        Me.EditorDataGridView.RowHeadersVisible = False
+        Me.EditorDataGridView.RowTemplate.Height = 30
+        Me.EditorDataGridView.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.Hint.SetToolTip(Me.EditorDataGridView, resources.GetString("EditorDataGridView.ToolTip"))
+        '
+        'txtButtonName
+        '
+        DataGridViewCellStyle3.BackColor = System.Drawing.Color.Honeydew
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.Honeydew
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.Color.Black
+        Me.txtButtonName.DefaultCellStyle = DataGridViewCellStyle3
+        resources.ApplyResources(Me.txtButtonName, "txtButtonName")
+        Me.txtButtonName.Name = "txtButtonName"
+        Me.txtButtonName.ReadOnly = True
+        Me.txtButtonName.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.txtButtonName.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'chkVisible
+        '
+        resources.ApplyResources(Me.chkVisible, "chkVisible")
+        Me.chkVisible.Name = "chkVisible"
+        Me.chkVisible.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        '
+        'txtLabelName
+        '
+        resources.ApplyResources(Me.txtLabelName, "txtLabelName")
+        Me.txtLabelName.Name = "txtLabelName"
+        Me.txtLabelName.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.txtLabelName.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'imgIcon
+        '
+        resources.ApplyResources(Me.imgIcon, "imgIcon")
+        Me.imgIcon.Name = "imgIcon"
+        Me.imgIcon.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        '
+        'llblSettingChecker
+        '
+        resources.ApplyResources(Me.llblSettingChecker, "llblSettingChecker")
+        Me.llblSettingChecker.Name = "llblSettingChecker"
+        Me.llblSettingChecker.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.llblSettingChecker.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        '
+        'clmCheckStartType
+        '
+        resources.ApplyResources(Me.clmCheckStartType, "clmCheckStartType")
+        Me.clmCheckStartType.Name = "clmCheckStartType"
+        '
+        'clmCheckLogSaveLocation
+        '
+        resources.ApplyResources(Me.clmCheckLogSaveLocation, "clmCheckLogSaveLocation")
+        Me.clmCheckLogSaveLocation.Name = "clmCheckLogSaveLocation"
+        Me.clmCheckLogSaveLocation.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'cmbSaveLogSubFolderName
+        '
+        resources.ApplyResources(Me.cmbSaveLogSubFolderName, "cmbSaveLogSubFolderName")
+        Me.cmbSaveLogSubFolderName.Name = "cmbSaveLogSubFolderName"
+        '
+        'txtKeyTip
+        '
+        resources.ApplyResources(Me.txtKeyTip, "txtKeyTip")
+        Me.txtKeyTip.Name = "txtKeyTip"
+        '
+        'clmHintText
+        '
+        resources.ApplyResources(Me.clmHintText, "clmHintText")
+        Me.clmHintText.Name = "clmHintText"
+        Me.clmHintText.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.clmHintText.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Hint
+        '
+        Me.Hint.AutoPopDelay = 30000
+        Me.Hint.InitialDelay = 500
+        Me.Hint.IsBalloon = True
+        Me.Hint.ReshowDelay = 100
+        Me.Hint.ShowAlways = True
+        Me.Hint.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        Me.Hint.ToolTipTitle = "ヒント"
+        '
+        'ucCheckerEditor
+        '
+        Me.AccessibleDescription = Nothing
+        Me.AccessibleName = Nothing
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackgroundImage = Nothing
+        Me.Controls.Add(Me.EditorDataGridView)
+        Me.Font = Nothing
+        Me.Name = "ucCheckerEditor"
+        Me.Hint.SetToolTip(Me, resources.GetString("$this.ToolTip"))
+        CType(Me.EditorDataGridView, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents EditorDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents Hint As System.Windows.Forms.ToolTip
+    Friend WithEvents txtButtonName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents chkVisible As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents txtLabelName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents imgIcon As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents llblSettingChecker As System.Windows.Forms.DataGridViewLinkColumn
+    Friend WithEvents clmCheckStartType As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents clmCheckLogSaveLocation As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmbSaveLogSubFolderName As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents txtKeyTip As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmHintText As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class
