@@ -111,6 +111,13 @@ Public Class TF_Converter_StyleFormat_BaseStyle
         Me.Value = Value
     End Sub
 
+    ''' <summary>
+    ''' Sets the style's base style in the active document to Value, the template's one.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        WD_Common.wdApp.ActiveDocument.Styles(StyleName).BaseStyle = Value
+    End Sub
+
     Public Overrides ReadOnly Property pCheckType() As TF_Checker.TF_Checker_CheckType
         Get
             Return TF_Checker.TF_Checker_CheckType.CheckType_StyleFormat
@@ -175,6 +182,13 @@ Public Class TF_Converter_StyleFormat_NextParagraphStyle
         Me.ErrorLevel = ErrorLevel
         Me.StyleName = StyleName
         Me.Value = Value
+    End Sub
+
+    ''' <summary>
+    ''' Sets the style's next paragraph style in the active document to Value, the template's one.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        WD_Common.wdApp.ActiveDocument.Styles(StyleName).NextParagraphStyle = Value
     End Sub
 
     Public Overrides ReadOnly Property pCheckType() As TF_Checker.TF_Checker_CheckType
@@ -274,6 +288,32 @@ Public MustInherit Class TF_Converter_Font 'Font Format
     End Property
 
     ''' <summary>
+    ''' Applies Value, the template's setting, to the font the finding was made for. The Word font
+    ''' property is the last part of the class name (TF_Converter_Font_Bold sets Bold), FontColor
+    ''' and FontSize standing for Color and Size. TF_Converter_Font_Name overrides this.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        Dim PropertyName As String = Me.GetType.Name.Substring(Me.GetType.Name.LastIndexOf("_") + 1)
+        PropertyName = PropertyName.Replace("FontColor", "Color").Replace("FontSize", "Size")
+        CallByName(TargetFont(), PropertyName, CallType.Let, CallByName(Me, "Value", CallType.Get))
+    End Sub
+
+    ''' <summary>
+    ''' The range's font, or the style's font in the active document when there is no range. The
+    ''' TF_Converter_ListFont classes get the font of the list level's number instead.
+    ''' </summary>
+    Protected Function TargetFont() As Microsoft.Office.Interop.Word.Font
+        Dim ListFont As Boolean = Me.GetType.Name.StartsWith("TF_Converter_ListFont_")
+        If Range Is Nothing Then
+            Dim TargetStyle As Style = WD_Common.wdApp.ActiveDocument.Styles(StyleName)
+            If ListFont Then Return TargetStyle.ListTemplate.ListLevels(TargetStyle.ListLevelNumber).Font
+            Return TargetStyle.Font
+        End If
+        If ListFont Then Return Range.ListFormat.ListTemplate.ListLevels(Range.ListFormat.ListLevelNumber).Font
+        Return Range.Font
+    End Function
+
+    ''' <summary>
     ''' Use this form for a finding in the document text. pCheckType then reports CheckType_Font
     ''' and pInvalidFind returns True.
     ''' </summary>
@@ -344,6 +384,17 @@ End Class
         MyBase.New(ErrorLevel, StyleName)
         Me.Value_JP = Value_JP
         Me.Value_ENG = Value_ENG
+    End Sub
+
+    ''' <summary>
+    ''' Writes each template name that is not empty: Value_JP as the Far East font, Value_ENG as the
+    ''' Latin font.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        With TargetFont()
+            If Value_JP <> "" Then .NameFarEast = Value_JP
+            If Value_ENG <> "" Then .NameAscii = Value_ENG
+        End With
     End Sub
 
     Public Overrides ReadOnly Property pDetail() As String

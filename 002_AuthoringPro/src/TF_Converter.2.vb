@@ -1049,6 +1049,23 @@ Public MustInherit Class TF_Converter_Paragraph
     End Property
 
     ''' <summary>
+    ''' Applies Value, the template's setting, to the paragraph format the finding was made for.
+    ''' The property is the last part of the class name (TF_Converter_Paragraph_KeepTogether sets
+    ''' KeepTogether). The classes that hold several values override this.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        CallByName(TargetFormat(), Me.GetType.Name.Substring("TF_Converter_Paragraph_".Length), CallType.Let, CallByName(Me, "Value", CallType.Get))
+    End Sub
+
+    ''' <summary>
+    ''' The range's paragraph format, or the style's in the active document when there is no range.
+    ''' </summary>
+    Protected Function TargetFormat() As ParagraphFormat
+        If Me.Range Is Nothing Then Return WD_Common.wdApp.ActiveDocument.Styles(Me.StyleName).ParagraphFormat
+        Return Me.Range.ParagraphFormat
+    End Function
+
+    ''' <summary>
     ''' Leaves ErrorLevel and StyleName at their defaults. String.Format then renders the
     ''' Nothing StyleName as an empty string.
     ''' </summary>

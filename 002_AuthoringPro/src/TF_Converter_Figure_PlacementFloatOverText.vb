@@ -80,8 +80,8 @@ Public Class TF_Converter_Figure_PlacementFloatOverText
     End Property
 End Class
 ''' <summary>
-''' Reports a figure whose style differs. Value is the text shown in the detail message. This class
-''' does not override FunctionExecuter.
+''' Reports a figure whose style differs. Value is the template's style, shown in the detail
+''' message and given to the figure's paragraph on conversion.
 ''' </summary>
 <Serializable()> _
  Public Class TF_Converter_Figure_Style
@@ -108,6 +108,10 @@ End Class
     ''' Inserted through String.Format, so a null value shows as empty text.
     ''' </summary>
     Public Value As String
+
+    Public Overrides Sub FunctionExecuter()
+        Range.Style = Value
+    End Sub
 
     Public Overrides ReadOnly Property pDetail() As String
         Get

@@ -85,6 +85,20 @@ Public Class TF_Converter_List
 #End Region
 
 #Region "Public Function"
+    ''' <summary>
+    ''' Gives the paragraph's list level the template's number format and style. An empty
+    ''' NumberFormat means the template style has no list, so the numbers are removed.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        If Value.NumberFormat = "" Then
+            Range.ListFormat.RemoveNumbers()
+        Else
+            With Range.ListFormat.ListTemplate.ListLevels(Range.ListFormat.ListLevelNumber)
+                .NumberFormat = Value.NumberFormat
+                .NumberStyle = Value.NumberStyle
+            End With
+        End If
+    End Sub
 #End Region
 
 #Region "Private Sub"

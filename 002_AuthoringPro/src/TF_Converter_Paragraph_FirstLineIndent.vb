@@ -11,6 +11,17 @@ Imports AP = Microsoft.Office.Interop.Word
 
 	Public CharacterFirstLineIndentValue As Single
 
+	''' <summary>
+	''' Word lets a first-line indent in character units win over the one in points, so the points are
+	''' written only when the template's character value is zero.
+	''' </summary>
+	Public Overrides Sub FunctionExecuter()
+		With TargetFormat()
+			.CharacterUnitFirstLineIndent = CharacterFirstLineIndentValue
+			If CharacterFirstLineIndentValue = 0 Then .FirstLineIndent = FirstLineIndentValue
+		End With
+	End Sub
+
 	'Get the Detail for NotifyAnchors
 	Public Overrides ReadOnly Property pDetail() As String
 		Get

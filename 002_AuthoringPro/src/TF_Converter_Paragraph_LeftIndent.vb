@@ -14,6 +14,17 @@ Imports AP = Microsoft.Office.Interop.Word
 
 	Public FirstLineIndentValue As Single
 
+	''' <summary>
+	''' Word lets a left indent in character units win over the one in points, so the points are
+	''' written only when the template's character value is zero.
+	''' </summary>
+	Public Overrides Sub FunctionExecuter()
+		With TargetFormat()
+			.CharacterUnitLeftIndent = CharacterLeftIndentValue
+			If CharacterLeftIndentValue = 0 Then .LeftIndent = LeftIndentValue
+		End With
+	End Sub
+
 	'Get the Detail for NotifyAnchors
 	Public Overrides ReadOnly Property pDetail() As String
 		Get

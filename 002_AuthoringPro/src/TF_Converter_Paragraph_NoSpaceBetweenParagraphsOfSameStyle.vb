@@ -7,6 +7,13 @@
 	'Property
 	Public Value As Boolean
 
+	''' <summary>
+	''' This is a setting of the style itself, not of its paragraph format.
+	''' </summary>
+	Public Overrides Sub FunctionExecuter()
+		WD_Common.wdApp.ActiveDocument.Styles(StyleName).NoSpaceBetweenParagraphsOfSameStyle = Value
+	End Sub
+
 	'Get the Detail for NotifyAnchors
 	Public Overrides ReadOnly Property pDetail() As String
 		Get

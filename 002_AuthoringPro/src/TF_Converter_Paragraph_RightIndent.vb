@@ -11,6 +11,17 @@ Imports AP = Microsoft.Office.Interop.Word
 
 	Public CharacterRightIndentValue As Single
 
+	''' <summary>
+	''' Word lets a right indent in character units win over the one in points, so the points are
+	''' written only when the template's character value is zero.
+	''' </summary>
+	Public Overrides Sub FunctionExecuter()
+		With TargetFormat()
+			.CharacterUnitRightIndent = CharacterRightIndentValue
+			If CharacterRightIndentValue = 0 Then .RightIndent = RightIndentValue
+		End With
+	End Sub
+
 	'Get the Detail for NotifyAnchors
 	Public Overrides ReadOnly Property pDetail() As String
 		Get

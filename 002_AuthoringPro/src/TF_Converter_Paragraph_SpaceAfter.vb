@@ -14,6 +14,20 @@ Imports AP = Microsoft.Office.Interop.Word
 
 	Public LineUnitSpaceAfterValue As Single
 
+	''' <summary>
+	''' Automatic spacing ignores the numbers. Otherwise line units win over points in Word, so the
+	''' points are written only when the template's line-unit value is zero.
+	''' </summary>
+	Public Overrides Sub FunctionExecuter()
+		With TargetFormat()
+			.SpaceAfterAuto = SpaceAfterAutoValue
+			If Not SpaceAfterAutoValue Then
+				.LineUnitAfter = LineUnitSpaceAfterValue
+				If LineUnitSpaceAfterValue = 0 Then .SpaceAfter = SpaceAfterValue
+			End If
+		End With
+	End Sub
+
 	'Get the Detail for NotifyAnchors
 	Public Overrides ReadOnly Property pDetail() As String
 		Get

@@ -14,6 +14,20 @@ Imports AP = Microsoft.Office.Interop.Word
 
 	Public LineUnitSpaceBeforeValue As Single
 
+	''' <summary>
+	''' Automatic spacing ignores the numbers. Otherwise line units win over points in Word, so the
+	''' points are written only when the template's line-unit value is zero.
+	''' </summary>
+	Public Overrides Sub FunctionExecuter()
+		With TargetFormat()
+			.SpaceBeforeAuto = SpaceBeforeAutoValue
+			If Not SpaceBeforeAutoValue Then
+				.LineUnitBefore = LineUnitSpaceBeforeValue
+				If LineUnitSpaceBeforeValue = 0 Then .SpaceBefore = SpaceBeforeValue
+			End If
+		End With
+	End Sub
+
 	'Get the Detail for NotifyAnchors
 	Public Overrides ReadOnly Property pDetail() As String
 		Get

@@ -86,6 +86,20 @@ Public Class TF_Converter_Shading
 #End Region
 
 #Region "Public Function"
+    ''' <summary>
+    ''' Gives the paragraph, or the style when there is no range, the template's shading.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        Dim Shading As Microsoft.Office.Interop.Word.Shading
+        If Range Is Nothing Then
+            Shading = WD_Common.wdApp.ActiveDocument.Styles(StyleName).ParagraphFormat.Shading
+        Else
+            Shading = Paragraph.Shading
+        End If
+        Shading.Texture = Value.Texture
+        Shading.ForegroundPatternColor = Value.ForegroundPatternColor
+        Shading.BackgroundPatternColor = Value.BackgroundPatternColor
+    End Sub
 #End Region
 
 #Region "Private Sub"

@@ -79,6 +79,22 @@ Public Class TF_Converter_TabLeader
 #End Region
 
 #Region "Public Function"
+    ''' <summary>
+    ''' Replaces the custom tab stops of the range, or of the style when there is no range, with
+    ''' the template's.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        Dim TabStops As Microsoft.Office.Interop.Word.TabStops
+        If Range Is Nothing Then
+            TabStops = WD_Common.wdApp.ActiveDocument.Styles(StyleName).ParagraphFormat.TabStops
+        Else
+            TabStops = Range.ParagraphFormat.TabStops
+        End If
+        TabStops.ClearAll()
+        For Each Tab As TF_Checker_Style.Style_Setting.TabLeader_Setting In Value
+            TabStops.Add(Tab.Position, Tab.Alignment, Tab.Leader)
+        Next
+    End Sub
 #End Region
 
 #Region "Private Sub"

@@ -670,6 +670,23 @@ Public Class TF_Converter_Figure_PlacementInLine
         Me.Style = Style
         Me.Alignment = Alignment
     End Sub
+
+    ''' <summary>
+    ''' Puts the floating shape in line with the text, as in TF_Converter_Figure_PlacementFloatOverText,
+    ''' then gives its paragraph the template's style (when one is set) and alignment.
+    ''' </summary>
+    Public Overrides Sub FunctionExecuter()
+        Dim Rev As New WD_Common.Revision_Management
+        Try
+            Rev.RevOff()
+            InlineShape = Shape.ConvertToInlineShape()
+            Rev.RevRestore()
+        Catch ex As Exception
+            Throw New Exception(My.Resources.AP_ErrorMessage.String96)
+        End Try
+        If Style <> "" Then InlineShape.Range.Style = Style
+        Call New TF_Converter_Figure_Alignment(pErrorLevel, InlineShape, Alignment).FunctionExecuter()
+    End Sub
 #End Region
 
 #Region "Property"
