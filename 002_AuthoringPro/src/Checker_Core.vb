@@ -19,7 +19,7 @@
     ''' <summary>
     ''' Only forwards to pCancel, so each checker decides how cancellation is stored and acted on.
     ''' </summary>
-    Public WriteOnly Property Cancel() As Boolean
+    Public WriteOnly Property Cancel() As Boolean Implements Authoring_Pro.iChecker.Cancel
         Set(ByVal value As Boolean)
             pCancel = value
         End Set

@@ -150,6 +150,127 @@ Public MustInherit Class Converter_Core
     End Sub
 #End Region
 
+#Region "Serializable"
+    ''' <summary>
+    ''' Word objects are not serialized, so before a finding is saved its place is written to
+    ''' Evacuate: the range's offsets in its story (-1 when there is no range), the section, and
+    ''' the header/footer, footnote, endnote, comment or shape whose text holds it. Overrides call
+    ''' this first and then add their own data. Returns the finding itself, ready to serialize.
+    ''' </summary>
+    Public Overridable Function Export() As Object Implements iConverter.Export
+        Dim ev As New Converter_Evacuate
+        ev.RangeStart = -1
+        ev.RangeEnd = -1
+        ev.SectionIndex = pSectionIndex
+        ev.ShapeName = ""
+
+        If Not pRange Is Nothing Then
+            ev.RangeStart = pRange.Start
+            ev.RangeEnd = pRange.End
+            Dim doc As Word.Document = WD_Common.wdApp.ActiveDocument
+            Select Case pObjType
+                Case TF_Checker.ObjectType.Header, TF_Checker.ObjectType.Footer
+                    ' The same 0 to 5 numbering as in GetPosition and Find.
+                    Select Case DirectCast(pRange.Information(Word.WdInformation.wdHeaderFooterType), Integer)
+                        Case 0, 2
+                            ev.HeaderFooterIndex = Word.WdHeaderFooterIndex.wdHeaderFooterEvenPages
+                        Case 4, 5
+                            ev.HeaderFooterIndex = Word.WdHeaderFooterIndex.wdHeaderFooterFirstPage
+                        Case Else
+                            ev.HeaderFooterIndex = Word.WdHeaderFooterIndex.wdHeaderFooterPrimary
+                    End Select
+                Case TF_Checker.ObjectType.FootNote
+                    For i As Integer = 1 To doc.Footnotes.Count
+                        If pRange.InRange(doc.Footnotes(i).Range) Then ev.FootNoteIndex = i : Exit For
+                    Next
+                Case TF_Checker.ObjectType.EndNote
+                    For i As Integer = 1 To doc.Endnotes.Count
+                        If pRange.InRange(doc.Endnotes(i).Range) Then ev.EndNoteIndex = i : Exit For
+                    Next
+                Case TF_Checker.ObjectType.Shape
+                    ' GetPosition counts every other story as a shape, comments included.
+                    For i As Integer = 1 To doc.Comments.Count
+                        If pRange.InRange(doc.Comments(i).Range) Then ev.CommentIndex = i : Exit For
+                    Next
+                    If ev.CommentIndex = 0 Then
+                        For Each shp As Word.Shape In doc.Shapes
+                            Try
+                                If pRange.InRange(shp.TextFrame.TextRange) Then ev.ShapeName = shp.Name : Exit For
+                            Catch ex As Exception
+                                ' A shape without a text frame cannot hold the range.
+                            End Try
+                        Next
+                    End If
+            End Select
+        ElseIf Not pSection Is Nothing Then
+            ev.SectionIndex = pSection.Index
+        End If
+
+        pEvacuate = ev
+        Return Me
+    End Function
+
+    ''' <summary>
+    ''' Joins a deserialized finding to the active document again: the range (or section) is
+    ''' rebuilt from Evacuate, the revisions now in the range stand for the recorded ones, and the
+    ''' comment added earlier is looked up by its text.
+    ''' </summary>
+    Public Overridable Sub Import() Implements iConverter.Import
+        If RestoreRev Is Nothing Then RestoreRev = New Generic.List(Of Word.Revision)
+        If pEvacuate Is Nothing Then Exit Sub
+
+        Dim doc As Word.Document = WD_Common.wdApp.ActiveDocument
+        With pEvacuate
+            If .RangeStart >= 0 Then
+                Dim story As Word.Range = Nothing
+                Select Case pObjType
+                    Case TF_Checker.ObjectType.Header
+                        story = doc.Sections(.SectionIndex).Headers(.HeaderFooterIndex).Range
+                    Case TF_Checker.ObjectType.Footer
+                        story = doc.Sections(.SectionIndex).Footers(.HeaderFooterIndex).Range
+                    Case TF_Checker.ObjectType.FootNote
+                        If .FootNoteIndex > 0 Then story = doc.Footnotes(.FootNoteIndex).Range
+                    Case TF_Checker.ObjectType.EndNote
+                        If .EndNoteIndex > 0 Then story = doc.Endnotes(.EndNoteIndex).Range
+                    Case TF_Checker.ObjectType.Shape
+                        If .CommentIndex > 0 Then
+                            story = doc.Comments(.CommentIndex).Range
+                        ElseIf .ShapeName <> "" Then
+                            story = doc.Shapes.Item(.ShapeName).TextFrame.TextRange
+                        End If
+                End Select
+
+                If story Is Nothing Then
+                    pRange = doc.Range(.RangeStart, .RangeEnd)
+                Else
+                    pRange = story.Duplicate
+                    pRange.SetRange(.RangeStart, .RangeEnd)
+                End If
+                pSection = Nothing
+            ElseIf .SectionIndex > 0 AndAlso .SectionIndex <= doc.Sections.Count Then
+                pSection = doc.Sections(.SectionIndex)
+            End If
+        End With
+
+        RestoreRev.Clear()
+        If pInvalidRestore AndAlso Not pRange Is Nothing Then
+            For Each revision As Word.Revision In pRange.Revisions
+                RestoreRev.Add(revision)
+            Next
+        End If
+
+        If pCommented AndAlso Comment Is Nothing Then
+            For Each AddedComment As Word.Comment In doc.Comments
+                If AddedComment.Range.Text = AddCommentString Then
+                    Comment = AddedComment
+                    AddCommentRange = AddedComment.Scope
+                    Exit For
+                End If
+            Next
+        End If
+    End Sub
+#End Region
+
     ''' <summary>
     ''' Requires print layout. If the user cancels the prompt, an exception stops the caller;
     ''' otherwise the view is switched.
@@ -371,7 +492,7 @@ Public MustInherit Class Converter_Core
         End Get
     End Property
     Public MustOverride Property pErrorLevel() As TF_Checker.TF_Checker_ErrorLevel
-    Public Property ErrorLevel() As TF_Checker.TF_Checker_ErrorLevel
+    Public Property ErrorLevel() As TF_Checker.TF_Checker_ErrorLevel Implements iConverter.ErrorLevel
         Get
             Return pErrorLevel
         End Get

@@ -27,4 +27,31 @@ Partial Public Class rbAuthoringPro
         ByVal cChildren As Integer, <Out()> ByVal rgvarChildren() As Object, _
         ByRef pcObtained As Integer) As UInteger
 
+    ''' <summary>
+    ''' Searches the accessibility tree below acc, depth first, for the object with the given
+    ''' name and role (ROLE_SYSTEM_PAGETABLIST, ROLE_SYSTEM_PAGETAB ...). Nothing when there is
+    ''' none.
+    ''' </summary>
+    Private Function GetAcc(ByVal acc As msoutil.IAccessible, ByVal AccName As String, ByVal AccRole As Integer) As msoutil.IAccessible
+        If acc Is Nothing Then Return Nothing
+        If CStr(acc.accName(CHILDID_SELF)) = AccName AndAlso CInt(acc.accRole(CHILDID_SELF)) = AccRole Then
+            Return acc
+        End If
+
+        Dim Count As Integer = acc.accChildCount
+        If Count <= 0 Then Return Nothing
+        Dim Children(Count - 1) As Object
+        Dim Obtained As Integer = 0
+        ' 0 is S_OK.
+        If AccessibleChildren(acc, 0, Count, Children, Obtained) <> 0 Then Return Nothing
+
+        For i As Integer = 0 To Obtained - 1
+            If TypeOf Children(i) Is msoutil.IAccessible Then
+                Dim Found As msoutil.IAccessible = GetAcc(CType(Children(i), msoutil.IAccessible), AccName, AccRole)
+                If Not Found Is Nothing Then Return Found
+            End If
+        Next
+        Return Nothing
+    End Function
+
 End Class
