@@ -24,6 +24,10 @@ namespace AP_Licence
                 case EditionType.LC_Professional:
                 case EditionType.LC_PerfectForAuthor:
                 case EditionType.LC_PerfectForAdmin:
+                case EditionType.HomeTrial:
+                case EditionType.ProfessionalTrial:
+                case EditionType.PerfectTrial:
+                case EditionType.PerfectFull:
                     {
                         Check_Licence();
                         break;
@@ -34,6 +38,10 @@ namespace AP_Licence
                 case EditionType.VL_Professional:
                 case EditionType.VL_PerfectForAuthor:
                 case EditionType.VL_PerfectForAdmin:
+                case EditionType.BaseHomeTrial:
+                case EditionType.BaseProfessionalTrial:
+                case EditionType.BasePerfectTrial:
+                case EditionType.BasePerfectFull:
                     {
                         try
                         {
@@ -198,17 +206,17 @@ namespace AP_Licence
 
         string InstallFolder()
         {
-            var LicenseFileName = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + @"\eMaterials\Authoring Pro\Authoring Pro.dll";
+            var LicenseFileName = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + @"\torviVia\Authoring Pro\Authoring Pro.dll";
             if (File.Exists(LicenseFileName))
             {
-                return Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + @"\eMaterials\Authoring Pro\";
+                return Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + @"\torviVia\Authoring Pro\";
             }
             else
             {
-                var LicenseFileName1 = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + @"\eMaterials\Authoring Pro\Authoring Pro.dll";
+                var LicenseFileName1 = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + @"\torviVia\Authoring Pro\Authoring Pro.dll";
                 if (File.Exists(LicenseFileName1))
                 {
-                    return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + @"\eMaterials\Authoring Pro\";
+                    return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + @"\torviVia\Authoring Pro\";
                 }
                 else
                 {

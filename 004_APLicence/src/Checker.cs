@@ -34,7 +34,60 @@ namespace AP_Licence
             AU_PerfectForAdmin = 0xFB00,
 
             Try_Professional = 0xFF00,
-            Try_Perfect = 0xFF10
+            Try_Perfect = 0xFF10,
+
+            // The names the installer (001) and the add-in (002) use. A name for one of the editions
+            // above is that edition: every demo install writes LC_Free, which Edition turns into a trial.
+            FreeEdition = LC_Free,
+            DemoFull = LC_Free,
+            DemoHomeTrial = LC_Free,
+            DemoProfessionalTrial = LC_Free,
+            DemoProfessionalFull = LC_Free,
+            DemoPerfectTrial = LC_Free,
+            DemoPerfectFull = LC_Free,
+            TrialProfessional = Try_Professional,
+            ProfessionalDemoEdition = Try_Professional,
+            TrialPerfect = Try_Perfect,
+            PersonalEdition = LC_Personal,
+            Professional = LC_Professional,
+            ProfessionalEdition = LC_Professional,
+            ProfessionalFull = LC_Professional,
+            BaseProfessionalFull = VL_Professional,
+
+            // Installer editions with a licence of their own (Licence.lic, or vl.loc for Base...).
+            HomeTrial = 0x1001,
+            ProfessionalTrial = 0x1002,
+            PerfectTrial = 0x1003,
+            PerfectFull = 0x1004,
+            BaseHomeTrial = 0x1010,
+            BaseProfessionalTrial = 0x1020,
+            BasePerfectTrial = 0x1030,
+            BasePerfectFull = 0x1040,
+
+            // Add-in editions that no other name stands for.
+            ProCorpEdition = 0x2001,
+            ProCorpDemoEdition = 0x2002,
+            EnterpriseEdition = 0x2003,
+            ProTeamEdition = 0x2004,
+            ProTeamDemoEdition = 0x2005,
+            EnterpriseTeamEdition = 0x2006,
+            ConfigEdition = 0x2011,
+            ConfigDemoEdition = 0x2012,
+            ConfigTeamEdition = 0x2013,
+            ConfigPersonalEdition = 0x2014,
+            ConfigProEdition = 0x2021,
+            ConfigProDemoEdition = 0x2022,
+            ConfigProTeamEdition = 0x2023,
+            ConfigProPersonalEdition = 0x2024,
+            AcademicProfessional = 0x2031,
+            SiteProfessional = 0x2032,
+            EducationalProfessional = 0x2033,
+            Perfect = 0x2041,
+            AcademicPerfect = 0x2042,
+            SitePerfect = 0x2043,
+            EducationalPerfect = 0x2044,
+            DeveloperPerfect = 0x2051,
+            DeveloperPerfect_DeveloperPerfect_Educational = 0x2052
         }
 
         const string RegLocation = @"SOFTWARE\torviVia\Authoring Pro";
@@ -54,14 +107,14 @@ namespace AP_Licence
         static RegistryKey GetRegKey()
         {
             RegistryKey _RegKey;
-            var LicenseFileName = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + @"\eMaterials\Authoring Pro\Authoring Pro.dll";
+            var LicenseFileName = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + @"\torviVia\Authoring Pro\Authoring Pro.dll";
             if (File.Exists(LicenseFileName))
             {
                 _RegKey = Registry.CurrentUser.OpenSubKey(RegLocation, false);
             }
             else
             {
-                var LicenseFileName1 = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + @"\eMaterials\Authoring Pro\Authoring Pro.dll";
+                var LicenseFileName1 = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + @"\torviVia\Authoring Pro\Authoring Pro.dll";
                 if (File.Exists(LicenseFileName1))
                 {
                     _RegKey = Registry.LocalMachine.OpenSubKey(RegLocation, false);
