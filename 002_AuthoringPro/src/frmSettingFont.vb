@@ -50,11 +50,14 @@ Public Class frmSettingFont
         End Set
     End Property
 
-    Public ReadOnly Property FontParameter() As TF_Checker_Style.Style_Parameter.Font_Parameter
+    Public Property FontParameter() As TF_Checker_Style.Style_Parameter.Font_Parameter
 
         Get
             Return pFontParameter
         End Get
+        Set(ByVal value As TF_Checker_Style.Style_Parameter.Font_Parameter)
+            pFontParameter = value.CloneCopy
+        End Set
 
     End Property
 

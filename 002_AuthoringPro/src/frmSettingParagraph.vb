@@ -54,10 +54,13 @@ Public Class frmSettingParagraph
     ''' <summary>
     ''' The caller reads the edited settings from here after OK.
     ''' </summary>
-    Public ReadOnly Property ParagraphParameter() As TF_Checker_Style.Style_Parameter.Paragraph_Parameter
+    Public Property ParagraphParameter() As TF_Checker_Style.Style_Parameter.Paragraph_Parameter
         Get
             Return pParagraphParameter
         End Get
+        Set(ByVal value As TF_Checker_Style.Style_Parameter.Paragraph_Parameter)
+            pParagraphParameter = value.CloneCopy
+        End Set
     End Property
 
     ''' <summary>

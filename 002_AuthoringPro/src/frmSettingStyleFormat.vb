@@ -71,10 +71,13 @@ Public Class frmSettingStyleFormat
     End Property
 
 
-    Public ReadOnly Property StyleFormatParameter() As TF_Checker_Style.Style_Parameter.StyleFormat_Parameter
+    Public Property StyleFormatParameter() As TF_Checker_Style.Style_Parameter.StyleFormat_Parameter
         Get
             Return pStyleFormatParameter
         End Get
+        Set(ByVal value As TF_Checker_Style.Style_Parameter.StyleFormat_Parameter)
+            pStyleFormatParameter = value.CloneCopy
+        End Set
     End Property
 
     Public ReadOnly Property CopyStyleNames() As List(Of String)
