@@ -1,0 +1,237 @@
+// Stand-in for Microsoft.Office.Interop.Word: the plain in-memory document model behind the object
+// model classes. A story (main text, a header/footer, a text box) is a string of characters in which
+// '\r' ends a paragraph and SectionMark ends a section (shown as '\f', Word's chr(12), in Range.Text).
+// Every Range registers with its story and moves with edits, as Word's ranges do.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.Linq;
+using System.Reflection;
+using System.Runtime.CompilerServices;
+using System.Text;
+
+namespace Microsoft.Office.Interop.Word
+{
+    /// <summary>Formatting values by property name. A value not set here comes from the parent (a
+    /// paragraph's font from its style, a style's from its base style). A view over several bags
+    /// (a Range covering several paragraphs) reads the first and writes all.</summary>
+    public abstract class FormatBag
+    {
+        internal Dictionary<string, object> Own = new Dictionary<string, object>();
+        internal Func<FormatBag> Parent;
+        internal List<FormatBag> Targets;
+
+        internal T G<T>(T def = default(T), [CallerMemberName] string name = null)
+        {
+            if (Targets != null) return Targets.Count > 0 ? Targets[0].G(def, name) : def;
+            if (Own.TryGetValue(name, out var v)) return (T)v;
+            var p = Parent?.Invoke();
+            return p != null ? p.G(def, name) : def;
+        }
+
+        internal void S<T>(T value, [CallerMemberName] string name = null)
+        {
+            if (Targets != null) foreach (var t in Targets) t.S(value, name);
+            else Own[name] = value;
+            OnChanged();
+        }
+
+        internal virtual void OnChanged() { }
+
+        internal void CopyFrom(FormatBag other)
+        {
+            var src = other.Targets != null && other.Targets.Count > 0 ? other.Targets[0] : other;
+            if (Targets != null) { foreach (var t in Targets) t.CopyFrom(src); return; }
+            Own = new Dictionary<string, object>(src.Own);
+            OnChanged();
+        }
+
+        /// <summary>Own values as "name=value" pairs (for the document file).</summary>
+        internal string Save() => string.Join(";", Own.Select(kv => kv.Key + "=" + kv.Value));
+
+        internal void Load(string text)
+        {
+            foreach (var pair in (text ?? "").Split(new[] { ';' }, StringSplitOptions.RemoveEmptyEntries))
+            {
+                int eq = pair.IndexOf('=');
+                if (eq < 0) continue;
+                var prop = GetType().GetProperty(pair.Substring(0, eq));
+                if (prop == null || !prop.CanWrite) continue;
+                string v = pair.Substring(eq + 1);
+                var t = prop.PropertyType;
+                Own[prop.Name] = t.IsEnum ? Enum.Parse(t, v) : Convert.ChangeType(v, t, System.Globalization.CultureInfo.InvariantCulture);
+            }
+        }
+    }
+
+    /// <summary>The one base of the Word collections: 1-based default indexer (number or name),
+    /// Count, First, Last and For Each.</summary>
+    public class WordCollection<T> : IEnumerable<T> where T : class
+    {
+        private readonly Func<IList<T>> source;
+        private readonly Func<T, string> nameOf;
+        internal WordCollection(Func<IList<T>> source, Func<T, string> nameOf = null) { this.source = source; this.nameOf = nameOf; }
+        internal IList<T> List => source();
+
+        public int Count => List.Count;
+        public T First => List.Count > 0 ? List[0] : null;
+        public T Last => List.Count > 0 ? List[List.Count - 1] : null;
+
+        public T this[object Index]
+        {
+            get
+            {
+                var list = List;
+                if (Index is string s && nameOf != null)
+                    return list.FirstOrDefault(x => string.Equals(nameOf(x), s, StringComparison.OrdinalIgnoreCase))
+                           ?? throw new System.Runtime.InteropServices.COMException("The requested member of the collection does not exist.");
+                int i = Convert.ToInt32(Index);
+                if (i < 1 || i > list.Count) throw new System.Runtime.InteropServices.COMException("The requested member of the collection does not exist.");
+                return list[i - 1];
+            }
+        }
+
+        public IEnumerator<T> GetEnumerator() => List.ToList().GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    internal enum StoryKind { Main, Header, Footer, TextFrame, Footnote, Endnote, Comment, Other }
+
+    /// <summary>Per-paragraph data, kept in step with the paragraph ends of a story.</summary>
+    internal sealed class ParaData
+    {
+        internal readonly Document Doc;
+        internal string Style = "Normal";
+        internal readonly Font Font = new Font();
+        internal readonly ParagraphFormat Format = new ParagraphFormat();
+
+        internal ParaData(Document doc)
+        {
+            Doc = doc;
+            Font.Parent = () => Doc?.FindStyle(Style)?.Font;
+            Format.Parent = () => Doc?.FindStyle(Style)?.ParagraphFormat;
+        }
+
+        internal ParaData Clone()
+        {
+            var p = new ParaData(Doc) { Style = Style };
+            p.Font.CopyFrom(Font);
+            p.Format.CopyFrom(Format);
+            return p;
+        }
+    }
+
+    internal sealed class Story
+    {
+        internal const char SectionMark = '\uE00C';
+        internal readonly Document Doc;
+        internal readonly StoryKind Kind;
+        internal HeaderFooter HeaderFooter;
+        internal readonly StringBuilder Buf = new StringBuilder("\r");
+        internal readonly List<ParaData> Paras = new List<ParaData>();
+        private readonly List<WeakReference> ranges = new List<WeakReference>();
+
+        internal Story(Document doc, StoryKind kind)
+        {
+            Doc = doc;
+            Kind = kind;
+            Paras.Add(new ParaData(doc));
+        }
+
+        internal int Length => Buf.Length;
+        internal static bool IsParaEnd(char c) => c == '\r' || c == SectionMark;
+        internal string Text(int s, int e) => Buf.ToString(s, Math.Max(0, e - s)).Replace(SectionMark, '\f');
+
+        internal void Track(Range r) { ranges.Add(new WeakReference(r)); }
+
+        internal IEnumerable<Range> LiveRanges()
+        {
+            ranges.RemoveAll(w => !w.IsAlive);
+            return ranges.Select(w => w.Target as Range).Where(r => r != null).ToList();
+        }
+
+        /// <summary>0-based paragraph holding position pos.</summary>
+        internal int ParaIndexAt(int pos)
+        {
+            int n = 0;
+            pos = Math.Min(pos, Buf.Length - 1);
+            for (int i = 0; i < pos; i++) if (IsParaEnd(Buf[i])) n++;
+            return Math.Min(n, Paras.Count - 1);
+        }
+
+        internal int CountMarks(int s, int e, char mark)
+        {
+            int n = 0;
+            for (int i = Math.Max(0, s); i < Math.Min(e, Buf.Length); i++) if (Buf[i] == mark) n++;
+            return n;
+        }
+
+        /// <summary>Start and end (after the mark) of each paragraph.</summary>
+        internal List<(int Start, int End)> ParaSpans()
+        {
+            var spans = new List<(int, int)>();
+            int st = 0;
+            for (int i = 0; i < Buf.Length; i++)
+                if (IsParaEnd(Buf[i])) { spans.Add((st, i + 1)); st = i + 1; }
+            if (st < Buf.Length) spans.Add((st, Buf.Length));
+            return spans;
+        }
+
+        /// <summary>Indices of the paragraphs the range [s, e) touches.</summary>
+        internal IEnumerable<int> ParasIn(int s, int e)
+        {
+            var spans = ParaSpans();
+            for (int i = 0; i < spans.Count; i++)
+                if (spans[i].End > s && (spans[i].Start < e || (s == e && spans[i].Start <= s))) yield return i;
+        }
+
+        internal void Insert(int pos, string text)
+        {
+            if (string.IsNullOrEmpty(text)) return;
+            pos = Math.Max(0, Math.Min(pos, Buf.Length - 1)); // the last paragraph mark stays last
+            int pi = ParaIndexAt(pos);
+            int newParas = text.Count(IsParaEnd);
+            for (int i = 0; i < newParas; i++) Paras.Insert(pi, Paras[pi].Clone());
+            if (Kind == StoryKind.Main) Doc.SectionsInserted(CountMarks(0, pos, SectionMark), text.Count(c => c == SectionMark));
+            Buf.Insert(pos, text);
+            int n = text.Length;
+            foreach (var r in LiveRanges())
+            {
+                bool collapsedHere = r.start == pos && r.end == pos;
+                if (r.start >= pos) r.start += n;
+                if (r.end > pos || collapsedHere) r.end += n;
+            }
+            Doc.OnChanged();
+        }
+
+        internal void Remove(int s, int e)
+        {
+            e = Math.Min(e, Buf.Length - 1); // the last paragraph mark stays
+            if (e <= s) return;
+            int pi = ParaIndexAt(s);
+            int gone = 0;
+            for (int i = s; i < e; i++) if (IsParaEnd(Buf[i])) gone++;
+            Paras.RemoveRange(pi, Math.Min(gone, Paras.Count - 1 - pi));
+            if (Kind == StoryKind.Main) Doc.SectionsRemoved(CountMarks(0, s, SectionMark), CountMarks(s, e, SectionMark));
+            Buf.Remove(s, e - s);
+            int n = e - s;
+            foreach (var r in LiveRanges())
+            {
+                if (r.start >= s && r.end <= e && (r.end > r.start || (r.start > s && r.start < e))) r.Gone = true;
+                r.start = r.start >= e ? r.start - n : Math.Min(r.start, s);
+                r.end = r.end >= e ? r.end - n : Math.Min(r.end, s);
+            }
+            Doc.OnChanged();
+        }
+
+        /// <summary>Replaces the whole text with the given paragraphs (style, text ending in its mark).</summary>
+        internal void SetParagraphs(IList<(string Style, string Text)> paras)
+        {
+            Remove(0, Buf.Length);
+            if (paras.Count == 0) return;
+            string all = string.Concat(paras.Select(p => p.Text));
+            Insert(0, all.Substring(0, all.Length - 1));
+            for (int i = 0; i < paras.Count && i < Paras.Count; i++) Paras[i].Style = paras[i].Style;
+        }
+    }
+}
