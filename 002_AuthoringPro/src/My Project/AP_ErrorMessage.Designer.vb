@@ -176,6 +176,78 @@ Namespace My.Resources
         End Property
         
         '''<summary>
+        '''  Looks up a localized string similar to This cannot be inserted in a table. Move the cursor out of t....
+        '''</summary>
+        Friend Shared ReadOnly Property String16() As String
+            Get
+                Return ResourceManager.GetString("String16", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to This can only be inserted in the body text, not in headers, ....
+        '''</summary>
+        Friend Shared ReadOnly Property String17() As String
+            Get
+                Return ResourceManager.GetString("String17", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Place the cursor where it is to be inserted, without selecti....
+        '''</summary>
+        Friend Shared ReadOnly Property String18() As String
+            Get
+                Return ResourceManager.GetString("String18", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to The selection spans several paragraphs. Place the cursor in ....
+        '''</summary>
+        Friend Shared ReadOnly Property String19() As String
+            Get
+                Return ResourceManager.GetString("String19", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to This cannot be inserted in a content control..
+        '''</summary>
+        Friend Shared ReadOnly Property String20() As String
+            Get
+                Return ResourceManager.GetString("String20", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to The style "{0}" could not be applied..
+        '''</summary>
+        Friend Shared ReadOnly Property String21() As String
+            Get
+                Return ResourceManager.GetString("String21", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to The caption style "{0}" could not be applied..
+        '''</summary>
+        Friend Shared ReadOnly Property String22() As String
+            Get
+                Return ResourceManager.GetString("String22", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to No heading style with list numbering was found, so the headi....
+        '''</summary>
+        Friend Shared ReadOnly Property String23() As String
+            Get
+                Return ResourceManager.GetString("String23", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
         '''  Looks up a localized string similar to The configuration file of the reference template was not fou....
         '''</summary>
         Friend Shared ReadOnly Property String25() As String

@@ -203,6 +203,123 @@ Namespace My.Resources
         End Property
         
         '''<summary>
+        '''  Looks up a localized string similar to The style "{0}" has been applied..
+        '''</summary>
+        Friend Shared ReadOnly Property String18() As String
+            Get
+                Return ResourceManager.GetString("String18", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to The caption style "{0}" has been applied..
+        '''</summary>
+        Friend Shared ReadOnly Property String19() As String
+            Get
+                Return ResourceManager.GetString("String19", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to "{0}" is not a value that Word accepts here..
+        '''</summary>
+        Friend Shared ReadOnly Property String20() As String
+            Get
+                Return ResourceManager.GetString("String20", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to {0} characters.
+        '''</summary>
+        Friend Shared ReadOnly Property String21() As String
+            Get
+                Return ResourceManager.GetString("String21", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to None.
+        '''</summary>
+        Friend Shared ReadOnly Property String22() As String
+            Get
+                Return ResourceManager.GetString("String22", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Line numbers.
+        '''</summary>
+        Friend Shared ReadOnly Property String23() As String
+            Get
+                Return ResourceManager.GetString("String23", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Start at {0}, count by {1}.
+        '''</summary>
+        Friend Shared ReadOnly Property String24() As String
+            Get
+                Return ResourceManager.GetString("String24", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Normal.
+        '''</summary>
+        Friend Shared ReadOnly Property String25() As String
+            Get
+                Return ResourceManager.GetString("String25", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Mirror margins.
+        '''</summary>
+        Friend Shared ReadOnly Property String26() As String
+            Get
+                Return ResourceManager.GetString("String26", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to 2 pages per sheet.
+        '''</summary>
+        Friend Shared ReadOnly Property String27() As String
+            Get
+                Return ResourceManager.GetString("String27", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Book fold.
+        '''</summary>
+        Friend Shared ReadOnly Property String28() As String
+            Get
+                Return ResourceManager.GetString("String28", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Reverse book fold.
+        '''</summary>
+        Friend Shared ReadOnly Property String29() As String
+            Get
+                Return ResourceManager.GetString("String29", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to ({0} sheets per booklet).
+        '''</summary>
+        Friend Shared ReadOnly Property String30() As String
+            Get
+                Return ResourceManager.GetString("String30", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
         '''  Looks up a localized string similar to (no reason given).
         '''</summary>
         Friend Shared ReadOnly Property String120() As String
