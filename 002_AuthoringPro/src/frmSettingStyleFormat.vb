@@ -14,7 +14,7 @@ Public Class frmSettingStyleFormat
         TemplateValue = 2
     End Enum
 
-    Private pStyleFormatParameter As StyleFormat_Parameter
+    Private pStyleFormatParameter As TF_Checker_Style.Style_Parameter.StyleFormat_Parameter
 
     Private pStyleName As String
 
