@@ -8798,7 +8798,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to Choose the level at which each item is checked..
+        '''  Looks up a localized string similar to The item that is checked. Choose its check level in the next....
         '''</summary>
         Friend Shared ReadOnly Property String1251() As String
             Get
