@@ -479,11 +479,11 @@ Imports System.Reflection.Assembly
 SaveAs:
             Try
                 Workbook.SaveAs(ExportFileName, _
-                                Type.Missing, _
-                                Type.Missing, _
-                                Type.Missing, _
-                                Type.Missing, _
-                                Type.Missing, _
+                                System.Type.Missing, _
+                                System.Type.Missing, _
+                                System.Type.Missing, _
+                                System.Type.Missing, _
+                                System.Type.Missing, _
                                 XlSaveAsAccessMode.xlNoChange)
                 Display_Management.ShowMessage(My.Resources.AP_Message.String404, False, False, True, False)
                 Return ExportFileName
