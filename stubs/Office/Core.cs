@@ -40,6 +40,9 @@ namespace Microsoft.Office.Core
     public interface IAccessible
     {
         void accDoDefaultAction(object varChild);
+        string accName(object varChild);
+        object accRole(object varChild);
+        int accChildCount { get; }
     }
 
     /// <summary>A command bar; its default action counts how often it was invoked.</summary>
@@ -49,6 +52,9 @@ namespace Microsoft.Office.Core
         public int DefaultActionCount { get; private set; }
         internal CommandBar(string name) { Name = name; }
         public void accDoDefaultAction(object varChild) { DefaultActionCount++; }
+        public string accName(object varChild) => Name;
+        public object accRole(object varChild) => 0x16; // ROLE_SYSTEM_TOOLBAR
+        public int accChildCount => 0;
     }
 
     public class CommandBars : IEnumerable

@@ -73,10 +73,11 @@ namespace Microsoft.Office.Interop.Word
         public CaptionLabels CaptionLabels => new CaptionLabels(() => CaptionLabelNames.Select(n => new CaptionLabel(n)).ToList());
         internal readonly List<string> CaptionLabelNames = new List<string> { "Equation", "Figure", "Table" };
 
+        public Template NormalTemplate => GetTemplate("");
         public override Document ActiveDocument => active ?? throw new COMException("This command is not available because no document is open.");
         public override Window ActiveWindow => ActiveDocument.ActiveWindow;
         public override Selection Selection => ActiveWindow.Selection;
-        public Windows Windows => new Windows(() => DocumentList.Select(d => d.ActiveWindow).ToList());
+        public WordCollection<Window> Windows => new WordCollection<Window>(() => DocumentList.Select(d => d.ActiveWindow).ToList());
 
         public void Activate() { if (active != null) active.ActiveWindow.Activate(); }
         public void ScreenRefresh() { }
@@ -170,15 +171,18 @@ namespace Microsoft.Office.Interop.Word
         internal void OnSize(Window w) => WindowSize?.Invoke(w.Document, w);
     }
 
+    public enum WdMeasurementUnits { wdInches = 0, wdCentimeters = 1, wdMillimeters = 2, wdPoints = 3, wdPicas = 4 }
+
     public class Options
     {
+        public WdMeasurementUnits MeasurementUnit { get; set; } = System.Globalization.RegionInfo.CurrentRegion.IsMetric ? WdMeasurementUnits.wdCentimeters : WdMeasurementUnits.wdInches;
         public bool Pagination { get; set; } = true;
         public bool CheckSpellingAsYouType { get; set; } = true;
         public bool CheckGrammarAsYouType { get; set; } = true;
         public bool ReplaceSelection { get; set; } = true;
     }
 
-    public class Windows : WordCollection<Window> { internal Windows(Func<IList<Window>> s) : base(s) { } }
+    // No class named Windows: files that import this namespace write Windows.Forms.X for System.Windows.Forms.
 
     /// <summary>A document window: the same object for a document every time (events compare it).</summary>
     public class Window

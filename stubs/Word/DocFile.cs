@@ -4,6 +4,7 @@
 //   #macro <name><TAB><text>                a macro Application.Run can run (it types the text)
 //   #style <name><TAB><type><TAB><base><TAB><next><TAB><list level><TAB><number format><TAB><font><TAB><paragraph format>
 //   #property <name><TAB><value>            a built-in document property
+//   #variable <name><TAB><value>            a document variable
 //   #buildingblock <type><TAB><category><TAB><name><TAB><description>   then paragraph lines up to #end
 //   #header <index><TAB><linked 0/1>        then paragraph lines up to #end (of the current section)
 //   #footer <index><TAB><linked 0/1>        likewise
@@ -97,6 +98,7 @@ namespace Microsoft.Office.Interop.Word
                 {
                     case "#template": doc.TemplatePath = rest.Length == 0 ? "" : Path.GetFullPath(Path.Combine(Path.GetDirectoryName(Path.GetFullPath(path)), rest)); break;
                     case "#macro": { var a = Args(rest, 2); doc.Macros[a[0]] = a[1]; break; }
+                    case "#variable": { var a = Args(rest, 2); doc.Variables.Add(a[0], Unescape(a[1])); break; }
                     case "#property": { var a = Args(rest, 2); doc.BuiltInDocumentProperties[a[0]].Value = a[1]; break; }
                     case "#style": ReadStyle(doc, Args(rest, 8)); break;
                     case "#format": pendingFormat = Args(rest, 2); break;
@@ -185,7 +187,7 @@ namespace Microsoft.Office.Interop.Word
                 case "#bookmark": doc.BookmarkList.Add(new Bookmark(w[0], new Range(main, P(1), P(2)))); break;
                 case "#comment": doc.CommentList.Add(new Comment(doc, new Range(main, P(0), P(1)), text)); break;
                 case "#footnote": doc.FootnoteList.Add(new Footnote(doc, new Range(main, P(0), P(0) + 1), text, false)); break;
-                case "#endnote": doc.EndnoteList.Add(new Footnote(doc, new Range(main, P(0), P(0) + 1), text, true)); break;
+                case "#endnote": doc.EndnoteList.Add(new Endnote(doc, new Range(main, P(0), P(0) + 1), text)); break;
                 case "#shape":
                 case "#inlineshape":
                 {
@@ -219,6 +221,7 @@ namespace Microsoft.Office.Interop.Word
             foreach (var m in doc.Macros) sb.Append("#macro ").Append(m.Key).Append('\t').Append(m.Value).Append('\n');
             foreach (Core.DocumentProperty p in doc.BuiltInDocumentProperties)
                 if (Convert.ToString(p.Value).Length > 0) sb.Append("#property ").Append(p.Name).Append('\t').Append(Escape(Convert.ToString(p.Value))).Append('\n');
+            foreach (var v in doc.VariableList) sb.Append("#variable ").Append(v.Name).Append('\t').Append(Escape(v.Value)).Append('\n');
             foreach (var s in doc.StyleList)
             {
                 if (s.BuiltIn && s.Font.Own.Count == 0 && s.ParagraphFormat.Own.Count == 0 && s.ListLevelNumber == 0) continue;

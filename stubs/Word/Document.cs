@@ -100,7 +100,22 @@ namespace Microsoft.Office.Interop.Word
         public DocumentProperties BuiltInDocumentProperties => props;
         public Window ActiveWindow => window ?? (window = new Window(this));
         internal Window WindowIfAny => window;
-        public Windows Windows => new Windows(() => new List<Window> { ActiveWindow });
+        public WordCollection<Window> Windows => new WordCollection<Window>(() => new List<Window> { ActiveWindow });
+        public Variables Variables => new Variables(this);
+        internal readonly List<Variable> VariableList = new List<Variable>();
+
+        /// <summary>The first range of each story in use; Range.NextStoryRange walks the others of its type.</summary>
+        public StoryRanges StoryRanges => new StoryRanges(() => AllStories().GroupBy(s => Word.Range.StoryTypeOf(s)).Select(g => new Range(g.First(), 0, g.First().Length)).ToList());
+
+        internal IEnumerable<Story> AllStories()
+        {
+            yield return Main;
+            foreach (var f in FootnoteList.Where(f => !f.Ref.Gone)) yield return f.Text;
+            foreach (var f in EndnoteList.Where(f => !f.Ref.Gone)) yield return f.Text;
+            foreach (var c in CommentList.Where(c => !c.Scope0.Gone)) yield return c.Text;
+            foreach (var s in ShapeList.Where(s => !s.Anchor0.Gone && s.Type == MsoShapeType.msoTextBox)) yield return s.TextFrame.Story;
+            foreach (var d in SectionList) foreach (var h in d.Headers.Concat(d.Footers)) if (!h.LinkToPrevious) yield return h.story;
+        }
 
         public Sections Sections => new Sections(() => SectionList.Select(d => new Section(this, d)).ToList());
         public Paragraphs Paragraphs => Content.Paragraphs;
@@ -123,7 +138,7 @@ namespace Microsoft.Office.Interop.Word
         public Bookmarks Bookmarks => new Bookmarks(this);
         public Revisions Revisions => new Revisions(() => RevisionList.Where(r => !r.Range.Gone).OrderBy(r => r.Range.start).ToList());
         public Footnotes Footnotes => new Footnotes(() => FootnoteList.Where(f => !f.Reference.Gone).OrderBy(f => f.Reference.start).ToList());
-        public Endnotes Endnotes => new Endnotes(() => EndnoteList.Where(f => !f.Reference.Gone).OrderBy(f => f.Reference.start).ToList());
+        public Endnotes Endnotes => new Endnotes(() => EndnoteList.Where(f => !f.Reference.Gone).OrderBy(f => f.Reference.start).Cast<Endnote>().ToList());
         public ListParagraphs ListParagraphs => new ListParagraphs(() => Main.ParaSpans().Select((p, i) => i).Where(i => FindStyle(Main.Paras[i].Style)?.ListTemplate != null).Select(i => new Paragraph(Main, i)).ToList());
         /// <summary>TOC fields without a \c switch are tables of contents; with \c, tables of figures.</summary>
         public TablesOfContents TablesOfContents => new TablesOfContents(() => FieldList.Where(f => !f.Result.Gone && f.Type == WdFieldType.wdFieldTOC && !f.Code.Text.Contains("\\c")).ToList());

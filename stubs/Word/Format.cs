@@ -168,7 +168,7 @@ namespace Microsoft.Office.Interop.Word
         public int CountBy { get => G(1); set => S(value); }
         public int StartingNumber { get => G(1); set => S(value); }
         public float DistanceFromText { get => G(0f); set => S(value); }
-        public int RestartMode { get => G(0); set => S(value); }
+        public WdNumberingRule RestartMode { get => G(WdNumberingRule.wdRestartContinuous); set => S(value); }
     }
 
     public class TextColumns : FormatBag
@@ -380,9 +380,11 @@ namespace Microsoft.Office.Interop.Word
     public class ListFormat
     {
         private readonly Story story;
-        private readonly int pos;
-        internal ListFormat(Story story, int pos) { this.story = story; this.pos = pos; }
-        private Style StyleAt(int i) => story.Doc.FindStyle(story.Paras[i].Style);
+        private readonly int pos, end;
+        internal ListFormat(Story story, int pos, int end = -1) { this.story = story; this.pos = pos; this.end = end < 0 ? pos : end; }
+        private Style StyleAt(int i) => story.Paras[i].NoList ? null : story.Doc.FindStyle(story.Paras[i].Style);
+        /// <summary>The paragraphs keep their style but lose its numbering.</summary>
+        public void RemoveNumbers(object NumberType = null) { foreach (var i in story.ParasIn(pos, end)) story.Paras[i].NoList = true; story.Doc.OnChanged(); }
         public int ListLevelNumber { get => StyleAt(story.ParaIndexAt(pos))?.ListLevelNumber ?? 0; set { } }
         public ListTemplate ListTemplate => StyleAt(story.ParaIndexAt(pos))?.ListTemplate;
 

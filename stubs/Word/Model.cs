@@ -102,6 +102,7 @@ namespace Microsoft.Office.Interop.Word
     {
         internal readonly Document Doc;
         internal string Style = "Normal";
+        internal bool NoList;
         internal readonly Font Font = new Font();
         internal readonly ParagraphFormat Format = new ParagraphFormat();
 
@@ -114,7 +115,7 @@ namespace Microsoft.Office.Interop.Word
 
         internal ParaData Clone()
         {
-            var p = new ParaData(Doc) { Style = Style };
+            var p = new ParaData(Doc) { Style = Style, NoList = NoList };
             p.Font.CopyFrom(Font);
             p.Format.CopyFrom(Format);
             return p;

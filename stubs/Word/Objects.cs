@@ -50,6 +50,7 @@ namespace Microsoft.Office.Interop.Word
         public float SpaceAfter { get => Data.Format.SpaceAfter; set => Data.Format.SpaceAfter = value; }
         public int KeepWithNext { get => Data.Format.KeepWithNext; set => Data.Format.KeepWithNext = value; }
         public TabStops TabStops => Data.Format.TabStops;
+        public Shading Shading => Data.Format.Shading;
         public Paragraph Next(object Count = null)
         {
             int i = range.story.ParaIndexAt(range.start) + (Count == null ? 1 : Convert.ToInt32(Count));
@@ -278,6 +279,7 @@ namespace Microsoft.Office.Interop.Word
     public class TextFrame
     {
         private readonly Story story;
+        internal Story Story => story;
         internal TextFrame(Story s) { story = s; }
         public Range TextRange => new Range(story, 0, story.Length);
         public bool HasText => story.Length > 1;
@@ -351,16 +353,16 @@ namespace Microsoft.Office.Interop.Word
     public class Comment
     {
         private readonly Document doc;
-        private readonly Story text;
+        internal readonly Story Text;
         internal readonly Range Scope0;
         internal Comment(Document doc, Range scope, string t)
         {
             this.doc = doc; Scope0 = scope; Author = doc.Application.UserName;
-            text = new Story(doc, StoryKind.Comment);
-            text.Insert(0, t);
+            Text = new Story(doc, StoryKind.Comment);
+            Text.Insert(0, t);
         }
         public Range Scope => Scope0.Duplicate;
-        public Range Range => new Range(text, 0, text.Length - 1);
+        public Range Range => new Range(Text, 0, Text.Length - 1);
         public string Author { get; set; }
         public string Initial { get; set; } = "";
         public void Delete() => doc.CommentList.Remove(this);
@@ -426,27 +428,56 @@ namespace Microsoft.Office.Interop.Word
     }
 
     public class Footnotes : WordCollection<Footnote> { internal Footnotes(Func<IList<Footnote>> s) : base(s) { } }
-    public class Endnotes : WordCollection<Footnote> { internal Endnotes(Func<IList<Footnote>> s) : base(s) { } }
+    public class Endnotes : WordCollection<Endnote> { internal Endnotes(Func<IList<Endnote>> s) : base(s) { } }
+
+    public class Endnote : Footnote { internal Endnote(Document doc, Range reference, string t) : base(doc, reference, t, true) { } }
 
     /// <summary>A foot- or endnote: the reference mark (chr(2)) in the text and the note's own text.</summary>
     public class Footnote
     {
-        private readonly Story text;
+        internal readonly Story Text;
         private readonly List<Footnote> list;
         internal readonly Range Ref;
         internal Footnote(Document doc, Range reference, string t, bool endnote)
         {
             Ref = reference;
             list = endnote ? doc.EndnoteList : doc.FootnoteList;
-            text = new Story(doc, endnote ? StoryKind.Endnote : StoryKind.Footnote);
-            text.Insert(0, t);
+            Text = new Story(doc, endnote ? StoryKind.Endnote : StoryKind.Footnote);
+            Text.Insert(0, t);
         }
         internal Range Reference0 => Ref;
         public Range Reference => Ref.Duplicate;
-        public Range Range => new Range(text, 0, text.Length - 1);
+        public Range Range => new Range(Text, 0, Text.Length - 1);
         public int Index => list.Where(f => !f.Ref.Gone).OrderBy(f => f.Ref.start).ToList().IndexOf(this) + 1;
         public void Delete() { list.Remove(this); Ref.story.Doc.Edit(Ref.story, Ref.start, Ref.end, ""); }
     }
+
+    public class Variables : WordCollection<Variable>
+    {
+        private readonly Document doc;
+        internal Variables(Document doc) : base(() => doc.VariableList, v => v.Name) { this.doc = doc; }
+        public Variable Add(string Name, object Value = null)
+        {
+            if (doc.VariableList.Any(v => string.Equals(v.Name, Name, StringComparison.OrdinalIgnoreCase))) throw new COMException("This object already exists.");
+            var v = new Variable(doc, Name) { Value = Convert.ToString(Value ?? "") };
+            doc.VariableList.Add(v);
+            doc.OnChanged();
+            return v;
+        }
+    }
+
+    /// <summary>A document variable (name and text), saved with the document.</summary>
+    public class Variable
+    {
+        private readonly Document doc;
+        internal Variable(Document doc, string name) { this.doc = doc; Name = name; }
+        public string Name { get; }
+        public string Value { get; set; }
+        public int Index => doc.VariableList.IndexOf(this) + 1;
+        public void Delete() { doc.VariableList.Remove(this); doc.OnChanged(); }
+    }
+
+    public class StoryRanges : WordCollection<Range> { internal StoryRanges(Func<IList<Range>> s) : base(s) { } }
 
     public class ProofreadingErrors : WordCollection<Range> { internal ProofreadingErrors(Func<IList<Range>> s) : base(s) { } }
     public class TablesOfContents : WordCollection<Field> { internal TablesOfContents(Func<IList<Field>> s) : base(s) { } }

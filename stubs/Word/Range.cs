@@ -30,6 +30,8 @@ namespace Microsoft.Office.Interop.Word
         public Document Document => story.Doc;
         public Application Application => story.Doc.Application;
         public Range Duplicate => new Range(story, start, end);
+        /// <summary>True when this range lies within Range, in the same story.</summary>
+        public bool InRange(Range Range) => Range != null && Range.story == story && Range.start <= start && end <= Range.end;
 
         public int Start { get => start; set { start = Math.Max(0, Math.Min(value, story.Length)); if (end < start) end = start; } }
         public int End { get => end; set { end = Math.Max(0, Math.Min(value, story.Length)); if (start > end) start = end; } }
@@ -98,7 +100,40 @@ namespace Microsoft.Office.Interop.Word
         public ShapeRange ShapeRange => new ShapeRange(() => Doc.ShapeList.Where(s => s.Anchor.story == story && Overlaps(s.Anchor, true)).ToList());
         public Comments Comments => new Comments(() => Doc.CommentList.Where(c => c.Scope.story == story && Overlaps(c.Scope, true)).ToList(), Doc);
         public ContentControls ContentControls => new ContentControls(() => Doc.ContentControlList.Where(c => c.Range.story == story && Overlaps(c.Range, true)).ToList(), Doc);
-        public ListFormat ListFormat => new ListFormat(story, start);
+        public ListFormat ListFormat => new ListFormat(story, start, end);
+        public WdStoryType StoryType => StoryTypeOf(story);
+        public ContentControl ParentContentControl =>
+            Doc.ContentControlList.Where(c => c.Range0.story == story && !c.Range0.Gone && c.Range0.start <= start && end <= c.Range0.end).OrderBy(c => c.Range0.end - c.Range0.start).FirstOrDefault();
+
+        /// <summary>The next story of the same type (the next section's own header of this kind, the next text box ...).</summary>
+        public Range NextStoryRange
+        {
+            get
+            {
+                var all = Doc.AllStories().Where(s => StoryTypeOf(s) == StoryType).ToList();
+                int i = all.IndexOf(story);
+                return i >= 0 && i + 1 < all.Count ? new Range(all[i + 1], 0, all[i + 1].Length) : null;
+            }
+        }
+
+        internal static WdStoryType StoryTypeOf(Story s)
+        {
+            switch (s.Kind)
+            {
+                case StoryKind.Footnote: return WdStoryType.wdFootnotesStory;
+                case StoryKind.Endnote: return WdStoryType.wdEndnotesStory;
+                case StoryKind.Comment: return WdStoryType.wdCommentsStory;
+                case StoryKind.TextFrame: return WdStoryType.wdTextFrameStory;
+                case StoryKind.Header:
+                case StoryKind.Footer:
+                {
+                    var i = s.HeaderFooter.Index;
+                    int n = i == WdHeaderFooterIndex.wdHeaderFooterEvenPages ? 6 : i == WdHeaderFooterIndex.wdHeaderFooterPrimary ? 7 : 10;
+                    return (WdStoryType)(s.Kind == StoryKind.Header ? n : n == 10 ? 11 : n + 2);
+                }
+                default: return WdStoryType.wdMainTextStory;
+            }
+        }
         public Find Find => new Find(this, null);
 
         internal bool Within(Range r) => !r.Gone && r.start >= start && r.end <= end && (r.end > r.start || (r.start >= start && r.start <= end));
@@ -200,8 +235,31 @@ namespace Microsoft.Office.Interop.Word
         public bool Forward { get; set; } = true;
         public WdFindWrap Wrap { get; set; } = WdFindWrap.wdFindStop;
         public bool Format { get; set; }
+        public bool MatchByte { get; set; }
+        public bool MatchSoundsLike { get; set; }
+        public bool MatchAllWordForms { get; set; }
+        public bool MatchFuzzy { get; set; }
+        public bool MatchPrefix { get; set; }
+        public bool MatchSuffix { get; set; }
         public bool Found { get; private set; }
-        public void ClearFormatting() { }
+        /// <summary>With Format on, a match must also have this style and the font values set here.</summary>
+        public object Style { get; set; }
+        public Font Font { get; private set; } = new Font();
+        public ParagraphFormat ParagraphFormat { get; private set; } = new ParagraphFormat();
+        public void ClearFormatting() { Style = null; Font = new Font(); ParagraphFormat = new ParagraphFormat(); Format = false; }
+
+        private bool FormatFits(Story story, int s, int e)
+        {
+            if (!Format && Style == null && Font.Own.Count == 0 && ParagraphFormat.Own.Count == 0) return true;
+            foreach (var i in story.ParasIn(s, e))
+            {
+                var p = story.Paras[i];
+                if (Style != null && !string.Equals(p.Style, story.Doc.StyleOf(Style).NameLocal, StringComparison.OrdinalIgnoreCase)) return false;
+                foreach (var kv in Font.Own) if (!Equals(typeof(Font).GetProperty(kv.Key).GetValue(p.Font), kv.Value)) return false;
+                foreach (var kv in ParagraphFormat.Own) if (!Equals(typeof(ParagraphFormat).GetProperty(kv.Key).GetValue(p.Format), kv.Value)) return false;
+            }
+            return true;
+        }
 
         /// <summary>Searches the range (or from the selection) for Text; when found, the range or the
         /// selection becomes the match (after a replacement, the replaced text).</summary>
@@ -221,7 +279,7 @@ namespace Microsoft.Office.Interop.Word
 
             Range r = selection != null ? selection.Range : range;
             var story = r.story;
-            var regex = WordPattern.ToRegex(Text, this.MatchWildcards, this.MatchCase, this.MatchWholeWord);
+            var regex = WordPattern.ToRegex(Text, this.MatchWildcards, this.MatchCase, this.MatchWholeWord, MatchPrefix, MatchSuffix);
             // A range that is exactly the last match continues after it; another non-empty range is
             // searched within; a collapsed one from its position to the end of the story.
             bool within = r.end > r.start && !(lastStory == story && lastStart == r.start && lastEnd == r.end);
@@ -231,10 +289,10 @@ namespace Microsoft.Office.Interop.Word
             while (true)
             {
                 string text = story.Text(0, story.Length);
-                Match m = FindIn(regex, text, from, to);
+                Match m = FindIn(regex, text, from, to, story);
                 if (m == null && this.Wrap == WdFindWrap.wdFindContinue && !within && replaced == 0)
                 {
-                    m = this.Forward ? FindIn(regex, text, 0, from) : FindIn(regex, text, to, story.Length);
+                    m = this.Forward ? FindIn(regex, text, 0, from, story) : FindIn(regex, text, to, story.Length, story);
                 }
                 if (m == null) break;
                 Found = true;
@@ -265,18 +323,15 @@ namespace Microsoft.Office.Interop.Word
             else range.SetRange(s, e);
         }
 
-        private Match FindIn(Regex regex, string text, int from, int to)
+        private Match FindIn(Regex regex, string text, int from, int to, Story story)
         {
-            if (Forward)
-            {
-                for (var m = regex.Match(text, from); m.Success; m = m.NextMatch())
-                    if (m.Index + m.Length <= to) return m.Length == 0 ? null : m;
-                    else return null;
-                return null;
-            }
             Match last = null;
-            for (var m = regex.Match(text, 0); m.Success && m.Index + m.Length <= to; m = m.NextMatch())
-                if (m.Index >= from && m.Length > 0) last = m;
+            for (var m = regex.Match(text, Forward ? from : 0); m.Success && m.Index + m.Length <= to; m = m.NextMatch())
+            {
+                if (m.Length == 0 || m.Index < from || !FormatFits(story, m.Index, m.Index + m.Length)) continue;
+                if (Forward) return m;
+                last = m;
+            }
             return last;
         }
     }
@@ -284,7 +339,7 @@ namespace Microsoft.Office.Interop.Word
     /// <summary>Word search patterns as .NET regular expressions.</summary>
     internal static class WordPattern
     {
-        internal static Regex ToRegex(string pattern, bool wildcards, bool matchCase, bool wholeWord)
+        internal static Regex ToRegex(string pattern, bool wildcards, bool matchCase, bool wholeWord, bool prefix = false, bool suffix = false)
         {
             var sb = new StringBuilder();
             pattern = pattern ?? "";
@@ -334,7 +389,8 @@ namespace Microsoft.Office.Interop.Word
                 }
             }
             string rx = sb.ToString();
-            if (wholeWord && !wildcards) rx = "(?<!\\w)" + rx + "(?!\\w)";
+            if ((wholeWord || prefix) && !wildcards) rx = "(?<!\\w)" + rx;
+            if ((wholeWord || suffix) && !wildcards) rx += "(?!\\w)";
             var opts = RegexOptions.CultureInvariant;
             if (!matchCase && !wildcards) opts |= RegexOptions.IgnoreCase; // wildcard searches are always case-sensitive in Word
             return new Regex(rx, opts);
@@ -447,6 +503,7 @@ namespace Microsoft.Office.Interop.Word
         public InlineShapes InlineShapes => r.InlineShapes;
         public ShapeRange ShapeRange => r.ShapeRange;
         public Tables Tables => r.Tables;
+        public WdStoryType StoryType => r.StoryType;
         public Cells Cells => r.Cells;
         public object Information(WdInformation Type) => r.Information(Type);
 
