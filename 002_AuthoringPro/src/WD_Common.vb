@@ -36,16 +36,13 @@ Public Module WD_Common
     ''' <summary>
     ''' Macro names as Module.Procedure, read from the VBA projects. TemplateOnly True lists the
     ''' attached template's macros only (the ones a template configuration may name); False adds the
-    ''' active document's and the Normal template's.
+    ''' active document's.
     ''' </summary>
     Public Function GetMacroNames(ByVal TemplateOnly As Boolean) As List(Of String)
         Dim Names As New List(Of String)
         Dim Projects As New List(Of Object)
         Projects.Add(wdApp.ActiveDocument.AttachedTemplate)
-        If Not TemplateOnly Then
-            Projects.Add(wdApp.ActiveDocument)
-            Projects.Add(wdApp.NormalTemplate)
-        End If
+        If Not TemplateOnly Then Projects.Add(wdApp.ActiveDocument)
         For Each Container As Object In Projects
             Dim Project As Object
             Try
@@ -1168,8 +1165,10 @@ Public Module WD_Common
             If Not AllowMultiParagraph AndAlso Sel.Paragraphs.Count > 1 Then
                 Throw New Exception(My.Resources.AP_ErrorMessage.String19)
             End If
-            If Not AllowContentControl AndAlso Not Sel.Range.ParentContentControl Is Nothing Then
-                Throw New Exception(My.Resources.AP_ErrorMessage.String20)
+            If Not AllowContentControl Then
+                For Each Control As Word.ContentControl In wdApp.ActiveDocument.ContentControls
+                    If Control.Range.Start <= Sel.Start AndAlso Sel.End <= Control.Range.End Then Throw New Exception(My.Resources.AP_ErrorMessage.String20)
+                Next
             End If
         End Sub
 #End Region
