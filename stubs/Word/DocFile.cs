@@ -224,7 +224,7 @@ namespace Microsoft.Office.Interop.Word
             foreach (var v in doc.VariableList) sb.Append("#variable ").Append(v.Name).Append('\t').Append(Escape(v.Value)).Append('\n');
             foreach (var s in doc.StyleList)
             {
-                if (s.BuiltIn && s.Font.Own.Count == 0 && s.ParagraphFormat.Own.Count == 0 && s.ListLevelNumber == 0) continue;
+                if (s.BuiltIn && s.Font.Save() + "\t" + s.ParagraphFormat.Save() == s.Seed && s.ListLevelNumber == 0) continue;
                 string fmt = s.ListLevelNumber > 0 ? doc.OutlineList.Levels[s.ListLevelNumber - 1].NumberFormat : "";
                 sb.Append("#style ").Append(string.Join("\t", s.NameLocal, s.Type, s.baseName, s.nextName, s.ListLevelNumber, fmt, s.Font.Save(), s.ParagraphFormat.Save())).Append('\n');
             }

@@ -189,7 +189,7 @@ namespace Microsoft.Office.Interop.Word
         private LineNumbering lineNumbering;
         private TextColumns textColumns;
 
-        internal override void OnChanged()
+        internal override void OnChanging()
         {
             if (Doc == null || Section == null || !Doc.TrackRevisions) return;
             var range = Doc.Sections.First(s => s.Data == Section).Range;
@@ -327,9 +327,12 @@ namespace Microsoft.Office.Interop.Word
                     s.Font.Size = level == 1 ? 16f : level == 2 ? 13f : 11f;
                     s.nextName = "Normal";
                 }
+                s.Seed = s.Font.Save() + "\t" + s.ParagraphFormat.Save();
                 doc.StyleList.Add(s);
             }
         }
+
+        internal string Seed = "";
 
         internal static Style ByBuiltIn(Document doc, int id)
         {

@@ -32,10 +32,11 @@ namespace Microsoft.Office.Interop.Word
         internal void S<T>(T value, [CallerMemberName] string name = null)
         {
             if (Targets != null) foreach (var t in Targets) t.S(value, name);
-            else Own[name] = value;
+            else { OnChanging(); Own[name] = value; }
             OnChanged();
         }
 
+        internal virtual void OnChanging() { }
         internal virtual void OnChanged() { }
 
         internal void CopyFrom(FormatBag other)

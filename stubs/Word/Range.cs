@@ -134,7 +134,8 @@ namespace Microsoft.Office.Interop.Word
                 default: return WdStoryType.wdMainTextStory;
             }
         }
-        public Find Find => new Find(this, null);
+        private Find find;
+        public Find Find => find ?? (find = new Find(this, null));
 
         internal bool Within(Range r) => !r.Gone && r.start >= start && r.end <= end && (r.end > r.start || (r.start >= start && r.start <= end));
         internal bool Overlaps(Range r, bool touching = false) =>
