@@ -102,6 +102,7 @@ namespace Microsoft.Office.Interop.Word
         internal Window WindowIfAny => window;
         public WordCollection<Window> Windows => new WordCollection<Window>(() => new List<Window> { ActiveWindow });
         public Variables Variables => new Variables(this);
+        public Microsoft.Vbe.Interop.VBProject VBProject => new Microsoft.Vbe.Interop.VBProject(Macros.Keys);
         internal readonly List<Variable> VariableList = new List<Variable>();
 
         /// <summary>The first range of each story in use; Range.NextStoryRange walks the others of its type.</summary>
@@ -541,8 +542,11 @@ namespace Microsoft.Office.Interop.Word
             string t = Convert.ToString(Template ?? "");
             if (t.Length > 0)
             {
+                // based on a template, the document is attached to it; based on a document, to that one's template
                 DocFile.Read(doc, t);
-                doc.TemplatePath = System.IO.Path.GetFullPath(t);
+                if (DocFile.IsTemplateName(t) || doc.TemplatePath.Length == 0) doc.TemplatePath = System.IO.Path.GetFullPath(t);
+                doc.Macros.Clear();
+                doc.BuildingBlockList.Clear();
             }
             if (NewTemplate != null && Convert.ToBoolean(NewTemplate)) { doc.IsTemplate = true; doc.name = "Template" + app.DocCounter; }
             doc.Saved = true;
@@ -583,6 +587,7 @@ namespace Microsoft.Office.Interop.Word
         public Styles Styles => Content.Styles;
         public BuildingBlockTypes BuildingBlockTypes => new BuildingBlockTypes(Content);
         public BuildingBlockEntries BuildingBlockEntries => new BuildingBlockEntries(() => Content.BuildingBlockList);
+        public Microsoft.Vbe.Interop.VBProject VBProject => Content.VBProject;
         public Document OpenAsDocument() => Content.app.Documents.Open(FullName);
     }
 
