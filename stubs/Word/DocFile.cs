@@ -159,7 +159,7 @@ namespace Microsoft.Office.Interop.Word
 
         private static void ReadStyle(Document doc, string[] a)
         {
-            var s = doc.FindStyle(a[0]) ?? doc.Styles.Add(a[0], Enum.TryParse(a[1], out WdStyleType t) ? t : WdStyleType.wdStyleTypeParagraph);
+            var s = doc.FindStyle(a[0]) ?? doc.Styles.Add(a[0], Enum.TryParse(a[1].StartsWith("wd") ? a[1] : "wdStyleType" + a[1], out WdStyleType t) ? t : WdStyleType.wdStyleTypeParagraph);
             if (a[2].Length > 0) s.baseName = a[2];
             if (a[3].Length > 0) s.nextName = a[3];
             if (int.TryParse(a[4], out int level) && level > 0)

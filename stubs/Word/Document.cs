@@ -235,14 +235,13 @@ namespace Microsoft.Office.Interop.Word
                 }
                 if (!string.IsNullOrEmpty(text))
                 {
-                    story.Insert(s, text);
+                    s = story.Insert(s, text);
                     RevisionList.Add(new Revision(this, WdRevisionType.wdRevisionInsert, new Range(story, s, s + text.Length)));
                 }
                 return s;
             }
             story.Remove(s, e);
-            story.Insert(s, text);
-            return s;
+            return story.Insert(s, text);
         }
 
         internal Clip Snapshot(Story story, int s, int e) =>

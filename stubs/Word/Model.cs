@@ -187,10 +187,11 @@ namespace Microsoft.Office.Interop.Word
                 if (spans[i].End > s && (spans[i].Start < e || (s == e && spans[i].Start <= s))) yield return i;
         }
 
-        internal void Insert(int pos, string text)
+        /// <summary>Inserts text and returns where it went (the last paragraph mark stays last).</summary>
+        internal int Insert(int pos, string text)
         {
-            if (string.IsNullOrEmpty(text)) return;
-            pos = Math.Max(0, Math.Min(pos, Buf.Length - 1)); // the last paragraph mark stays last
+            pos = Math.Max(0, Math.Min(pos, Buf.Length - 1));
+            if (string.IsNullOrEmpty(text)) return pos;
             int pi = ParaIndexAt(pos);
             int newParas = text.Count(IsParaEnd);
             for (int i = 0; i < newParas; i++) Paras.Insert(pi, Paras[pi].Clone());
@@ -204,6 +205,7 @@ namespace Microsoft.Office.Interop.Word
                 if (r.end > pos || collapsedHere) r.end += n;
             }
             Doc.OnChanged();
+            return pos;
         }
 
         internal void Remove(int s, int e)

@@ -520,7 +520,15 @@ namespace Microsoft.Office.Interop.Word
             r.SetRange(p + (Text ?? "").Length, p + (Text ?? "").Length);
         }
 
-        public void TypeParagraph() => TypeText("\r");
+        /// <summary>Enter: at the end of a paragraph the new one takes the style's NextParagraphStyle.</summary>
+        public void TypeParagraph()
+        {
+            bool atEnd = r.end < r.story.Length && Story.IsParaEnd(r.story.Buf[r.end]);
+            TypeText("\r");
+            if (!atEnd) return;
+            var style = Doc.FindStyle(r.story.Paras[r.story.ParaIndexAt(r.start)].Style);
+            if (style != null && style.nextName.Length > 0 && style.nextName != style.NameLocal) Doc.ApplyStyle(r.story, r.story.ParaIndexAt(r.start), style.nextName);
+        }
 
         public void InsertParagraphAfter() => r.InsertParagraphAfter();
 
