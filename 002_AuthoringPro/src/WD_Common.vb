@@ -1064,9 +1064,12 @@ Public Module WD_Common
         ''' Shows the error until it is closed, and writes it with its detail to the log.
         ''' </summary>
         Public Shared Sub ShowErrorMessage(ByVal Message As String, ByVal ex As Exception)
-            AP_Common.Log.Wirte(Message, ex)
-            If Not PrepareBar() Then Exit Sub
-            MessageBar.Show_Indelible(Message & " : " & ex.Message, True)
+            If PrepareBar() Then MessageBar.Show_Indelible(Message & " : " & ex.Message, True)
+            Try
+                AP_Common.Log.Wirte(Message, ex)
+            Catch LogError As Exception
+                ' Without the installation folder there is no log file; the error was shown.
+            End Try
         End Sub
 
         ''' <summary>
