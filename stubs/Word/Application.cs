@@ -159,15 +159,17 @@ namespace Microsoft.Office.Interop.Word
         internal void OnActivate(Window w)
         {
             var doc = w.Document;
-            if (active == doc) return;
-            if (active != null && active.WindowIfAny != null) WindowDeactivate?.Invoke(active, active.WindowIfAny);
-            active = doc;
-            DocumentChange?.Invoke();
+            if (active == doc && !away) return;
+            if (!away && active != null && active.WindowIfAny != null) WindowDeactivate?.Invoke(active, active.WindowIfAny);
+            away = false;
+            if (active != doc) { active = doc; DocumentChange?.Invoke(); }
             WindowActivate?.Invoke(doc, w);
         }
 
-        /// <summary>Another program took the focus: Word deactivates its active window.</summary>
-        internal void OnDeactivate(Window w) => WindowDeactivate?.Invoke(w.Document, w);
+        private bool away;
+        /// <summary>Another program took the focus (the host calls this): Word deactivates the window;
+        /// activating a window afterwards raises WindowActivate again.</summary>
+        public void OnDeactivate(Window w) { away = true; WindowDeactivate?.Invoke(w.Document, w); }
         internal void OnSize(Window w) => WindowSize?.Invoke(w.Document, w);
     }
 
