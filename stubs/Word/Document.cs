@@ -22,6 +22,7 @@ namespace Microsoft.Office.Interop.Word
 
     internal sealed class Clip
     {
+        internal bool IsImage;
         internal string Raw;
         internal List<ParaData> Paras;
         internal string Text => Raw;
@@ -251,7 +252,7 @@ namespace Microsoft.Office.Interop.Word
         {
             int p = Edit(story, s, e, clip.Raw);
             int pi = story.ParaIndexAt(p), n = clip.Raw.Count(Story.IsParaEnd);
-            for (int j = 0; j < n && j < clip.Paras.Count && pi + j < story.Paras.Count; j++)
+            for (int j = 0; clip.Paras != null && j < n && j < clip.Paras.Count && pi + j < story.Paras.Count; j++)
             {
                 var src = clip.Paras[j];
                 var dst = story.Paras[pi + j];

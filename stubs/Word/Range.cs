@@ -691,7 +691,8 @@ namespace Microsoft.Office.Interop.Word
         /// <summary>Pastes what Range.Copy/Selection.Copy put on the application's clipboard.</summary>
         public void Paste()
         {
-            var clip = Doc.Application.Clipboard ?? throw new COMException("The clipboard is empty.");
+            var clip = Doc.Application.GetClipboard();
+            if (clip.IsImage) { var pic = Doc.AddInlineShape(Range, MsoShapeType.msoPicture, ""); r.SetRange(pic.Range.End, pic.Range.End); return; }
             int p = Doc.Insert(r.story, r.start, r.end, clip);
             r.SetRange(p + clip.Text.Length, p + clip.Text.Length);
         }
@@ -703,9 +704,10 @@ namespace Microsoft.Office.Interop.Word
         public void PasteSpecial(object IconIndex = null, object Link = null, object Placement = null, object DisplayAsIcon = null,
             object DataType = null, object IconFileName = null, object IconLabel = null)
         {
-            var clip = Doc.Application.Clipboard ?? throw new COMException("The clipboard is empty.");
+            var clip = Doc.Application.GetClipboard();
             var type = DataType == null ? WdPasteDataType.wdPasteOLEObject : (WdPasteDataType)Convert.ToInt32(DataType);
-            if (type == WdPasteDataType.wdPasteText || type == WdPasteDataType.wdPasteRTF || type == WdPasteDataType.wdPasteHTML) { Paste(); return; }
+            if (type == WdPasteDataType.wdPasteText || type == WdPasteDataType.wdPasteRTF || type == WdPasteDataType.wdPasteHTML || clip.Paras == null && !clip.IsImage)
+            { Paste(); return; }
             bool linked = Link != null && Convert.ToBoolean(Link);
             var shapeType = type == WdPasteDataType.wdPasteOLEObject
                 ? (linked ? MsoShapeType.msoLinkedOLEObject : MsoShapeType.msoEmbeddedOLEObject)
