@@ -38,6 +38,19 @@ namespace Microsoft.Office.Interop.Word
         internal readonly List<Document> DocumentList = new List<Document>();
         internal int DocCounter;
         internal Clip Clipboard;
+
+        /// <summary>What Copy put here, else the system clipboard's text or picture (another program's copy).</summary>
+        internal Clip GetClipboard()
+        {
+            if (Clipboard != null) return Clipboard;
+            try
+            {
+                if (System.Windows.Forms.Clipboard.ContainsImage()) return new Clip { Raw = "", IsImage = true };
+                if (System.Windows.Forms.Clipboard.ContainsText()) return new Clip { Raw = System.Windows.Forms.Clipboard.GetText().Replace("\r\n", "\r").Replace('\n', '\r') };
+            }
+            catch (Exception) { }
+            throw new COMException("The clipboard is empty.");
+        }
         private Document active;
         private readonly Dictionary<string, Template> templates = new Dictionary<string, Template>(StringComparer.OrdinalIgnoreCase);
 
