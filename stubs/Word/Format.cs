@@ -261,7 +261,7 @@ namespace Microsoft.Office.Interop.Word
         wdStyleCommentText = -31, wdStyleHeader = -32, wdStyleFooter = -33, wdStyleCaption = -35, wdStyleTableOfFigures = -36,
         wdStyleFootnoteReference = -39, wdStylePageNumber = -42, wdStyleEndnoteReference = -43, wdStyleEndnoteText = -44,
         wdStyleTitle = -63, wdStyleDefaultParagraphFont = -66, wdStyleBodyText = -67, wdStyleSubtitle = -75,
-        wdStyleHyperlink = -86, wdStyleNormalTable = -106, wdStyleTableLightGrid = -160, wdStyleListParagraph = -180, wdStyleQuote = -181
+        wdStyleHyperlink = -86, wdStyleNormalTable = -106, wdStyleListParagraph = -180, wdStyleQuote = -181
     }
 
     public class Style
@@ -299,7 +299,7 @@ namespace Microsoft.Office.Interop.Word
         private static (WdBuiltinStyle, string, WdStyleType)[] BuildTable()
         {
             var list = new List<(WdBuiltinStyle, string, WdStyleType)>();
-            foreach (WdBuiltinStyle id in Enum.GetValues(typeof(WdBuiltinStyle)))
+            foreach (WdBuiltinStyle id in Enum.GetValues(typeof(WdBuiltinStyle)).Cast<WdBuiltinStyle>().OrderByDescending(v => (int)v))
             {
                 string n = id.ToString().Substring("wdStyle".Length);
                 if (n.StartsWith("Heading") || n.StartsWith("TOC")) n = n.Substring(0, n.Length - 1) + " " + n.Substring(n.Length - 1);
