@@ -505,10 +505,14 @@ namespace Microsoft.Office.Interop.Word
                     if (args.Count < 2) return null;
                     var spans = Main.ParaSpans();
                     int pi = story == Main ? Main.ParaIndexAt(at) : spans.Count - 1;
+                    // "STYLEREF 1" names the built-in heading of that level; \s, \n, \r, \w give the paragraph's number
+                    string styleName = int.TryParse(args[1], out int headingLevel) ? "Heading " + headingLevel : args[1];
+                    bool number = args.Contains("\\s") || args.Contains("\\n") || args.Contains("\\r") || args.Contains("\\w");
+                    Func<int, string> refText = i => number ? new ListFormat(Main, spans[i].Start).ListString.TrimEnd('.', ' ') : Main.Text(spans[i].Start, spans[i].End - 1);
                     for (int i = pi; i >= 0; i--)
-                        if (Main.Paras[i].Style.Equals(args[1], StringComparison.OrdinalIgnoreCase)) return Main.Text(spans[i].Start, spans[i].End - 1);
+                        if (Main.Paras[i].Style.Equals(styleName, StringComparison.OrdinalIgnoreCase)) return refText(i);
                     for (int i = pi + 1; i < spans.Count; i++)
-                        if (Main.Paras[i].Style.Equals(args[1], StringComparison.OrdinalIgnoreCase)) return Main.Text(spans[i].Start, spans[i].End - 1);
+                        if (Main.Paras[i].Style.Equals(styleName, StringComparison.OrdinalIgnoreCase)) return refText(i);
                     return "Error! No text of specified style in document.";
                 }
                 case "FILENAME": return Name;
