@@ -125,7 +125,10 @@ Public Module WD_Common
             InsertCaptionLabel(ChartStyle.sChartStyle)
             wdApp.Selection.TypeText(Title)
             wdApp.Selection.TypeParagraph()
-            wdApp.ActiveDocument.Range(Start, Start).Paragraphs(1).Style = wdApp.ActiveDocument.Styles(ChartStyle.StyleName)
+            ' The style goes to the caption's half of the split paragraph only (in the selection's story).
+            Dim Caption As Word.Range = wdApp.Selection.Range
+            Caption.SetRange(Start, Start)
+            Caption.Paragraphs(1).Style = wdApp.ActiveDocument.Styles(ChartStyle.StyleName)
         Catch ex As Exception
             If Silent Then Throw
             Display_Management.ShowErrorMessage(String.Format(My.Resources.AP_ErrorMessage.String22, ChartStyle.StyleName), ex)
