@@ -1,5 +1,3 @@
-Imports FormatPosition = Authoring_Pro.TF_Symbol.SymbolSetting.SymbolFormatSetting.FormatPosition
-
 ''' <summary>
 ''' Edits one symbol or unit: its characters, tip text, the character positions made italic, bold,
 ''' superscript or subscript, and how far the cursor moves after insertion.
