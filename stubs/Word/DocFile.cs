@@ -207,7 +207,7 @@ namespace Microsoft.Office.Interop.Word
             {
                 var p = story.Paras[Math.Min(i, story.Paras.Count - 1)];
                 if (withFormat && (p.Font.Own.Count > 0 || p.Format.Own.Count > 0)) sb.Append("#format ").Append(p.Font.Save()).Append('\t').Append(p.Format.Save()).Append('\n');
-                string t = story.Buf.ToString(spans[i].Start, spans[i].End - spans[i].Start);
+                string t = story.Buf.Substring(spans[i].Start, spans[i].End - spans[i].Start);
                 if (t.Length > 0 && Story.IsParaEnd(t[t.Length - 1])) t = t.Substring(0, t.Length - 1);
                 sb.Append(p.Style).Append('\t').Append(Escape(t)).Append('\n');
             }
@@ -255,7 +255,7 @@ namespace Microsoft.Office.Interop.Word
                           .Append(string.Join(",", t.CellList.Take(t.ColumnsCount).Select(c => c.Width.ToString(inv)))).Append('\n');
                     var p = doc.Main.Paras[i];
                     if (p.Font.Own.Count > 0 || p.Format.Own.Count > 0) sb.Append("#format ").Append(p.Font.Save()).Append('\t').Append(p.Format.Save()).Append('\n');
-                    string text = doc.Main.Buf.ToString(paraSpans[i].Start, paraSpans[i].End - paraSpans[i].Start);
+                    string text = doc.Main.Buf.Substring(paraSpans[i].Start, paraSpans[i].End - paraSpans[i].Start);
                     if (text.Length > 0 && Story.IsParaEnd(text[text.Length - 1])) text = text.Substring(0, text.Length - 1);
                     sb.Append(p.Style).Append('\t').Append(Escape(text)).Append('\n');
                 }

@@ -141,7 +141,7 @@ namespace Microsoft.Office.Interop.Word
         public Revisions Revisions => new Revisions(() => RevisionList.Where(r => !r.Range.Gone).OrderBy(r => r.Range.start).ToList());
         public Footnotes Footnotes => new Footnotes(() => FootnoteList.Where(f => !f.Reference.Gone).OrderBy(f => f.Reference.start).ToList());
         public Endnotes Endnotes => new Endnotes(() => EndnoteList.Where(f => !f.Reference.Gone).OrderBy(f => f.Reference.start).Cast<Endnote>().ToList());
-        public ListParagraphs ListParagraphs => new ListParagraphs(() => Main.ParaSpans().Select((p, i) => i).Where(i => FindStyle(Main.Paras[i].Style)?.ListTemplate != null).Select(i => new Paragraph(Main, i)).ToList());
+        public ListParagraphs ListParagraphs => new ListParagraphs(() => Main.ParaSpans().Where((p, i) => !Main.Paras[i].NoList && FindStyle(Main.Paras[i].Style)?.ListTemplate != null).Select(p => new Paragraph(Main, p)).ToList());
         /// <summary>TOC fields without a \c switch are tables of contents; with \c, tables of figures.</summary>
         public TablesOfContents TablesOfContents => new TablesOfContents(() => FieldList.Where(f => !f.Result.Gone && f.Type == WdFieldType.wdFieldTOC && !f.Code.Text.Contains("\\c")).ToList());
         public TablesOfFigures TablesOfFigures => new TablesOfFigures(() => FieldList.Where(f => !f.Result.Gone && f.Type == WdFieldType.wdFieldTOC && f.Code.Text.Contains("\\c")).ToList());
@@ -246,7 +246,7 @@ namespace Microsoft.Office.Interop.Word
         }
 
         internal Clip Snapshot(Story story, int s, int e) =>
-            new Clip { Raw = story.Buf.ToString(s, e - s), Paras = story.ParasIn(s, e).Select(i => story.Paras[i].Clone()).ToList() };
+            new Clip { Raw = story.Buf.Substring(s, e - s), Paras = story.ParasIn(s, e).Select(i => story.Paras[i].Clone()).ToList() };
 
         internal int Insert(Story story, int s, int e, Clip clip)
         {
@@ -299,14 +299,20 @@ namespace Microsoft.Office.Interop.Word
             return next == null || next.PageSetup.SectionStart != WdSectionStart.wdSectionContinuous && next.PageSetup.SectionStart != WdSectionStart.wdSectionNewColumn;
         }
 
+        private int pagesVersion = -1;
+        private List<int> pagesCache;
+
         internal List<int> PageStarts()
         {
+            if (pagesVersion == Main.Version) return pagesCache;
             var starts = new List<int> { 0 };
             for (int i = 0; i < Main.Length - 1; i++)
             {
                 char c = Main.Buf[i];
                 if (c == '\f' || (c == Story.SectionMark && SectionBreakStartsPage(Main, i))) starts.Add(i + 1);
             }
+            pagesCache = starts;
+            pagesVersion = Main.Version;
             return starts;
         }
 
@@ -643,7 +649,7 @@ namespace Microsoft.Office.Interop.Word
         internal void CopyFrom(HeaderFooter other)
         {
             link = other.link;
-            story.SetParagraphs(other.story.ParaSpans().Select((p, i) => (other.story.Paras[i].Style, other.story.Buf.ToString(p.Start, p.End - p.Start))).ToList());
+            story.SetParagraphs(other.story.ParaSpans().Select((p, i) => (other.story.Paras[i].Style, other.story.Buf.Substring(p.Start, p.End - p.Start))).ToList());
             PageNumbers.RestartNumberingAtSection = other.PageNumbers.RestartNumberingAtSection;
             PageNumbers.StartingNumber = other.PageNumbers.StartingNumber;
         }

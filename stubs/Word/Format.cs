@@ -189,6 +189,8 @@ namespace Microsoft.Office.Interop.Word
         private LineNumbering lineNumbering;
         private TextColumns textColumns;
 
+        internal override void OnChanged() { if (Doc != null) Doc.Main.Version++; } // page breaks depend on SectionStart
+
         internal override void OnChanging()
         {
             if (Doc == null || Section == null || !Doc.TrackRevisions) return;

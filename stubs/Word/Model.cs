@@ -73,22 +73,24 @@ namespace Microsoft.Office.Interop.Word
         private readonly Func<T, string> nameOf;
         internal WordCollection(Func<IList<T>> source, Func<T, string> nameOf = null) { this.source = source; this.nameOf = nameOf; }
         internal IList<T> List => source();
+        // for long collections (paragraphs, characters): count and one item without building all
+        internal Func<int> CountOf;
+        internal Func<int, T> ItemAt;
 
-        public int Count => List.Count;
-        public T First => List.Count > 0 ? List[0] : null;
-        public T Last => List.Count > 0 ? List[List.Count - 1] : null;
+        public int Count => CountOf != null ? CountOf() : List.Count;
+        public T First => Count > 0 ? this[1] : null;
+        public T Last => Count > 0 ? this[Count] : null;
 
         public T this[object Index]
         {
             get
             {
-                var list = List;
                 if (Index is string s && nameOf != null)
-                    return list.FirstOrDefault(x => string.Equals(nameOf(x), s, StringComparison.OrdinalIgnoreCase))
+                    return List.FirstOrDefault(x => string.Equals(nameOf(x), s, StringComparison.OrdinalIgnoreCase))
                            ?? throw new System.Runtime.InteropServices.COMException("The requested member of the collection does not exist.");
                 int i = Convert.ToInt32(Index);
-                if (i < 1 || i > list.Count) throw new System.Runtime.InteropServices.COMException("The requested member of the collection does not exist.");
-                return list[i - 1];
+                if (i < 1 || i > Count) throw new System.Runtime.InteropServices.COMException("The requested member of the collection does not exist.");
+                return ItemAt != null ? ItemAt(i) : List[i - 1];
             }
         }
 
@@ -129,7 +131,7 @@ namespace Microsoft.Office.Interop.Word
         internal readonly Document Doc;
         internal readonly StoryKind Kind;
         internal HeaderFooter HeaderFooter;
-        internal readonly StringBuilder Buf = new StringBuilder("\r");
+        internal string Buf = "\r";
         internal readonly List<ParaData> Paras = new List<ParaData>();
         private readonly List<WeakReference> ranges = new List<WeakReference>();
 
@@ -142,23 +144,43 @@ namespace Microsoft.Office.Interop.Word
 
         internal int Length => Buf.Length;
         internal static bool IsParaEnd(char c) => c == '\r' || c == SectionMark;
-        internal string Text(int s, int e) => Buf.ToString(s, Math.Max(0, e - s)).Replace(SectionMark, '\f');
+
+        // caches of the text and the paragraph spans, valid while Version is unchanged
+        internal int Version;
+        private int textVersion = -1, spansVersion = -1;
+        private string textCache;
+        private List<(int Start, int End)> spansCache;
+
+        internal string Text(int s, int e)
+        {
+            if (textVersion != Version) { textCache = Buf.Replace(SectionMark, '\f'); textVersion = Version; }
+            s = Math.Max(0, Math.Min(s, textCache.Length));
+            return textCache.Substring(s, Math.Max(0, Math.Min(e, textCache.Length) - s));
+        }
 
         internal void Track(Range r) { ranges.Add(new WeakReference(r)); }
 
-        internal IEnumerable<Range> LiveRanges()
+        internal List<Range> LiveRanges()
         {
-            ranges.RemoveAll(w => !w.IsAlive);
-            return ranges.Select(w => w.Target as Range).Where(r => r != null).ToList();
+            var live = new List<Range>(ranges.Count);
+            int k = 0;
+            for (int i = 0; i < ranges.Count; i++)
+                if (ranges[i].Target is Range r) { live.Add(r); ranges[k++] = ranges[i]; }
+            ranges.RemoveRange(k, ranges.Count - k);
+            return live;
         }
 
         /// <summary>0-based paragraph holding position pos.</summary>
         internal int ParaIndexAt(int pos)
         {
-            int n = 0;
-            pos = Math.Min(pos, Buf.Length - 1);
-            for (int i = 0; i < pos; i++) if (IsParaEnd(Buf[i])) n++;
-            return Math.Min(n, Paras.Count - 1);
+            var spans = ParaSpans();
+            int lo = 0, hi = spans.Count - 1;
+            while (lo < hi)
+            {
+                int mid = (lo + hi) / 2;
+                if (spans[mid].End <= pos) lo = mid + 1; else hi = mid;
+            }
+            return Math.Max(0, Math.Min(lo, Paras.Count - 1));
         }
 
         internal int CountMarks(int s, int e, char mark)
@@ -171,11 +193,14 @@ namespace Microsoft.Office.Interop.Word
         /// <summary>Start and end (after the mark) of each paragraph.</summary>
         internal List<(int Start, int End)> ParaSpans()
         {
+            if (spansVersion == Version) return spansCache;
             var spans = new List<(int, int)>();
             int st = 0;
             for (int i = 0; i < Buf.Length; i++)
                 if (IsParaEnd(Buf[i])) { spans.Add((st, i + 1)); st = i + 1; }
             if (st < Buf.Length) spans.Add((st, Buf.Length));
+            spansCache = spans;
+            spansVersion = Version;
             return spans;
         }
 
@@ -187,6 +212,12 @@ namespace Microsoft.Office.Interop.Word
                 if (spans[i].End > s && (spans[i].Start < e || (s == e && spans[i].Start <= s))) yield return i;
         }
 
+        internal List<(int Start, int End)> SpansIn(int s, int e)
+        {
+            var spans = ParaSpans();
+            return spans.Where(sp => sp.End > s && (sp.Start < e || (s == e && sp.Start <= s))).ToList();
+        }
+
         /// <summary>Inserts text and returns where it went (the last paragraph mark stays last).</summary>
         internal int Insert(int pos, string text)
         {
@@ -196,7 +227,8 @@ namespace Microsoft.Office.Interop.Word
             int newParas = text.Count(IsParaEnd);
             for (int i = 0; i < newParas; i++) Paras.Insert(pi, Paras[pi].Clone());
             if (Kind == StoryKind.Main) Doc.SectionsInserted(CountMarks(0, pos, SectionMark), text.Count(c => c == SectionMark));
-            Buf.Insert(pos, text);
+            Buf = Buf.Insert(pos, text);
+            Version++;
             int n = text.Length;
             foreach (var r in LiveRanges())
             {
@@ -217,7 +249,8 @@ namespace Microsoft.Office.Interop.Word
             for (int i = s; i < e; i++) if (IsParaEnd(Buf[i])) gone++;
             Paras.RemoveRange(pi, Math.Min(gone, Paras.Count - 1 - pi));
             if (Kind == StoryKind.Main) Doc.SectionsRemoved(CountMarks(0, s, SectionMark), CountMarks(s, e, SectionMark));
-            Buf.Remove(s, e - s);
+            Buf = Buf.Remove(s, e - s);
+            Version++;
             int n = e - s;
             foreach (var r in LiveRanges())
             {

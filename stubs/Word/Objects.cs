@@ -33,6 +33,8 @@ namespace Microsoft.Office.Interop.Word
             range = new Range(story, sp.Start, sp.End);
         }
 
+        internal Paragraph(Story story, (int Start, int End) span) { range = new Range(story, span.Start, span.End); }
+
         private ParaData Data => range.story.Paras[range.story.ParaIndexAt(range.start)];
         public Range Range => new Range(range.story, range.start, range.end);
         public object Style { get => range.Style; set => range.Style = value; }

@@ -89,8 +89,10 @@ namespace Microsoft.Office.Interop.Word
 
         public WdColorIndex HighlightColorIndex { get => Font.HighlightColorIndex; set => Font.HighlightColorIndex = value; }
 
-        public Paragraphs Paragraphs => new Paragraphs(() => story.ParasIn(start, end).Select(i => new Paragraph(story, i)).ToList(), story);
-        public Characters Characters => new Characters(() => Enumerable.Range(start, end - start).Select(i => new Range(story, i, i + 1)).ToList());
+        public Paragraphs Paragraphs => new Paragraphs(() => story.SpansIn(start, end).Select(sp => new Paragraph(story, sp)).ToList(), story)
+        { CountOf = () => story.SpansIn(start, end).Count, ItemAt = i => new Paragraph(story, story.SpansIn(start, end)[i - 1]) };
+        public Characters Characters => new Characters(() => Enumerable.Range(start, end - start).Select(i => new Range(story, i, i + 1)).ToList())
+        { CountOf = () => end - start, ItemAt = i => new Range(story, start + i - 1, start + i) };
         public Sections Sections => new Sections(() => Doc.SectionsOf(this).ToList());
         public Revisions Revisions => new Revisions(() => Doc.RevisionList.Where(r => r.Range.story == story && Overlaps(r.Range)).ToList());
         public Fields Fields => new Fields(() => Doc.FieldList.Where(f => f.Result.story == story && Within(f.Result)).OrderBy(f => f.Result.start).ToList(), Doc);
@@ -280,7 +282,8 @@ namespace Microsoft.Office.Interop.Word
 
             Range r = selection != null ? selection.Range : range;
             var story = r.story;
-            var regex = WordPattern.ToRegex(Text, this.MatchWildcards, this.MatchCase, this.MatchWholeWord, MatchPrefix, MatchSuffix);
+            string key = Text + "\0" + this.MatchWildcards + this.MatchCase + this.MatchWholeWord + MatchPrefix + MatchSuffix;
+            if (key != regexKey) { regex = WordPattern.ToRegex(Text, this.MatchWildcards, this.MatchCase, this.MatchWholeWord, MatchPrefix, MatchSuffix); regexKey = key; }
             // A range that is exactly the last match continues after it; another non-empty range is
             // searched within; a collapsed one from its position to the end of the story.
             bool within = r.end > r.start && !(lastStory == story && lastStart == r.start && lastEnd == r.end);
@@ -315,6 +318,8 @@ namespace Microsoft.Office.Interop.Word
         }
 
         private int lastStart = -1, lastEnd = -1;
+        private string regexKey;
+        private Regex regex;
         private Story lastStory;
 
         private void SetResult(Story story, int s, int e)
