@@ -138,7 +138,8 @@ namespace Microsoft.Office.Interop.Word
 
         internal Template GetTemplate(string path)
         {
-            string key = string.IsNullOrEmpty(path) ? System.IO.Path.Combine(StartupPath, "Normal.dotm") : path;
+            string key = string.IsNullOrEmpty(path)
+                ? System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates", "Normal.dotm") : path;
             if (!templates.TryGetValue(key, out var t))
             {
                 var content = new Document(this, System.IO.Path.GetFileName(key)) { IsTemplate = true };
