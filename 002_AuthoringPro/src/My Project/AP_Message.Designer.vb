@@ -8024,7 +8024,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to Multi-document check.
+        '''  Looks up a localized string similar to Check several documents.
         '''</summary>
         Friend Shared ReadOnly Property String1129() As String
             Get
