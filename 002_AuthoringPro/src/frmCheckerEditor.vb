@@ -63,6 +63,7 @@ Public Class frmCheckerEditor
     End Sub
 
     Private Sub frmCheckerEditor_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If wdTemplateDoc Is Nothing Then Exit Sub
         wdTemplateDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
         wdTemplateDoc = Nothing
     End Sub
