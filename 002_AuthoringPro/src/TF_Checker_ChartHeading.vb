@@ -59,7 +59,7 @@ Partial Public Class TF_Checker_ChartHeading
     End Sub
 
 
-    Private wdDoc As Microsoft.Office.Interop.Word.Document
+    <NonSerialized()> Private wdDoc As Microsoft.Office.Interop.Word.Document
     Private Cancel As Boolean = False
 
     Public Overrides WriteOnly Property pCancel() As Boolean

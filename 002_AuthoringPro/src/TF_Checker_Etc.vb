@@ -13,7 +13,7 @@ Public Class TF_Checker_Etc
     Public DoubleBype As TF_Checker_ErrorLevel
     Public TocUpdate As TF_Checker_ErrorLevel
 
-    Private wdDoc As Word.Document
+    <NonSerialized()> Private wdDoc As Word.Document
     Private Cancel As Boolean = False
 
     ''' <summary>

@@ -15,7 +15,7 @@ Imports Microsoft.Office.Interop
     Public UnReferenceType As List(Of Word.WdReferenceType)
     Public UnReferenceOriginalType As List(Of String)
     Public UnReferenceExcludeStyle As List(Of String)
-    Private wdDoc As Word.Document
+    <NonSerialized()> Private wdDoc As Word.Document
     Private Cancel As Boolean = False
 
     ''' <summary>

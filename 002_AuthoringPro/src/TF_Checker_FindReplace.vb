@@ -9,7 +9,7 @@ Partial Public Class TF_Checker_FindReplace : Inherits Checker_Core
     Public CheckerFindReplace As New List(Of FindReplace_Parameter)
 
     'エラーが起きた場所を指すRangeオブジェクト
-    Protected wdDoc As Word.Document
+    <NonSerialized()> Protected wdDoc As Word.Document
 
     Public Overrides Function FunctionExecuter() As List(Of iConverter)
 

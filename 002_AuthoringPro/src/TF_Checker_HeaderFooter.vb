@@ -19,7 +19,7 @@ Imports Microsoft.Office.Interop.Word
     Public ExistsFooterCheck As TF_Checker.TF_Checker_ErrorLevel
     Public SeqPageNumCheck As TF_Checker.TF_Checker_ErrorLevel
 
-    Private wdDoc As Document
+    <NonSerialized()> Private wdDoc As Document
     Private Cancel As Boolean = False
 
     ''' <summary>

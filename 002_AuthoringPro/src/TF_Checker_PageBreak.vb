@@ -20,7 +20,7 @@ Imports Microsoft.Office.Interop.Word
     ''' </summary>
     Public SequenceLineBreakCount As Integer = 2
 
-    Private wdDoc As Document
+    <NonSerialized()> Private wdDoc As Document
 
     ''' <summary>
     ''' Set through pCancel and polled after DoEvents in every scan loop. When it is set, the

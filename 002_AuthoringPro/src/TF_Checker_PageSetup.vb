@@ -148,7 +148,7 @@ Imports Word = Microsoft.Office.Interop.Word
         Display_Management.RefreshProgress()
         Return ErrList
     End Function
-    Private wdDoc As Word.Document
+    <NonSerialized()> Private wdDoc As Word.Document
     ''' <summary>
     ''' Set through pCancel while the check runs, and read once per section after DoEvents.
     ''' </summary>

@@ -35,7 +35,7 @@ Public Class TF_Checker_Figure
 #End Region
 
 #Region "Function"
-    Private wdDoc As Word.Document
+    <NonSerialized()> Private wdDoc As Word.Document
 
     ''チェック結果の変換機能を配列にして返す
     Public Overrides Function FunctionExecuter() As System.Collections.Generic.List(Of iConverter)
