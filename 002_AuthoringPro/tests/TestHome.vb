@@ -1,0 +1,60 @@
+Imports System.Collections.Specialized
+Imports System.IO
+Imports System.Reflection
+Imports Microsoft.Win32
+
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The tests' temporary home: this process's registry and ApplicationData point at a folder emptied
+''' at each run (Mono keeps the registry in files under a folder it reads once; ApplicationData
+''' follows XDG_CONFIG_HOME), so the real ones stay untouched. InstallFree installs the add-in there
+''' as the installer's example does; NewDocument writes a document in the Word stand-in's format.
+''' </summary>
+Public Module TestHome
+    Public Const RegLocation As String = "SOFTWARE\torviVia\Authoring Pro"
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "AuthoringPro.Tests-home")
+    Private ReadOnly Profile As String = Root & "\tester"
+    Public ReadOnly AppData As String = Profile & "\AppData\Roaming"
+    ''' <summary>
+    ''' The install folder; the Free install puts "Authoring Pro.dotm" here too.
+    ''' </summary>
+    Public ReadOnly InstallFolder As String = AppData & "\torviVia\Authoring Pro\"
+
+    Sub New()
+        If Directory.Exists(Root) Then Directory.Delete(Root, True)
+        Dim KeyHandler As Type = GetType(Registry).Assembly.GetType("Microsoft.Win32.KeyHandler")
+        If KeyHandler Is Nothing Then Throw New PlatformNotSupportedException("The tests run under Mono.")
+        KeyHandler.GetField("user_store", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(Root, "registry-user"))
+        KeyHandler.GetField("machine_store", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(Root, "registry-machine"))
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", AppData)
+    End Sub
+
+    ''' <summary>
+    ''' Nothing installed, then the Free edition: the add-in's files (this test's build output holds
+    ''' them) copied into the install folder and the installer's Setup run.
+    ''' </summary>
+    Public Sub InstallFree()
+        Registry.CurrentUser.DeleteSubKeyTree(RegLocation, False)
+        If Directory.Exists(Profile) Then Directory.Delete(Profile, True)
+        Directory.CreateDirectory(InstallFolder)
+        For Each File1 As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+            File.Copy(File1, InstallFolder & Path.GetFileName(File1), True)
+        Next
+        Dim Parameters As New StringDictionary
+        Parameters("RegLocation") = RegLocation
+        Parameters("RoamingSubDir") = "\torviVia\Authoring Pro"
+        Parameters("TargetDir") = InstallFolder
+        Parameters("InstallerDir") = InstallFolder
+        Call New AP_Installation.Setup().Executer(Parameters, AP_Licence.Checker.EditionType.FreeEdition)
+    End Sub
+
+    ''' <summary>
+    ''' A document attached to the template, with paragraphs given as "style" &amp; vbTab &amp; "text".
+    ''' </summary>
+    Public Function NewDocument(ByVal Template As String, ByVal ParamArray Paragraphs() As String) As String
+        Dim FileName As String = Path.Combine(Root, "doc" & Guid.NewGuid.ToString("N") & ".docx")
+        File.WriteAllText(FileName, "#template " & Template & vbLf & String.Join(vbLf, Paragraphs) & vbLf)
+        Return FileName
+    End Function
+End Module
