@@ -12,6 +12,7 @@
 //   #format <font><TAB><paragraph format>   direct formatting of the next paragraph
 //   #table <rows> <columns> [width,width...]  the next rows x columns paragraphs are its cells
 //   #field <start> <end><TAB><code>         a field of the main text (its result is the text start..end)
+//   #run <start> <end><TAB><font>            character formatting of the main text start..end
 //   #bookmark <name> <start> <end>
 //   #comment <start> <end><TAB><text>
 //   #footnote <position><TAB><text>  /  #endnote <position><TAB><text>   (the position holds the reference mark)
@@ -184,6 +185,7 @@ namespace Microsoft.Office.Interop.Word
             switch (key)
             {
                 case "#field": { var f = new Field(doc, new Range(main, P(0), P(1)), text); doc.FieldList.Add(f); break; }
+                case "#run": main.NewRun(P(0), P(1), null).F.Load(text); break;
                 case "#bookmark": doc.BookmarkList.Add(new Bookmark(w[0], new Range(main, P(1), P(2)))); break;
                 case "#comment": doc.CommentList.Add(new Comment(doc, new Range(main, P(0), P(1)), text)); break;
                 case "#footnote": doc.FootnoteList.Add(new Footnote(doc, new Range(main, P(0), P(0) + 1), text, false)); break;
@@ -265,6 +267,8 @@ namespace Microsoft.Office.Interop.Word
             var main = doc.Main;
             foreach (var f in doc.FieldList.Where(f => f.Res.story == main && !f.Res.Gone))
                 sb.Append("#field ").Append(f.Res.start).Append(' ').Append(f.Res.end).Append('\t').Append(Escape(f.Code.Text)).Append('\n');
+            foreach (var x in main.Runs.Where(x => !x.R.Gone && x.R.end > x.R.start && x.F.Own.Count > 0))
+                sb.Append("#run ").Append(x.R.start).Append(' ').Append(x.R.end).Append('\t').Append(Escape(x.F.Save())).Append('\n');
             foreach (var b in doc.BookmarkList.Where(b => b.Range0.story == main && !b.Range0.Gone))
                 sb.Append("#bookmark ").Append(b.Name).Append(' ').Append(b.Range0.start).Append(' ').Append(b.Range0.end).Append('\n');
             foreach (var c in doc.CommentList.Where(c => c.Scope0.story == main && !c.Scope0.Gone))

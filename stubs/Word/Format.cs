@@ -44,7 +44,7 @@ namespace Microsoft.Office.Interop.Word
         public WdColorIndex HighlightColorIndex { get => G(WdColorIndex.wdNoHighlight); set => S(value); }
         public Borders Borders { get => Targets?.Count > 0 ? ((Font)Targets[0]).Borders : borders ?? (borders = new Borders()); set => Borders.CopyFrom(value); }
         public Shading Shading => Targets?.Count > 0 ? ((Font)Targets[0]).Shading : shading ?? (shading = new Shading());
-        public void Reset() { if (Targets != null) foreach (var t in Targets) t.Own.Clear(); else Own.Clear(); OnChanged(); }
+        public void Reset() { RealizeTargets(); if (Targets != null) foreach (var t in Targets) t.Own.Clear(); else Own.Clear(); OnChanged(); }
         public Font Duplicate { get { var f = new Font(); f.CopyFrom(this); return f; } }
     }
 

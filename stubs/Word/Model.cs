@@ -21,6 +21,17 @@ namespace Microsoft.Office.Interop.Word
         internal Func<FormatBag> Parent;
         internal List<FormatBag> Targets;
 
+        /// <summary>Builds the bags a write goes to when they differ from the ones read (the
+        /// characters' runs of part of a paragraph), on the first write only.</summary>
+        internal Func<List<FormatBag>> Realize;
+
+        internal void RealizeTargets()
+        {
+            if (Realize == null) return;
+            Targets = Realize();
+            Realize = null;
+        }
+
         internal T G<T>(T def = default(T), [CallerMemberName] string name = null)
         {
             if (Targets != null) return Targets.Count > 0 ? Targets[0].G(def, name) : def;
@@ -31,6 +42,7 @@ namespace Microsoft.Office.Interop.Word
 
         internal void S<T>(T value, [CallerMemberName] string name = null)
         {
+            RealizeTargets();
             if (Targets != null) foreach (var t in Targets) t.S(value, name);
             else { OnChanging(); Own[name] = value; }
             OnChanged();
@@ -42,6 +54,7 @@ namespace Microsoft.Office.Interop.Word
         internal void CopyFrom(FormatBag other)
         {
             var src = other.Targets != null && other.Targets.Count > 0 ? other.Targets[0] : other;
+            RealizeTargets();
             if (Targets != null) { foreach (var t in Targets) t.CopyFrom(src); return; }
             Own = new Dictionary<string, object>(src.Own);
             OnChanged();
@@ -144,6 +157,43 @@ namespace Microsoft.Office.Interop.Word
 
         internal int Length => Buf.Length;
         internal static bool IsParaEnd(char c) => c == '\r' || c == SectionMark;
+
+        /// <summary>Character formatting: a run of text whose font differs from its paragraph's. Its
+        /// range moves with edits and grows with text inserted inside it.</summary>
+        internal sealed class Run { internal Range R; internal Font F; }
+        internal readonly List<Run> Runs = new List<Run>();
+
+        internal Run NewRun(int s, int e, Dictionary<string, object> own)
+        {
+            var run = new Run { R = new Range(this, s, e), F = new Font() };
+            run.F.Parent = () => Paras[ParaIndexAt(run.R.start)].Font;
+            if (own != null) run.F.Own = new Dictionary<string, object>(own);
+            Runs.Add(run);
+            return run;
+        }
+
+        internal Font RunAt(int pos) => Runs.FirstOrDefault(x => !x.R.Gone && x.R.start <= pos && pos < x.R.end)?.F;
+
+        /// <summary>The runs that cover [s, e) exactly: runs are split at s and e, and text without
+        /// one gets a new run (with no own values, so it reads as its paragraph).</summary>
+        internal List<FormatBag> RunsFor(int s, int e)
+        {
+            Runs.RemoveAll(x => x.R.Gone || x.R.end <= x.R.start);
+            foreach (int cut in new[] { s, e })
+                foreach (var x in Runs.Where(x => x.R.start < cut && cut < x.R.end).ToList())
+                {
+                    NewRun(cut, x.R.end, x.F.Own);
+                    x.R.SetRange(x.R.start, cut);
+                }
+            int p = s;
+            foreach (var x in Runs.Where(x => x.R.start >= s && x.R.end <= e).OrderBy(x => x.R.start).ToList())
+            {
+                if (x.R.start > p) NewRun(p, x.R.start, null);
+                p = x.R.end;
+            }
+            if (p < e) NewRun(p, e, null);
+            return Runs.Where(x => x.R.start >= s && x.R.end <= e).Select(x => (FormatBag)x.F).ToList();
+        }
 
         // caches of the text and the paragraph spans, valid while Version is unchanged
         internal int Version;

@@ -75,9 +75,26 @@ namespace Microsoft.Office.Interop.Word
             set { foreach (var i in story.ParasIn(start, end).ToList()) Doc.ApplyStyle(story, i, value); }
         }
 
+        /// <summary>Part of one paragraph reads and writes its characters' runs; more than that, the
+        /// paragraphs' fonts (and the runs inside them).</summary>
         public Font Font
         {
-            get => new Font { Targets = story.ParasIn(start, end).Select(i => (FormatBag)story.Paras[i].Font).ToList() };
+            get
+            {
+                var paras = story.ParasIn(start, end).ToList();
+                if (end > start && paras.Count == 1)
+                {
+                    var span = story.ParaSpans()[paras[0]];
+                    if (start > span.Start || end < span.End - 1)
+                    {
+                        int s = start, e = end;
+                        return new Font { Targets = new List<FormatBag> { (FormatBag)story.RunAt(s) ?? story.Paras[paras[0]].Font }, Realize = () => story.RunsFor(s, e) };
+                    }
+                }
+                var fonts = paras.Select(i => (FormatBag)story.Paras[i].Font).ToList();
+                var runs = story.Runs.Where(x => !x.R.Gone && x.R.start < end && x.R.end > start).Select(x => (FormatBag)x.F).ToList();
+                return new Font { Targets = fonts, Realize = runs.Count == 0 ? null : (Func<List<FormatBag>>)(() => fonts.Concat(runs).ToList()) };
+            }
             set => Font.CopyFrom(value);
         }
 
@@ -499,9 +516,27 @@ namespace Microsoft.Office.Interop.Word
         public int End { get => r.end; set => r.End = value; }
         public string Text { get => r.Text; set => r.Text = value; }
         public Find Find => find ?? (find = new Find(null, this));
-        public Font Font { get => r.Font; set => r.Font = value; }
+        /// <summary>On an insertion point: the format of what is typed there next (set there, as in
+        /// Word, or that of the character before).</summary>
+        public Font Font { get => r.start == r.end ? TypingFont() : r.Font; set => Font.CopyFrom(value); }
         public ParagraphFormat ParagraphFormat { get => r.ParagraphFormat; set => r.ParagraphFormat = value; }
         public object Style { get => r.Style; set => r.Style = value; }
+
+        private Font typing;
+        private Story typingStory;
+        private int typingAt = -1, typingVersion;
+
+        private Font TypingFont()
+        {
+            var story = r.story;
+            if (typing != null && typingStory == story && typingAt == r.start && typingVersion == story.Version) return typing;
+            int at = r.start, pi = story.ParaIndexAt(at);
+            var before = at > story.ParaSpans()[pi].Start ? story.RunAt(at - 1) : null;
+            typing = new Font { Parent = () => story.Paras[story.ParaIndexAt(at)].Font };
+            if (before != null) typing.Own = new Dictionary<string, object>(before.Own);
+            typingStory = story; typingAt = at; typingVersion = story.Version;
+            return typing;
+        }
         public Paragraphs Paragraphs => r.Paragraphs;
         public Sections Sections => r.Sections;
         public PageSetup PageSetup => new PageSetup { Targets = r.Sections.Select(s => (FormatBag)s.PageSetup).ToList() };
@@ -521,8 +556,12 @@ namespace Microsoft.Office.Interop.Word
         /// <summary>Types over the selection and leaves the insertion point after the text.</summary>
         public void TypeText(string Text)
         {
+            var format = r.start == r.end ? TypingFont() : null;
             int p = Doc.Edit(r.story, r.start, r.end, Text ?? "");
             r.SetRange(p + (Text ?? "").Length, p + (Text ?? "").Length);
+            if (format == null) return;
+            if (format.Own.Count > 0 && Text?.Length > 0) r.story.NewRun(p, r.start, format.Own);
+            typingAt = r.start; typingVersion = r.story.Version;
         }
 
         /// <summary>Enter: at the end of a paragraph the new one takes the style's NextParagraphStyle.</summary>
