@@ -54,6 +54,9 @@ namespace Microsoft.Office.Interop.Word
         }
     }
 
+    // Serializable only so that the add-in's binary-serialized settings may hold an empty field of this type,
+    // as they may of the PIA's Document interface; a document itself is never written.
+    [Serializable]
     public class Document : _Document
     {
         internal readonly Application app;
