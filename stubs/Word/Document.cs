@@ -470,10 +470,20 @@ namespace Microsoft.Office.Interop.Word
                 {
                     if (args.Count < 2) return null;
                     int n = 0;
+                    // \s n: numbering starts again after each heading of level 1..n
+                    int si = args.IndexOf("\\s"), level = si > 0 && si + 1 < args.Count && int.TryParse(args[si + 1], out int l) ? l : 0;
+                    var heads = level == 0 ? null : Enumerable.Range(0, Main.Paras.Count).Where(i => OutlineLevelOf(Main, i) <= level).ToList();
+                    int lastHead = -1;
                     foreach (var g in FieldList.Where(x => x.Result.story == Main && !x.Result.Gone).OrderBy(x => x.Result.start))
                     {
                         var a = Tokens(g.Code.Text);
                         if (a.Count < 2 || !a[0].Equals("SEQ", StringComparison.OrdinalIgnoreCase) || !a[1].Equals(args[1], StringComparison.OrdinalIgnoreCase)) continue;
+                        if (heads != null)
+                        {
+                            int h = heads.BinarySearch(Main.ParaIndexAt(g.Result.start));
+                            h = h >= 0 ? h : ~h - 1;
+                            if (h != lastHead) { n = 0; lastHead = h; }
+                        }
                         int ri = a.IndexOf("\\r");
                         if (ri > 0 && ri + 1 < a.Count) n = int.Parse(a[ri + 1]);
                         else if (!a.Contains("\\c")) n++;
