@@ -36,6 +36,7 @@ Partial Public Class rbAuthoringPro
         ' Stored first because Set_RibbonButton and the symbol setup read OpenConfigFileName
         ' and ReferenceTemplateName from this shared field.
         rbAuthoringPro.tConfig = tConfig
+        Me.PerfectEdition = PerfectEdition
 
         Dim count As Integer = 0
 
@@ -302,9 +303,9 @@ Partial Public Class rbAuthoringPro
                     '/* Copy Directory. */
                     Dim SourcePath As String = WD_Common.Get_AttachedTemplateFullName.Substring(0, WD_Common.Get_AttachedTemplateFullName.LastIndexOf("."))
                     Dim DistPath As String
-                    ' The substring keeps the leading backslash: C:\T\Report gives "\Report",
-                    ' so the target becomes D:\Pub\Report.
-                    DistPath = dlg.SelectedPath + SourcePath.Substring(SourcePath.LastIndexOf("\"))
+                    ' The folder keeps its name: C:\T\Report becomes D:\Pub\Report (GetFileName also
+                    ' takes the folder name from a path written with "/").
+                    DistPath = dlg.SelectedPath + "\" + System.IO.Path.GetFileName(SourcePath)
                     WD_Common.Display_Management.ShowMessage(My.Resources.AP_Message.String11, False, True, True, False)
                     Call AP_Common.CopyDirectoryAndReadOnly(SourcePath, DistPath, True, True, False)
                 Catch ex As Exception
@@ -316,6 +317,82 @@ Partial Public Class rbAuthoringPro
                 WD_Common.Display_Management.ShowMessage(My.Resources.AP_Message.String12, True, False, True, False)
             End If
         End If
+    End Sub
+
+    ' ****************************************************************
+    '/// <summary>
+    '/// 設定を表示する: the HTML views beside the loaded configuration file, written first where
+    '/// they are missing
+    '/// </summary>
+    ' ****************************************************************
+    Private Sub btnViewConfig_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles btnViewConfig.Click
+        ' The same folder ToHTMLforView writes to.
+        Dim ViewFolder As String = tConfig.OpenConfigFileName.Substring(0, tConfig.OpenConfigFileName.LastIndexOf("\")) & "\View\"
+        Dim ViewFiles As New List(Of String)
+        ViewFiles.Add(ViewFolder & "Template config.html")
+        If (PerfectEdition = True) Then
+            ViewFiles.Add(ViewFolder & "Checker config.html")
+        End If
+        If (ViewFiles.TrueForAll(AddressOf System.IO.File.Exists) = False) Then
+            tConfig.ToHTMLforView(PerfectEdition)
+        End If
+        For Each ViewFile As String In ViewFiles
+            Call OpenFile(ViewFile)
+        Next
+    End Sub
+
+    ' ****************************************************************
+    '/// <summary>
+    '/// ヘルプを表示する: the help page of the install folder in the language set for Authoring Pro
+    '/// </summary>
+    ' ****************************************************************
+    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles btnHelp.Click
+        Call OpenFile(AP_Common.InstallFolder() & "Help." & AP_Common.GetRegLanguage() & ".html")
+    End Sub
+
+    ' ****************************************************************
+    '/// <summary>
+    '/// バージョン情報を表示する: product, version, company and the licence
+    '/// </summary>
+    ' ****************************************************************
+    Private Sub btnAbort_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles btnAbort.Click
+        Dim Licence As New AP_Licence.Checker
+        Dim Edition As AP_Licence.Checker.EditionType = AP_Licence.Checker.Edition
+        Dim msg As String = AP_Common.Get_ProductName() + " " + AP_Common.Get_ProgramVersion() + vbCrLf + AP_Common.Get_CompanyName() + vbCrLf + vbCrLf
+
+        msg += String.Format(My.Resources.AP_Message.About_Edition, Edition.ToString())
+        Try
+            Licence.Check_Licence(Edition)
+        Catch ex As Exception
+            msg += vbCrLf + ex.Message
+        End Try
+        ' Only a licence file gives a holder and a term; a trial counts its days from the install.
+        If (String.IsNullOrEmpty(Licence.UserName) = False) Then
+            msg += vbCrLf + String.Format(My.Resources.AP_Message.About_Licence, Licence.UserName, Licence.LicenceTerm.ToShortDateString())
+        ElseIf (Edition = AP_Licence.Checker.EditionType.Try_Professional) Then
+            msg += vbCrLf + String.Format(My.Resources.AP_Message.About_Trial, AP_Licence.Checker.TryProfessionalRemainingDay)
+        ElseIf (Edition = AP_Licence.Checker.EditionType.Try_Perfect) Then
+            msg += vbCrLf + String.Format(My.Resources.AP_Message.About_Trial, AP_Licence.Checker.TryPerfectRemainingDay)
+        End If
+        MsgBox(msg, MsgBoxStyle.Information, AP_Common.Get_ProductName())
+    End Sub
+
+    ' ****************************************************************
+    '/// <summary>
+    '/// 言語を選ぶ: Japanese or English, kept for the next start (the ribbon and the forms read
+    '/// their texts when they are made)
+    '/// </summary>
+    ' ****************************************************************
+    Private Sub btnLanguage_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles btnLanguage.Click
+        Select Case MsgBox(My.Resources.AP_Message.Language_Select, CType(MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, MsgBoxStyle))
+            Case MsgBoxResult.Yes
+                AP_Common.SetRegLanguage("ja-JP")
+            Case MsgBoxResult.No
+                AP_Common.SetRegLanguage("en")
+            Case Else
+                Exit Sub
+        End Select
+        MsgBox(My.Resources.AP_Message.Language_Changed, MsgBoxStyle.Information)
     End Sub
 
 #End Region
@@ -542,6 +619,17 @@ Partial Public Class rbAuthoringPro
     Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles btnTest.Click
         Dim fTest As New Form1()
         fTest.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Opens a file with the program the system gives its type (a browser for the HTML views and help).
+    ''' </summary>
+    Private Sub OpenFile(ByVal FileName As String)
+        Try
+            System.Diagnostics.Process.Start(FileName)
+        Catch ex As Exception
+            WD_Common.Display_Management.ShowErrorMessage(String.Format(My.Resources.AP_ErrorMessage.File_NotOpened, FileName), ex)
+        End Try
     End Sub
 
     ' ****************************************************************

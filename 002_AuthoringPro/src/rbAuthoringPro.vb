@@ -20,5 +20,10 @@ Partial Public Class rbAuthoringPro
     ''' Holds no value until assigned; as a String field it starts as Nothing, not an empty string.
     ''' </summary>
     Dim LoadTemplateFileName As String
+    '''<summary>
+    ''' Whether the loaded configuration was set up with the checker (the Perfect editions): the view
+    ''' then shows the checker's settings too.
+    '''</summary>
+    Dim PerfectEdition As Boolean
 
 End Class

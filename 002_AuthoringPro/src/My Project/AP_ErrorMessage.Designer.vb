@@ -1182,5 +1182,14 @@ Namespace My.Resources
                 Return ResourceManager.GetString("Canceled", resourceCulture)
             End Get
         End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to The file "{0}" could not be opened..
+        '''</summary>
+        Friend Shared ReadOnly Property File_NotOpened() As String
+            Get
+                Return ResourceManager.GetString("File_NotOpened", resourceCulture)
+            End Get
+        End Property
     End Class
 End Namespace

@@ -9948,5 +9948,50 @@ Namespace My.Resources
                 Return ResourceManager.GetString("TF_Guide_TF_Figure_Width", resourceCulture)
             End Get
         End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Edition: {0}.
+        '''</summary>
+        Friend Shared ReadOnly Property About_Edition() As String
+            Get
+                Return ResourceManager.GetString("About_Edition", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Licensed to {0} until {1}.
+        '''</summary>
+        Friend Shared ReadOnly Property About_Licence() As String
+            Get
+                Return ResourceManager.GetString("About_Licence", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Trial: {0} days left.
+        '''</summary>
+        Friend Shared ReadOnly Property About_Trial() As String
+            Get
+                Return ResourceManager.GetString("About_Trial", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Choose the language of Authoring Pro..
+        '''</summary>
+        Friend Shared ReadOnly Property Language_Select() As String
+            Get
+                Return ResourceManager.GetString("Language_Select", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to The language has been set. It takes effect the next time Wor....
+        '''</summary>
+        Friend Shared ReadOnly Property Language_Changed() As String
+            Get
+                Return ResourceManager.GetString("Language_Changed", resourceCulture)
+            End Get
+        End Property
     End Class
 End Namespace
