@@ -6,20 +6,20 @@
 ''' </summary>
 Public Class ProgressDialog
 
-    Public Delegate Sub ProgressWork(ByVal Argument As Object)
+    Public Delegate Sub ProgressWork(ByVal Document As Microsoft.Office.Interop.Word.Document)
 
     Private Work As ProgressWork
-    Private Argument As Object
+    Private Document As Microsoft.Office.Interop.Word.Document
     Private pError As Exception
     Private Canceled As Boolean = False
 
     ''' <summary>
-    ''' Work is called with Argument once the dialog is shown.
+    ''' Work is called with Document once the dialog is shown.
     ''' </summary>
-    Public Sub New(ByVal Work As ProgressWork, ByVal Argument As Object)
+    Public Sub New(ByVal Work As ProgressWork, ByVal Document As Microsoft.Office.Interop.Word.Document)
         InitializeComponent()
         Me.Work = Work
-        Me.Argument = Argument
+        Me.Document = Document
     End Sub
 
     Public ReadOnly Property [Error]() As Exception
@@ -33,7 +33,7 @@ Public Class ProgressDialog
     End Sub
 
     Private Sub bgwWork_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwWork.DoWork
-        Work(Argument)
+        Work(Document)
     End Sub
 
     Private Sub bgwWork_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwWork.RunWorkerCompleted

@@ -290,6 +290,33 @@ Public Class ucExternalReference
 
     End Sub
 
+    ''' <summary>
+    ''' Reads the numbered paragraphs of wdDoc for ProgressDialog. Each paragraph style with list
+    ''' numbers becomes one reference type, in order of first use, offering every kind; each item
+    ''' keeps the number, the text, the page and the number of the heading before it.
+    ''' </summary>
+    Private Sub GetReferenceInfo(ByVal wdDoc As Microsoft.Office.Interop.Word.Document)
+        Dim PrevHeadingListString As String = Nothing
+        For Each Paragraph As Microsoft.Office.Interop.Word.Paragraph In wdDoc.Paragraphs
+            Dim ListString As String = Paragraph.Range.ListFormat.ListString
+            If ListString = "" Then Continue For
+            Dim TypeName As String = CType(Paragraph.Style, Microsoft.Office.Interop.Word.Style).NameLocal
+            If Not ReferenceType.Contains(TypeName) Then
+                ReferenceType.Add(TypeName)
+                ReferenceKind.Add(New List(Of String)(New String() {Kind_ListString, Kind_ListTitle, Kind_ListStringAndTitle, Kind_Page, _
+                                  Kind_PrevHeadingAndListString, Kind_PrevHeadingAndListTitle, Kind_PrevHeadingAndListStringAndTitle}))
+                ReferenceItem.Add(New List(Of ExternalReferenceItem))
+            End If
+            Dim Item As New ExternalReferenceItem
+            Item.ListString = ListString
+            Item.ListTitle = Paragraph.Range.Text.TrimEnd(ChrW(13), ChrW(7))
+            Item.Page = CInt(Paragraph.Range.Information(WdInformation.wdActiveEndPageNumber))
+            Item.PrevHeadingListString = PrevHeadingListString
+            ReferenceItem(ReferenceType.IndexOf(TypeName)).Add(Item)
+            If Paragraph.OutlineLevel <> WdOutlineLevel.wdOutlineLevelBodyText Then PrevHeadingListString = ListString
+        Next
+    End Sub
+
     Private Sub SetReferenceType()
         lstReferenceType.Items.Clear()
         For Each RefType As String In ReferenceType
