@@ -681,7 +681,8 @@ SaveAs:
     ''' </summary>
     Private Sub ReleaseComObject(ByRef target As Object)
         Try
-            If Not target Is Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(target)
+            ' Only a COM object holds a reference to release; the Excel stand-in's objects are plain .NET objects.
+            If Not target Is Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(target) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(target)
         Finally
             target = Nothing
         End Try

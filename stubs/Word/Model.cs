@@ -40,8 +40,13 @@ namespace Microsoft.Office.Interop.Word
             return p != null ? p.G(def, name) : def;
         }
 
+        /// <summary>Set on a range's formatting while its document tracks changes: makes a write a
+        /// tracked formatting change (it gets the write to run).</summary>
+        internal Action<Action> Track;
+
         internal void S<T>(T value, [CallerMemberName] string name = null)
         {
+            if (Track != null) { var track = Track; Track = null; track(() => S(value, name)); Track = track; return; }
             RealizeTargets();
             if (Targets != null) foreach (var t in Targets) t.S(value, name);
             else { OnChanging(); Own[name] = value; }

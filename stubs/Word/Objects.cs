@@ -302,12 +302,14 @@ namespace Microsoft.Office.Interop.Word
         public void RejectAll() { foreach (var r in this) r.Reject(); }
     }
 
-    /// <summary>A tracked change: inserted or deleted text, or a change of a section's page setup.</summary>
+    /// <summary>A tracked change: inserted or deleted text, a change of formatting, or a change of a section's page setup.</summary>
     public class Revision
     {
         private readonly Document doc;
         internal readonly Range Range0;
         internal SectionData Section;
+        internal List<FormatBag> Formats;
+        internal List<Dictionary<string, object>> FormatsBefore;
         private readonly Dictionary<string, object> before;
         internal Revision(Document doc, WdRevisionType type, Range r)
         {
@@ -330,6 +332,8 @@ namespace Microsoft.Office.Interop.Word
         {
             doc.RevisionList.Remove(this);
             if (Type == WdRevisionType.wdRevisionInsert) Range0.story.Remove(Range0.start, Range0.end);
+            if (Formats != null)
+                for (int i = 0; i < Formats.Count; i++) { Formats[i].Own = new Dictionary<string, object>(FormatsBefore[i]); Formats[i].OnChanged(); }
             if (Type == WdRevisionType.wdRevisionSectionProperty && Section != null)
             {
                 bool track = doc.TrackRevisions;

@@ -88,20 +88,39 @@ namespace Microsoft.Office.Interop.Word
                     if (start > span.Start || end < span.End - 1)
                     {
                         int s = start, e = end;
-                        return new Font { Targets = new List<FormatBag> { (FormatBag)story.RunAt(s) ?? story.Paras[paras[0]].Font }, Realize = () => story.RunsFor(s, e) };
+                        return Tracked(new Font { Targets = new List<FormatBag> { (FormatBag)story.RunAt(s) ?? story.Paras[paras[0]].Font }, Realize = () => story.RunsFor(s, e) });
                     }
                 }
                 var fonts = paras.Select(i => (FormatBag)story.Paras[i].Font).ToList();
                 var runs = story.Runs.Where(x => !x.R.Gone && x.R.start < end && x.R.end > start).Select(x => (FormatBag)x.F).ToList();
-                return new Font { Targets = fonts, Realize = runs.Count == 0 ? null : (Func<List<FormatBag>>)(() => fonts.Concat(runs).ToList()) };
+                return Tracked(new Font { Targets = fonts, Realize = runs.Count == 0 ? null : (Func<List<FormatBag>>)(() => fonts.Concat(runs).ToList()) });
             }
             set => Font.CopyFrom(value);
         }
 
         public ParagraphFormat ParagraphFormat
         {
-            get => new ParagraphFormat { Targets = story.ParasIn(start, end).Select(i => (FormatBag)story.Paras[i].Format).ToList() };
+            get => Tracked(new ParagraphFormat { Targets = story.ParasIn(start, end).Select(i => (FormatBag)story.Paras[i].Format).ToList() });
             set => ParagraphFormat.CopyFrom(value);
+        }
+
+        /// <summary>While the document tracks changes, a change of this formatting in the main text is a
+        /// formatting revision of the range (its Reject puts the earlier values back).</summary>
+        private T Tracked<T>(T view) where T : FormatBag
+        {
+            if (Doc != null && Doc.TrackRevisions && story == Doc.Main)
+            {
+                view.Track = write =>
+                {
+                    var at = Duplicate;
+                    view.RealizeTargets();
+                    var bags = view.Targets ?? new List<FormatBag> { view };
+                    var before = bags.Select(b => new Dictionary<string, object>(b.Own)).ToList();
+                    write();
+                    Doc.RevisionList.Add(new Revision(Doc, WdRevisionType.wdRevisionProperty, at) { Formats = bags, FormatsBefore = before });
+                };
+            }
+            return view;
         }
 
         public WdColorIndex HighlightColorIndex { get => Font.HighlightColorIndex; set => Font.HighlightColorIndex = value; }
