@@ -82,6 +82,8 @@ namespace Microsoft.Office.Interop.Word
         public string StartupPath { get; set; } = Environment.CurrentDirectory;
         public MsoLanguageID Language => (MsoLanguageID)System.Globalization.CultureInfo.CurrentUICulture.LCID;
         public Dialogs Dialogs => new Dialogs(this);
+        /// <summary>Word's late-bound WordBasic commands (the ones the add-in calls).</summary>
+        public object WordBasic => new WordBasicCommands(this);
         public FontNames FontNames => new FontNames(() => new InstalledFontCollection().Families.Select(f => f.Name).ToList());
         public CaptionLabels CaptionLabels => new CaptionLabels(() => CaptionLabelNames.Select(n => new CaptionLabel(n)).ToList());
         internal readonly List<string> CaptionLabelNames = new List<string> { "Equation", "Figure", "Table" };
@@ -364,4 +366,19 @@ namespace Microsoft.Office.Interop.Word
     }
 
     public class CaptionLabels : WordCollection<CaptionLabel> { internal CaptionLabels(Func<IList<CaptionLabel>> s) : base(s, c => c.Name) { } }
+
+    /// <summary>The WordBasic commands the add-in calls through late binding.</summary>
+    public class WordBasicCommands
+    {
+        private readonly Application app;
+        internal WordBasicCommands(Application app) { this.app = app; }
+
+        /// <summary>Marks the active document as final and saves it.</summary>
+        public void MarkAsReadOnly()
+        {
+            var doc = app.ActiveDocument;
+            doc.Final = true;
+            doc.Save();
+        }
+    }
 }

@@ -90,7 +90,8 @@ namespace Microsoft.Office.Interop.Word
             Main = new Story(this, StoryKind.Main);
             SectionList.Add(new SectionData(this));
             Style.SeedBuiltIn(this);
-            props = new DocumentProperties(Enum.GetNames(typeof(WdBuiltInProperty)).Select(n => n.Substring("wdProperty".Length)));
+            // "Content status" has no WdBuiltInProperty constant; Word offers it by name only.
+            props = new DocumentProperties(Enum.GetNames(typeof(WdBuiltInProperty)).Select(n => n.Substring("wdProperty".Length)).Concat(new[] { "Content status" }));
             props[(int)WdBuiltInProperty.wdPropertyAuthor].Value = app.UserName;
         }
 
@@ -100,6 +101,12 @@ namespace Microsoft.Office.Interop.Word
         public string FullName => path.Length == 0 ? name : System.IO.Path.Combine(path, name);
         public bool Saved { get; set; } = true;
         public bool TrackRevisions { get; set; }
+        /// <summary>Marked as final (Word's "Mark as Final"): its content status is "Final".</summary>
+        public bool Final
+        {
+            get => Convert.ToString(props["Content status"].Value) == "Final";
+            set => props["Content status"].Value = value ? "Final" : "";
+        }
         public CommandBars CommandBars => app.CommandBars;
         public DocumentProperties BuiltInDocumentProperties => props;
         public Window ActiveWindow => window ?? (window = new Window(this));
