@@ -38,9 +38,14 @@ namespace WordHost
             string file = InstallFolder + "Authoring Pro.dll";
             if (!File.Exists(file))
                 throw new FileNotFoundException("The add-in is not installed (see README: install the Free edition).", file);
-            // The add-in's own types (its configuration, read with BinaryFormatter) are looked for by name.
+            // Assemblies asked for by name (the add-in's types in its configuration, read with BinaryFormatter; its
+            // resource reader) come from the add-in's folder, as VSTO gives each add-in its folder as its base.
             AppDomain.CurrentDomain.AssemblyResolve += (s, e) =>
-                AppDomain.CurrentDomain.GetAssemblies().FirstOrDefault(a => a.GetName().Name == new AssemblyName(e.Name).Name);
+            {
+                string name = new AssemblyName(e.Name).Name;
+                return AppDomain.CurrentDomain.GetAssemblies().FirstOrDefault(a => a.GetName().Name == name)
+                    ?? (File.Exists(InstallFolder + name + ".dll") ? Assembly.LoadFrom(InstallFolder + name + ".dll") : null);
+            };
             Assembly assembly = Assembly.LoadFrom(file);
             Type type = assembly.GetExportedTypes().First(t => typeof(AddIn).IsAssignableFrom(t) && !t.IsAbstract);
             var host = new Host((AddIn)Activator.CreateInstance(type));

@@ -14,7 +14,7 @@ namespace WordHost
     {
         private readonly Host host;
         private readonly FlowLayoutPanel tabBar = new FlowLayoutPanel { Dock = DockStyle.Top, Height = 30 };
-        private readonly FlowLayoutPanel ribbon = new FlowLayoutPanel { Dock = DockStyle.Top, Height = 150, AutoScroll = true, BorderStyle = BorderStyle.FixedSingle };
+        private readonly FlowLayoutPanel ribbon = new FlowLayoutPanel { Dock = DockStyle.Top, Height = 150, AutoScroll = true, WrapContents = false, BorderStyle = BorderStyle.FixedSingle };
         private readonly ListView paragraphs = new ListView { Dock = DockStyle.Fill, View = View.Details, FullRowSelect = true, HideSelection = false, MultiSelect = false };
         private readonly Panel panes = new Panel { Dock = DockStyle.Right, Width = 320, Visible = false };
         private RibbonTab shownTab;
@@ -23,7 +23,7 @@ namespace WordHost
         {
             this.host = host;
             Text = "Word (stand-in)";
-            ClientSize = new Size(1000, 700);
+            ClientSize = new Size(1260, 720);
             StartPosition = FormStartPosition.Manual;
             Location = new Point(0, 0);
             paragraphs.Columns.Add("Style", 160);
@@ -88,15 +88,25 @@ namespace WordHost
             if (shownTab == null) return;
             foreach (var group in shownTab.Groups.Where(g => g.Visible))
             {
-                var box = new GroupBox { Text = group.Label ?? group.Name, AutoSize = true, AutoSizeMode = AutoSizeMode.GrowAndShrink };
-                var flow = new FlowLayoutPanel { AutoSize = true, Dock = DockStyle.Fill, FlowDirection = FlowDirection.TopDown, WrapContents = true, MaximumSize = new Size(2000, 115) };
-                foreach (var c in group.Items) AddControl(flow, c);
-                box.Controls.Add(flow);
+                var buttons = new System.Collections.Generic.List<Control>();
+                foreach (var c in group.Items) AddControl(buttons, c);
+                // three to a column, as Word lays out small buttons
+                var box = new GroupBox { Text = group.Label ?? group.Name };
+                int x = 6, width = 0;
+                for (int i = 0; i < buttons.Count; i++)
+                {
+                    var b = buttons[i];
+                    b.Location = new Point(x, 18 + (i % 3) * 30);
+                    box.Controls.Add(b);
+                    width = Math.Max(width, b.PreferredSize.Width);
+                    if (i % 3 == 2 || i == buttons.Count - 1) { x += width + 4; width = 0; }
+                }
+                box.Size = new Size(Math.Max(x + 2, TextRenderer.MeasureText(box.Text, box.Font).Width + 16), 116);
                 ribbon.Controls.Add(box);
             }
         }
 
-        private void AddControl(FlowLayoutPanel flow, RibbonControl c)
+        private void AddControl(System.Collections.Generic.List<Control> flow, RibbonControl c)
         {
             if (!c.Visible) return;
             if (c is RibbonBox || c is RibbonButtonGroup)
@@ -122,7 +132,8 @@ namespace WordHost
                 b.Click += (s, e) => Fire(t.Name);
             }
             else if (c is RibbonButton) b.Click += (s, e) => Fire(c.Name);
-            flow.Controls.Add(b);
+            b.Size = b.PreferredSize;
+            flow.Add(b);
         }
 
         private void AddMenuItems(ToolStripItemCollection items, RibbonMenu menu)
@@ -180,14 +191,17 @@ namespace WordHost
         /// <summary>Shows the add-in's visible task panes in the right-hand column.</summary>
         private void DockPanes()
         {
+            panes.Visible = true;   // a pane in a hidden column would read as hidden
             foreach (var pane in host.AddIn.CustomTaskPanes)
             {
                 if (!(pane.Control.Parent is Form frame) || frame.Parent == panes) continue;
+                bool visible = frame.Visible;
                 frame.TopLevel = false;
                 frame.FormBorderStyle = FormBorderStyle.FixedToolWindow;
                 frame.Dock = DockStyle.Top;
                 frame.Height = Math.Max(300, frame.Height);
                 panes.Controls.Add(frame);
+                frame.Visible = visible;
             }
             panes.Visible = host.AddIn.CustomTaskPanes.Any(p => p.Visible);
         }
