@@ -13,9 +13,14 @@ Imports Microsoft.Win32
 ''' </summary>
 Public Module TestHome
     Public Const RegLocation As String = "SOFTWARE\torviVia\Authoring Pro"
-    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "AuthoringPro.Tests-home")
-    Private ReadOnly Profile As String = Root & "\tester"
-    Public ReadOnly AppData As String = Profile & "\AppData\Roaming"
+    ''' <summary>
+    ''' One per test process, so that runs side by side leave each other alone; removed at the end.
+    ''' </summary>
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "AuthoringPro.Tests-home-" & Process.GetCurrentProcess().Id)
+    ' Written with "/": Mono looks for the installed add-in's dllmap (Authoring Pro.dll.config) by the
+    ' path it was loaded from, and finds none in a path with "\".
+    Private ReadOnly Profile As String = Root & "/tester"
+    Public ReadOnly AppData As String = Profile & "/AppData/Roaming"
     ''' <summary>
     ''' The install folder; the Free install puts "Authoring Pro.dotm" here too.
     ''' </summary>
@@ -28,6 +33,12 @@ Public Module TestHome
         KeyHandler.GetField("user_store", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(Root, "registry-user"))
         KeyHandler.GetField("machine_store", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(Root, "registry-machine"))
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", AppData)
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                           Try
+                                                               Directory.Delete(Root, True)
+                                                           Catch ex As IOException
+                                                           End Try
+                                                       End Sub
     End Sub
 
     ''' <summary>
@@ -38,7 +49,7 @@ Public Module TestHome
         Registry.CurrentUser.DeleteSubKeyTree(RegLocation, False)
         If Directory.Exists(Profile) Then Directory.Delete(Profile, True)
         Directory.CreateDirectory(InstallFolder)
-        For Each File1 As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+        For Each File1 As String In Directory.GetFiles(Path.GetDirectoryName(GetType(TestHome).Assembly.Location))
             File.Copy(File1, InstallFolder & Path.GetFileName(File1), True)
         Next
         Dim Parameters As New StringDictionary
