@@ -133,14 +133,15 @@ namespace Microsoft.Office.Interop.Word
         public int Index => doc.Fields.ToList().IndexOf(this) + 1;
         public void Select() => Res.Select();
 
-        /// <summary>Recomputes the result from the model (page, sequence, reference ...); true if it could.</summary>
+        /// <summary>Recomputes the result from the model (page, sequence, reference ...); true if it could
+        /// (false when the result is Word's error text, e.g. a reference to a missing bookmark).</summary>
         public bool Update()
         {
             if (Locked) return false;
             string v = doc.Evaluate(this);
             if (v == null) return true;
             if (v != Res.Text) { int s = Res.start; int p = doc.Edit(Res.story, Res.start, Res.end, v); Res.SetRange(p, p + v.Length); Res.Gone = false; }
-            return true;
+            return !v.StartsWith("Error!");
         }
 
         /// <summary>Replaces the field by its result text.</summary>

@@ -127,8 +127,10 @@ namespace Microsoft.Office.Interop.Word
 
         public Paragraphs Paragraphs => new Paragraphs(() => story.SpansIn(start, end).Select(sp => new Paragraph(story, sp)).ToList(), story)
         { CountOf = () => story.SpansIn(start, end).Count, ItemAt = i => new Paragraph(story, story.SpansIn(start, end)[i - 1]) };
-        public Characters Characters => new Characters(() => Enumerable.Range(start, end - start).Select(i => new Range(story, i, i + 1)).ToList())
-        { CountOf = () => end - start, ItemAt = i => new Range(story, start + i - 1, start + i) };
+        /// <summary>An insertion point has one character, the one after it, as in Word.</summary>
+        public Characters Characters => new Characters(() => Enumerable.Range(start, CharsEnd - start).Select(i => new Range(story, i, i + 1)).ToList())
+        { CountOf = () => CharsEnd - start, ItemAt = i => new Range(story, start + i - 1, start + i) };
+        private int CharsEnd => end > start ? end : Math.Min(start + 1, story.Length);
         public Sections Sections => new Sections(() => Doc.SectionsOf(this).ToList());
         public Revisions Revisions => new Revisions(() => Doc.RevisionList.Where(r => r.Range.story == story && Overlaps(r.Range)).ToList());
         public Fields Fields => new Fields(() => Doc.FieldList.Where(f => f.Result.story == story && Within(f.Result)).OrderBy(f => f.Result.start).ToList(), Doc);
