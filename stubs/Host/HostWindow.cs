@@ -1,6 +1,6 @@
 // Stand-in for Word's window: the ribbon's visible tabs, groups, buttons, toggles and menus (label, image,
-// Enabled/Checked; a click fires them), the document's paragraphs with their styles (a row selects its
-// paragraph), the add-in's task panes docked at the right, and open/save of a document.
+// Enabled/Checked; a click fires them), the document's paragraphs with their styles (a row puts the insertion
+// point at its end), the add-in's task panes docked at the right, and open/save of a document.
 using System;
 using System.Drawing;
 using System.Linq;
@@ -18,6 +18,7 @@ namespace WordHost
         private readonly ListView paragraphs = new ListView { Dock = DockStyle.Fill, View = View.Details, FullRowSelect = true, HideSelection = false, MultiSelect = false };
         private readonly Panel panes = new Panel { Dock = DockStyle.Right, Width = 320, Visible = false };
         private RibbonTab shownTab;
+        private bool drawing;
 
         public HostWindow(Host host)
         {
@@ -30,8 +31,12 @@ namespace WordHost
             paragraphs.Columns.Add("Text", 700);
             paragraphs.SelectedIndexChanged += (s, e) =>
             {
-                if (paragraphs.SelectedIndices.Count == 1 && host.Document != null)
-                    host.Document.Paragraphs[paragraphs.SelectedIndices[0] + 1].Range.Select();
+                if (!drawing && paragraphs.SelectedIndices.Count == 1 && host.Document != null)
+                {
+                    // the insertion point at the end of the paragraph's text
+                    int end = host.Document.Paragraphs[paragraphs.SelectedIndices[0] + 1].Range.End - 1;
+                    host.Document.ActiveWindow.Selection.SetRange(end, end);
+                }
             };
             Controls.Add(paragraphs);
             Controls.Add(panes);
@@ -80,10 +85,11 @@ namespace WordHost
             foreach (var tab in tabs)
             {
                 var t = tab;
-                var b = new Button { Text = t.Label ?? t.Name, AutoSize = true, Name = t.Name, FlatStyle = t == shownTab ? FlatStyle.Flat : FlatStyle.Standard };
+                var b = new Button { Text = t.Label ?? t.Name, UseMnemonic = false, AutoSize = true, Name = t.Name, FlatStyle = t == shownTab ? FlatStyle.Flat : FlatStyle.Standard };
                 b.Click += (s, e) => { shownTab = t; RefreshAll(); };
                 tabBar.Controls.Add(b);
             }
+            var scrolled = ribbon.AutoScrollPosition;
             ribbon.Controls.Clear();
             if (shownTab == null) return;
             foreach (var group in shownTab.Groups.Where(g => g.Visible))
@@ -104,6 +110,7 @@ namespace WordHost
                 box.Size = new Size(Math.Max(x + 2, TextRenderer.MeasureText(box.Text, box.Font).Width + 16), 116);
                 ribbon.Controls.Add(box);
             }
+            ribbon.AutoScrollPosition = new Point(-scrolled.X, -scrolled.Y);
         }
 
         private void AddControl(System.Collections.Generic.List<Control> flow, RibbonControl c)
@@ -114,7 +121,7 @@ namespace WordHost
                 foreach (var child in Host.Children(c)) AddControl(flow, child);
                 return;
             }
-            var b = new Button { AutoSize = true, Name = c.Name, Enabled = c.Enabled, TextImageRelation = TextImageRelation.ImageBeforeText };
+            var b = new Button { AutoSize = true, UseMnemonic = false, Name = c.Name, Enabled = c.Enabled, TextImageRelation = TextImageRelation.ImageBeforeText };
             b.Text = c.ShowLabel ? c.Label : "";
             if (c.ShowImage) b.Image = Icon(c);
             if (b.Text == "" && b.Image == null) b.Text = c.ScreenTip ?? c.Name;
@@ -171,6 +178,7 @@ namespace WordHost
 
         private void DrawParagraphs()
         {
+            drawing = true;
             paragraphs.BeginUpdate();
             paragraphs.Items.Clear();
             var doc = host.Document;
@@ -186,6 +194,7 @@ namespace WordHost
                 }
             }
             paragraphs.EndUpdate();
+            drawing = false;
         }
 
         /// <summary>Shows the add-in's visible task panes in the right-hand column.</summary>
