@@ -96,9 +96,10 @@ Friend Class ucCommon
                         ImageCell.Value = ConvertImage.Convert(wdApp.ActiveDocument.CommandBars.GetImageMso( _
                                                 .OfficeImageID, 16, 16))
                     ElseIf .IconType = RibbonProperty.RibbonProperty_IconType.RibbonProperty_IconType_ImageFile Then
+                        ' The chosen file's name, whichever separator its path uses (the dialog gives "/" under Mono).
                         Dim ImageBasePath As String = Get_LoadTemplateFolderName() _
                                                         & My.Settings.LoadTemplateIcon _
-                                                        & .ImageFile.Substring(.ImageFile.LastIndexOf("\") + 1)
+                                                        & IO.Path.GetFileName(.ImageFile)
 
                         ' A file that already sits at its target path in the icon folder is used
                         ' as is, without a copy.
@@ -109,7 +110,7 @@ Friend Class ucCommon
                             Dim CNT As Integer = 2
                             While True
                                 If File.Exists(ImageBasePath) = True Then
-                                    Dim FileName As String = .ImageFile.Substring(.ImageFile.LastIndexOf("\") + 1)
+                                    Dim FileName As String = IO.Path.GetFileName(.ImageFile)
                                     FileName = FileName.Insert(FileName.LastIndexOf("."), "_" & CNT.ToString())
                                     ImageBasePath = Get_LoadTemplateFolderName() _
                                                         & My.Settings.LoadTemplateIcon _
@@ -128,7 +129,8 @@ Friend Class ucCommon
                                 End If
                             End While
                         End If
-                        ImageCell.Value = Image.FromFile(ImageBasePath)
+                        ' Read through the file API, which takes the path's "\" under Mono too (Image.FromFile does not).
+                        ImageCell.Value = Image.FromStream(New MemoryStream(File.ReadAllBytes(ImageBasePath)))
                         ' Only the file name is kept. The folder is added again when the row is
                         ' loaded.
                         Ribbon.ImageFileName = ImageBasePath.Substring(ImageBasePath.LastIndexOf("\") + 1)

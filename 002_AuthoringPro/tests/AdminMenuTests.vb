@@ -149,6 +149,32 @@ Public Class AdminMenuTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An image file chosen as a button's icon is copied into the configuration's icon folder and
+    ''' shown on the ribbon after the reload.
+    ''' </summary>
+    <Fact>
+    Public Sub EditConfig_IconFileCopiedIntoTheIconFolder()
+        Start()
+        Try
+            CreateConfig()
+            BehindTheLicence()
+            Dim Picture As String = Path.Combine(TestHome.Root, "logo.png")
+            Using b As New Drawing.Bitmap(16, 16)
+                b.Save(Picture, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            Using U As New User(User.EditHeading1("Chapter", "Heading 1", True), User.ChooseIconFile(Picture), User.Answer("No"))
+                Host.Click("btnEditConfig")
+                Assert.Equal(0, U.Left)
+            End Using
+            Assert.True(File.Exists(ConfigFolder & "/Icon/logo.png"))
+            BehindTheLicence()
+            Assert.NotNull(Host.Find("btnHeading1").Image)
+        Finally
+            Host.Stop()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Upload_CopiesTemplateAndConfigurationReadOnly()
         Start()
@@ -267,7 +293,7 @@ Public Class AdminMenuTests
     Private NotInheritable Class User
         Implements IDisposable
 
-        Private ReadOnly Steps As New Queue(Of Func(Of Form, Boolean))
+        Private ReadOnly Steps As New List(Of Func(Of Form, Boolean))
         Private ReadOnly Timer As New Timer With {.Interval = 100}
         Private Handled As Form
         Private Idle As Integer
@@ -275,7 +301,7 @@ Public Class AdminMenuTests
 
         Public Sub New(ByVal ParamArray Steps() As Func(Of Form, Boolean))
             For Each s In Steps
-                Me.Steps.Enqueue(s)
+                Me.Steps.Add(s)
             Next
             Current = Me
             AddHandler Timer.Tick, AddressOf Tick
@@ -297,17 +323,26 @@ Public Class AdminMenuTests
                 If f.Visible AndAlso f.Modal Then Top = f
             Next
             If Top Is Nothing OrElse Top Is Handled Then Exit Sub
+            ' A window no step takes would block the test: it is closed after five seconds.
             Idle += 1
-            ' A window no step expects would block the test: it is closed after some seconds.
-            If Steps.Count = 0 OrElse Idle > 100 Then
-                If Idle > 30 Then Seen.Add("unexpected " & Top.GetType.Name & " " & Top.Text) : Top.Close()
+            If Idle > 50 Then
+                Seen.Add("unexpected " & Top.GetType.Name & " " & Top.Text)
+                Idle = 0
+                Top.Close()
                 Exit Sub
             End If
-            Dim [Step] As Func(Of Form, Boolean) = Steps.Peek()
+            If Steps.Count = 0 Then Exit Sub
+            ' A step leaves the list while it runs: a window it opens goes to the next one.
+            Dim [Step] As Func(Of Form, Boolean) = Steps(0)
+            Steps.RemoveAt(0)
             Handled = Top
-            Idle = 0
             Top.BeginInvoke(New Action(Sub()
-                                           If [Step](Top) Then Steps.Dequeue() Else Handled = Nothing
+                                           If [Step](Top) Then
+                                               Idle = 0
+                                           Else
+                                               Steps.Insert(0, [Step])
+                                               Handled = Nothing
+                                           End If
                                        End Sub))
         End Sub
 
@@ -375,7 +410,7 @@ Public Class AdminMenuTests
         ''' In the template editor's first editor (the heading styles): gives the first button the label
         ''' and the style, saves and closes the editor.
         ''' </summary>
-        Public Shared Function EditHeading1(ByVal Label As String, ByVal Style As String) As Func(Of Form, Boolean)
+        Public Shared Function EditHeading1(ByVal Label As String, ByVal Style As String, Optional ByVal ChooseIcon As Boolean = False) As Func(Of Form, Boolean)
             Return Function(f As Form)
                        If f.GetType.Name <> "frmTemplateEditor" Then Return False
                        Current.Seen.Add(f.GetType.Name)
@@ -390,8 +425,24 @@ Public Class AdminMenuTests
                        Grid.BeginEdit(True)
                        CType(Grid.EditingControl, ComboBox).SelectedItem = Style
                        Grid.EndEdit()
+                       ' Icon (column 3): a click opens the icon dialog.
+                       If ChooseIcon Then Grid.GetType().GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(3, 0)})
                        CType(f.Controls.Find("btnSave", True)(0), Button).PerformClick()
                        f.Close()
+                       Return True
+                   End Function
+        End Function
+
+        ''' <summary>
+        ''' In the icon dialog, chooses an image file and clicks OK.
+        ''' </summary>
+        Public Shared Function ChooseIconFile(ByVal FileName As String) As Func(Of Form, Boolean)
+            Return Function(f As Form)
+                       If f.GetType.Name <> "frmSelectIcon" Then Return False
+                       Current.Seen.Add(f.GetType.Name)
+                       CType(f.Controls.Find("optImageFile", True)(0), RadioButton).Checked = True
+                       f.Controls.Find("txtImageFileName", True)(0).Text = FileName
+                       CType(f.Controls.Find("cmdOK", True)(0), Button).PerformClick()
                        Return True
                    End Function
         End Function
