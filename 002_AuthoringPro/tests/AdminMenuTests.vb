@@ -66,10 +66,11 @@ Public Class AdminMenuTests
     ''' A configuration made as New's No makes it (AuthoringPro_Config.Create), with the first heading
     ''' button shown (unlabelled, no style yet).
     ''' </summary>
-    Private Sub CreateConfig()
-        Directory.CreateDirectory(ConfigFolder & "\Icon")
+    Private Sub CreateConfig(Optional ByVal Folder As String = Nothing)
+        If Folder Is Nothing Then Folder = ConfigFolder
+        Directory.CreateDirectory(Folder & "\Icon")
         Dim Config As Object = Activator.CreateInstance(AddInType("AuthoringPro_Config"))
-        Config.Create(ConfigFile)
+        Config.Create(Folder & "\Template.config")
         Config.HeadingStyle(0).Ribbon.Visible = True
         Config.Save(True, False)
     End Sub
@@ -117,6 +118,26 @@ Public Class AdminMenuTests
             Assert.Equal(9, Config.HeadingStyle.Count)
             Assert.Equal(5, Config.Checker.Count)
             Assert.Equal("Report.dotx", Config.TemplateName)
+        Finally
+            Host.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewConfig_Yes_CopiesTheConfigurationOfAnotherTemplate()
+        Start()
+        Try
+            Dim Other As String = Path.Combine(Path.GetDirectoryName(Template), "Other")
+            File.WriteAllText(Other & ".dotx", "Normal" & vbTab & "Other template" & vbLf)
+            CreateConfig(Other)
+            File.WriteAllText(Other & "/Icon/logo.png", "icon")
+            BehindTheLicence()
+            Using U As New User(User.Answer("Yes"), User.ChooseFile(Other & ".dotx"), User.CloseForm("frmTemplateEditor"))
+                Host.Click("btnNewConfig")
+                Assert.Equal(0, U.Left)
+            End Using
+            Assert.Equal(File.ReadAllBytes(Other & "/Template.config"), File.ReadAllBytes(ConfigFolder & "/Template.config"))
+            Assert.Equal("icon", File.ReadAllText(ConfigFolder & "/Icon/logo.png"))
         Finally
             Host.Stop()
         End Try
@@ -346,8 +367,9 @@ Public Class AdminMenuTests
                                        End Sub))
         End Sub
 
-        Private Shared Function Field(ByVal o As Object, ByVal Name As String) As Object
-            Return o.GetType().GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+        Private Shared Function Field(ByVal o As Object, ByVal Name As String, Optional ByVal Type As Type = Nothing) As Object
+            Dim f As FieldInfo = If(Type, o.GetType()).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance)
+            Return If(f Is Nothing, Nothing, f.GetValue(o))
         End Function
 
         ''' <summary>
@@ -374,6 +396,20 @@ Public Class AdminMenuTests
                        If f.GetType.Name <> TypeName Then Return False
                        Current.Seen.Add(TypeName)
                        f.Close()
+                       Return True
+                   End Function
+        End Function
+
+        ''' <summary>
+        ''' In the file dialog, enters the file's name and clicks Open.
+        ''' </summary>
+        Public Shared Function ChooseFile(ByVal FileName As String) As Func(Of Form, Boolean)
+            Return Function(f As Form)
+                       Dim Dialog As Object = Field(f, "owner")
+                       If Not TypeOf Dialog Is FileDialog Then Return False
+                       Current.Seen.Add(f.Text)
+                       CType(Field(Dialog, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = FileName
+                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                        Return True
                    End Function
         End Function
