@@ -33,6 +33,8 @@ Public Module TestHome
         KeyHandler.GetField("user_store", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(Root, "registry-user"))
         KeyHandler.GetField("machine_store", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(Root, "registry-machine"))
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", AppData)
+        ' The add-in's user settings (My.Settings) are kept under local application data.
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Profile & "/AppData/Local")
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
                                                            Try
                                                                Directory.Delete(Root, True)

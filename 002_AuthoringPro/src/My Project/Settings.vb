@@ -14,6 +14,17 @@ Namespace My
             End Try
         End Function
 
+        ''' <summary>
+        ''' Mono's settings provider writes a setting still at its default as an empty value, which the
+        ''' next start reads instead of the default; each value is set again so that it is written as it is.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each Setting As System.Configuration.SettingsProperty In Properties
+                Me(Setting.Name) = Me(Setting.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
     End Class
 
 End Namespace
