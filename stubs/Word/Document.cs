@@ -666,10 +666,13 @@ namespace Microsoft.Office.Interop.Word
             link = doc.SectionList.Count > 0;
         }
 
+        /// <summary>Takes over the other's text, formatting and floating shapes (its own shapes go).</summary>
         internal void CopyFrom(HeaderFooter other)
         {
             link = other.link;
-            story.SetParagraphs(other.story.ParaSpans().Select((p, i) => (other.story.Paras[i].Style, other.story.Buf.Substring(p.Start, p.End - p.Start))).ToList());
+            story.CopyFrom(other.story);
+            doc.ShapeList.RemoveAll(s => s.Anchor0.story == story);
+            foreach (var s in doc.ShapeList.Where(s => s.Anchor0.story == other.story && !s.Anchor0.Gone).ToList()) doc.ShapeList.Add(s.CopyTo(story));
             PageNumbers.RestartNumberingAtSection = other.PageNumbers.RestartNumberingAtSection;
             PageNumbers.StartingNumber = other.PageNumbers.StartingNumber;
         }

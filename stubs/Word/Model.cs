@@ -316,6 +316,18 @@ namespace Microsoft.Office.Interop.Word
             Doc.OnChanged();
         }
 
+        /// <summary>Replaces the whole text with the other story's paragraphs, their formatting and runs.</summary>
+        internal void CopyFrom(Story other)
+        {
+            SetParagraphs(other.ParaSpans().Select((p, i) => (other.Paras[i].Style, other.Buf.Substring(p.Start, p.End - p.Start))).ToList());
+            for (int i = 0; i < Paras.Count && i < other.Paras.Count; i++)
+            {
+                Paras[i].Font.CopyFrom(other.Paras[i].Font);
+                Paras[i].Format.CopyFrom(other.Paras[i].Format);
+            }
+            foreach (var x in other.Runs.Where(x => !x.R.Gone && x.R.end > x.R.start).ToList()) NewRun(x.R.start, x.R.end, x.F.Own);
+        }
+
         /// <summary>Replaces the whole text with the given paragraphs (style, text ending in its mark).</summary>
         internal void SetParagraphs(IList<(string Style, string Text)> paras)
         {

@@ -269,6 +269,18 @@ namespace Microsoft.Office.Interop.Word
         public void Select() => Anchor0.Select();
         public void Delete() => doc.ShapeList.Remove(this);
 
+        /// <summary>A copy at the same place in another story (a header taking over the previous one's).</summary>
+        internal Shape CopyTo(Story story)
+        {
+            int p = Math.Min(Anchor0.start, story.Length - 1);
+            var s = new Shape(doc, new Range(story, p, p), Type, Source) { Name = Name, Left = Left, Top = Top, Width = Width, Height = Height, Orientation = Orientation };
+            s.TextFrame.Story.CopyFrom(TextFrame.Story);
+            s.TextFrame.MarginTop = TextFrame.MarginTop; s.TextFrame.MarginBottom = TextFrame.MarginBottom;
+            s.TextFrame.MarginLeft = TextFrame.MarginLeft; s.TextFrame.MarginRight = TextFrame.MarginRight;
+            s.WrapFormat.Type = WrapFormat.Type; s.Fill.Visible = Fill.Visible; s.Line.Visible = Line.Visible;
+            return s;
+        }
+
         /// <summary>Back into the text line at its anchor.</summary>
         public InlineShape ConvertToInlineShape()
         {

@@ -546,6 +546,7 @@ namespace Microsoft.Office.Interop.Word
         private Font typing;
         private Story typingStory;
         private int typingAt = -1, typingVersion;
+        private (Story, int, int) activeStart;
 
         private Font TypingFont()
         {
@@ -577,6 +578,7 @@ namespace Microsoft.Office.Interop.Word
         /// <summary>Types over the selection and leaves the insertion point after the text.</summary>
         public void TypeText(string Text)
         {
+            Text = Text?.Replace("\r\n", "\r"); // Word types CR LF as one paragraph mark
             var format = r.start == r.end ? TypingFont() : null;
             int p = Doc.Edit(r.story, r.start, r.end, Text ?? "");
             r.SetRange(p + (Text ?? "").Length, p + (Text ?? "").Length);
@@ -665,6 +667,14 @@ namespace Microsoft.Office.Interop.Word
             bool extend = Extend != null && Convert.ToInt32(Extend) == (int)WdMovementType.wdExtend;
             int anchor = dir > 0 ? r.start : r.end;
             int pos = dir > 0 ? r.end : r.start;
+            if (extend)
+            {
+                // Word extends at the active end: the end of a selection made, the start once an
+                // insertion point was extended to the left.
+                bool startActive = r.start == r.end ? dir < 0 : activeStart == (r.story, r.start, r.end);
+                anchor = startActive ? r.end : r.start;
+                pos = startActive ? r.start : r.end;
+            }
             int moved = 0;
             if (!extend && r.end > r.start && unit == WdUnits.wdCharacter) { pos = dir > 0 ? r.end : r.start; n--; moved++; }
             for (int i = 0; i < n; i++)
@@ -674,6 +684,7 @@ namespace Microsoft.Office.Interop.Word
                 pos = p; moved++;
             }
             if (extend) r.SetRange(Math.Min(anchor, pos), Math.Max(anchor, pos)); else r.SetRange(pos, pos);
+            activeStart = extend && pos < anchor ? (r.story, r.start, r.end) : default((Story, int, int));
             return moved;
         }
 
