@@ -104,6 +104,10 @@ namespace WordHost
         {
             AddIn.Stop();
             Application.Quit(false);
+            // The finalizers of what was shown run now: under Mono, Windows Forms/GDI+ crash when they
+            // run while a next start makes its windows.
+            GC.Collect();
+            GC.WaitForPendingFinalizers();
         }
     }
 }
