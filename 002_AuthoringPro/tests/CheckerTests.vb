@@ -390,6 +390,33 @@ Public Class CheckerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MessageBarClose_CancelsARunningCheck()
+        Start(Enumerable.Repeat(Line("Body", "A paragraph to check."), 400).ToArray)
+        Try
+            CheckBodyFontSize()
+            Dim Pane As Object = OpenPane()
+            ' The user closes the message bar while the check shows its progress there.
+            Dim Clicker As New Timer With {.Interval = 50}
+            AddHandler Clicker.Tick, Sub()
+                                         For Each Bar As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Name = "frmMessageBar" AndAlso f.Visible)
+                                             Dim Close As LinkLabel = CType(Bar.Controls.Find("llblClose", True)(0), LinkLabel)
+                                             If Close.Visible Then GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Close, New Object() {New LinkLabelLinkClickedEventArgs(Close.Links(0))})
+                                         Next
+                                     End Sub
+            Using U As New User("OK", "OK")
+                Clicker.Start()
+                Click(Pane, "btnCheck")
+                Clicker.Dispose()
+                Assert.Equal(CStr(AddInType("My.Resources.AP_ErrorMessage").GetProperty("String91", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)), U.Seen(1))
+            End Using
+            Assert.Equal(0, List(Pane).Items.Count)
+            Assert.True(Host.Application.Visible)
+        Finally
+            Host.Stop()
+        End Try
+    End Sub
+
     ' ---- the rules the checkers rest on -----------------------------------------------------------
 
     ''' <summary>
