@@ -166,7 +166,7 @@ Public Class CheckerTests
     ''' <summary>
     ''' Answers the modal windows as they come up: a step is a button's text, or "text|button" to type
     ''' the text into the window's box first. Seen holds the message boxes' texts and other windows'
-    ''' titles.
+    ''' type names.
     ''' </summary>
     Private NotInheritable Class User
         Implements IDisposable
@@ -186,7 +186,7 @@ Public Class CheckerTests
             If Top Is Nothing OrElse Handled.Contains(Top) Then Exit Sub
             Handled.Add(Top)
             Dim Text As FieldInfo = Top.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Seen.Add(If(Text Is Nothing, Top.Text, CStr(Text.GetValue(Top))))
+            Seen.Add(If(Text Is Nothing, Top.GetType.Name, CStr(Text.GetValue(Top))))
             ' A window no step expects is closed, so that the test fails instead of waiting.
             If Steps.Count = 0 Then Seen(Seen.Count - 1) = "unexpected: " & Seen.Last : Top.Close() : Exit Sub
             Dim Parts As String() = Steps.Dequeue.Split("|"c)
@@ -227,8 +227,12 @@ Public Class CheckerTests
             NoChecks(Heading, New HashSet(Of Object))
             Heading.Invalid = True : Heading.StyleName = "Heading 1"
             Config.Checker(0).Style.CheckerStyle.Add(Heading)
+            Config.Checker(0).CheckStartType = 0
             Dim Pane As Object = OpenPane()
-            Check(Pane)
+            Using U As New User("OK")
+                Click(Pane, "btnCheck")
+                Assert.Equal({"frmSelectChecker"}, U.Seen)
+            End Using
 
             Assert.Equal({"TF_Converter_Font_FontSize", "TF_Converter_ExceptionStyle"}, Kinds(Pane))
             Dim Font As Object = Findings(Pane)(0), Style As Object = Findings(Pane)(1)
