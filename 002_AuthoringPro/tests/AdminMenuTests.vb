@@ -24,6 +24,8 @@ Public Class AdminMenuTests
     ''' </summary>
     Private Sub Start()
         TestHome.InstallFree()
+        ' A file dialog given no folder starts on the desktop, which must exist.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", TestHome.Root)
         Dim Folder As String = Path.Combine(TestHome.Root, "tpl" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Folder)
         Template = Path.Combine(Folder, "Report.dotx")
@@ -66,14 +68,15 @@ Public Class AdminMenuTests
     ''' A configuration made as New's No makes it (AuthoringPro_Config.Create), with the first heading
     ''' button shown (unlabelled, no style yet).
     ''' </summary>
-    Private Sub CreateConfig(Optional ByVal Folder As String = Nothing)
+    Private Function CreateConfig(Optional ByVal Folder As String = Nothing) As Object
         If Folder Is Nothing Then Folder = ConfigFolder
         Directory.CreateDirectory(Folder & "\Icon")
         Dim Config As Object = Activator.CreateInstance(AddInType("AuthoringPro_Config"))
         Config.Create(Folder & "\Template.config")
         Config.HeadingStyle(0).Ribbon.Visible = True
         Config.Save(True, False)
-    End Sub
+        Return Config
+    End Function
 
     Private Function AddInType(ByVal Name As String) As Type
         Return Ribbon.GetType().Assembly.GetType("Authoring_Pro." & Name, True)
@@ -96,10 +99,8 @@ Public Class AdminMenuTests
         Return ""
     End Function
 
-    Private Shared Function Mode(ByVal FileName As String) As String
-        Using p As Process = Process.Start(New ProcessStartInfo("stat", "-c %a """ & FileName.Replace("\", "/") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Return p.StandardOutput.ReadToEnd.Trim
-        End Using
+    Private Shared Function IsReadOnly(ByVal FileName As String) As Boolean
+        Return (File.GetAttributes(FileName) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly
     End Function
 
     <Fact>
@@ -196,6 +197,34 @@ Public Class AdminMenuTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The editor's Import takes the ticked parts of another configuration; Save keeps them.
+    ''' </summary>
+    <Fact>
+    Public Sub EditConfig_ImportsTheTickedPartsOfAnotherConfiguration()
+        Start()
+        Try
+            CreateConfig()
+            Dim Other As String = Path.Combine(Path.GetDirectoryName(Template), "Other")
+            Dim OtherConfig As Object = CreateConfig(Other)
+            OtherConfig.HeadingStyle(0).Ribbon.LabelName = "Part"
+            OtherConfig.HeadingStyle(0).StyleName = "Heading 1"
+            OtherConfig.BodyStyle(0).Ribbon.LabelName = "Body"
+            OtherConfig.Save(True, False)
+            BehindTheLicence()
+            Using U As New User(User.ImportInEditor(), User.ChooseFile(Other & "/Template.config"), User.TickImport(0, 0), User.Answer("No"))
+                Host.Click("btnEditConfig")
+                Assert.Equal(0, U.Left)
+            End Using
+            BehindTheLicence()
+            Assert.Equal("Part", Host.Find("btnHeading1").Label)
+            Dim Saved As Object = Activator.CreateInstance(AddInType("AuthoringPro_Config"), New Object() {ConfigFile, False})
+            Assert.Null(Saved.BodyStyle(0).Ribbon.LabelName)
+        Finally
+            Host.Stop()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Upload_CopiesTemplateAndConfigurationReadOnly()
         Start()
@@ -210,9 +239,9 @@ Public Class AdminMenuTests
                 Assert.Equal(0, U.Left)
             End Using
             Assert.Equal(File.ReadAllText(Template), File.ReadAllText(Target & "/Report.dotx"))
-            Assert.Equal("444", Mode(Target & "/Report.dotx"))
+            Assert.True(IsReadOnly(Target & "/Report.dotx"))
             Assert.True(File.Exists(Target & "/Report/Template.config"))
-            Assert.Equal("444", Mode(Target & "/Report/Template.config"))
+            Assert.True(IsReadOnly(Target & "/Report/Template.config"))
             Assert.Equal(Text("AP_Message", "String12"), MessageBarText())
         Finally
             Host.Stop()
@@ -232,7 +261,7 @@ Public Class AdminMenuTests
                 Assert.Equal(0, U.Left)
             End Using
             Assert.Equal(Before, Directory.GetFileSystemEntries(Path.GetDirectoryName(Template)))
-            Assert.Equal("644", Mode(Template))
+            Assert.False(IsReadOnly(Template))
         Finally
             Host.Stop()
         End Try
@@ -347,7 +376,7 @@ Public Class AdminMenuTests
             ' A window no step takes would block the test: it is closed after five seconds.
             Idle += 1
             If Idle > 50 Then
-                Seen.Add("unexpected " & Top.GetType.Name & " " & Top.Text)
+                Seen.Add("unexpected " & Top.GetType.Name & " " & Top.Text & " " & CStr(Field(Top, "msgbox_text")))
                 Idle = 0
                 Top.Close()
                 Exit Sub
@@ -410,6 +439,33 @@ Public Class AdminMenuTests
                        Current.Seen.Add(f.Text)
                        CType(Field(Dialog, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = FileName
                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                       Return True
+                   End Function
+        End Function
+
+        ''' <summary>
+        ''' In the template editor: Import (its dialogs go to the next steps), then Save and close.
+        ''' </summary>
+        Public Shared Function ImportInEditor() As Func(Of Form, Boolean)
+            Return Function(f As Form)
+                       If f.GetType.Name <> "frmTemplateEditor" Then Return False
+                       Current.Seen.Add(f.GetType.Name)
+                       CType(f.Controls.Find("btnImport", True)(0), Button).PerformClick()
+                       CType(f.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                       f.Close()
+                       Return True
+                   End Function
+        End Function
+
+        ''' <summary>
+        ''' In the import dialog, ticks one part (group, item) and clicks OK.
+        ''' </summary>
+        Public Shared Function TickImport(ByVal Group As Integer, ByVal Item As Integer) As Func(Of Form, Boolean)
+            Return Function(f As Form)
+                       If f.GetType.Name <> "frmConfigImporter" Then Return False
+                       Current.Seen.Add(f.GetType.Name)
+                       CType(f.Controls.Find("tvImportName", True)(0), TreeView).Nodes(Group).Nodes(Item).Checked = True
+                       CType(f.Controls.Find("cmdOK", True)(0), Button).PerformClick()
                        Return True
                    End Function
         End Function
