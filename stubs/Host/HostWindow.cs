@@ -28,7 +28,8 @@ namespace WordHost
             StartPosition = FormStartPosition.Manual;
             Location = new Point(0, 0);
             paragraphs.Columns.Add("Style", 160);
-            paragraphs.Columns.Add("Text", 700);
+            paragraphs.Columns.Add("Text", 520);
+            paragraphs.Columns.Add("Section (at its first paragraph)", 560);
             paragraphs.SelectedIndexChanged += (s, e) =>
             {
                 if (!drawing && paragraphs.SelectedIndices.Count == 1 && host.Document != null)
@@ -184,17 +185,30 @@ namespace WordHost
             var doc = host.Document;
             if (doc != null)
             {
-                int at = doc.ActiveWindow.Selection.Start;
+                int at = doc.ActiveWindow.Selection.Start, section = 0;
                 foreach (Word.Paragraph p in doc.Paragraphs)
                 {
                     var r = p.Range;
-                    var item = new ListViewItem(new[] { Convert.ToString(p.Style), r.Text.TrimEnd('\r', '\f') });
+                    var s = r.Sections[1];
+                    var item = new ListViewItem(new[] { Convert.ToString(p.Style), r.Text.TrimEnd('\r', '\f'), s.Index == section ? "" : SectionText(s) });
+                    section = s.Index;
                     paragraphs.Items.Add(item);
                     if (at >= r.Start && at < r.End) item.Selected = true;
                 }
             }
             paragraphs.EndUpdate();
             drawing = false;
+        }
+
+        /// <summary>Number, orientation, margins (top/bottom/left/right), the header's text and its text boxes' texts.</summary>
+        private static string SectionText(Word.Section s)
+        {
+            var ps = s.PageSetup;
+            var h = s.Headers[Word.WdHeaderFooterIndex.wdHeaderFooterPrimary];
+            string boxes = string.Concat(h.Shapes.Cast<Word.Shape>().Select(b => " [box: " + b.TextFrame.TextRange.Text.Trim('\r') + "]"));
+            return s.Index + " " + (ps.Orientation == Word.WdOrientation.wdOrientLandscape ? "landscape" : "portrait")
+                + ", margins " + ps.TopMargin + "/" + ps.BottomMargin + "/" + ps.LeftMargin + "/" + ps.RightMargin
+                + ", header" + (h.LinkToPrevious ? " (linked)" : "") + ": " + h.Range.Text.Trim('\r') + boxes;
         }
 
         /// <summary>Shows the add-in's visible task panes in the right-hand column.</summary>
