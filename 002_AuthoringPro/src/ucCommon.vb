@@ -129,8 +129,8 @@ Friend Class ucCommon
                                 End If
                             End While
                         End If
-                        ' Read through the file API, which takes the path's "\" under Mono too (Image.FromFile does not).
-                        ImageCell.Value = Image.FromStream(New MemoryStream(File.ReadAllBytes(ImageBasePath)))
+                        ' The full path has the system's separators (under Mono Image.FromFile takes no "\").
+                        ImageCell.Value = Image.FromFile(Path.GetFullPath(ImageBasePath))
                         ' Only the file name is kept. The folder is added again when the row is
                         ' loaded.
                         Ribbon.ImageFileName = ImageBasePath.Substring(ImageBasePath.LastIndexOf("\") + 1)

@@ -81,32 +81,6 @@ Public Class AdminMenuTests
     End Sub
 
     ''' <summary>
-    ''' An image file chosen as a button's icon is copied into the configuration's icon folder and
-    ''' shown on the ribbon after the reload.
-    ''' </summary>
-    <Fact>
-    Public Sub EditConfig_IconFileCopiedIntoTheIconFolder()
-        Start()
-        Try
-            CreateConfig()
-            BehindTheLicence()
-            Dim Picture As String = Path.Combine(TestHome.Root, "logo.png")
-            Using b As New Drawing.Bitmap(16, 16)
-                b.Save(Picture, Drawing.Imaging.ImageFormat.Png)
-            End Using
-            Using U As New User(User.EditHeading1("Chapter", "Heading 1", True), User.ChooseIconFile(Picture), User.Answer("No"))
-                Host.Click("btnEditConfig")
-                Assert.Equal(0, U.Left)
-            End Using
-            Assert.True(File.Exists(ConfigFolder & "/Icon/logo.png"))
-            BehindTheLicence()
-            Assert.NotNull(Host.Find("btnHeading1").Image)
-        Finally
-            Host.Stop()
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' The editor's Import takes the ticked parts of another configuration; Save keeps them.
     ''' </summary>
     <Fact>

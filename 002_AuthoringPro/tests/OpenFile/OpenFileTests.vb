@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 Imports Xunit
 
 ''' <summary>
-''' View and Help of the admin menu. Mono opens a document file only through a viewer; without one
+''' View and Help of the admin menu, and an icon file chosen in the editor. Mono opens a document file only through a viewer; without one
 ''' (as here) the file is not shown and the message bar names the file that was handed on.
 ''' </summary>
 Public Class OpenFileTests
@@ -11,7 +11,7 @@ Public Class OpenFileTests
 
     ''' <summary>
     ''' One run of the host: the views written where missing and opened, then the help page of each
-    ''' language. It ends without the host's collection of garbage (see the project file).
+    ''' language. The tests here end without the host's collection of garbage (see the project file).
     ''' </summary>
     <Fact>
     Public Sub ViewConfigAndHelp_OpenTheirFiles()
@@ -32,5 +32,32 @@ Public Class OpenFileTests
         Next
         Host.AddIn.Stop()
         Host.Application.Quit(False)
+    End Sub
+
+    ''' <summary>
+    ''' An image file chosen as a button's icon is copied into the configuration's icon folder and
+    ''' shown on the ribbon after the reload.
+    ''' </summary>
+    <Fact>
+    Public Sub EditConfig_IconFileCopiedIntoTheIconFolder()
+        Start()
+        Try
+            CreateConfig()
+            BehindTheLicence()
+            Dim Picture As String = Path.Combine(TestHome.Root, "logo.png")
+            Using b As New Drawing.Bitmap(16, 16)
+                b.Save(Picture, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            Using U As New User(User.EditHeading1("Chapter", "Heading 1", True), User.ChooseIconFile(Picture), User.Answer("No"))
+                Host.Click("btnEditConfig")
+                Assert.Equal(0, U.Left)
+            End Using
+            Assert.True(File.Exists(ConfigFolder & "/Icon/logo.png"))
+            BehindTheLicence()
+            Assert.NotNull(Host.Find("btnHeading1").Image)
+        Finally
+            Host.AddIn.Stop()
+            Host.Application.Quit(False)
+        End Try
     End Sub
 End Class
