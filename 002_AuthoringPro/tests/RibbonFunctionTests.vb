@@ -179,6 +179,7 @@ Public Class RibbonFunctionTests
 
     <Fact>
     Public Sub CustomButton_MacroTheTemplateLacks_ShowsTheMacroError()
+        TestHome.InstallFree() ' the copy is made from the installed template
         Dim Host As Host = StartWithNewDocument(TemplateCopyWithoutMacros())
         Try
             Host.Click("btnCustom1")

@@ -1,0 +1,29 @@
+#!/usr/bin/env bash
+# Builds every project and runs every test project: the README's test command, which .ci/run runs.
+# Each test (each test method, with all its cases) runs in a test host of its own: Mono 6.8 aborts a
+# test host that has started and stopped the add-in with its Windows Forms many times over (SGen
+# "no object of size ..." in a collection). Should a test host crash all the same, that test, and only
+# such a test, is run again, five times at most. A failed test is not run again.
+set -u
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+dotnet build AuthoringPro.slnx -nologo -v q || exit 1
+passed=0; failed=0; crashed=0
+log=$(mktemp)
+for project in $(dotnet sln AuthoringPro.slnx list | grep -E '\.Tests\.(cs|vb)proj$'); do
+  tests=$(dotnet test "$project" --no-build --list-tests 2>/dev/null |
+    awk '/^    [A-Za-z_]/ { n = $1; sub(/\(.*/, "", n); print n }' | sort -u)
+  for test in $tests; do
+    for try in 1 2 3 4 5; do
+      xvfb-run -a dotnet test "$project" --no-build --filter "FullyQualifiedName=$test" 2>&1 | tee "$log"
+      grep -q "Test host process crashed" "$log" || break
+      echo "test.sh: the test host of $test crashed (try $try)"
+    done
+    if grep -q "Test host process crashed" "$log"; then crashed=$((crashed + 1)); fi
+    p=$(grep -oE 'Passed: +[0-9]+' "$log" | tail -1 | grep -oE '[0-9]+'); f=$(grep -oE 'Failed: +[0-9]+' "$log" | tail -1 | grep -oE '[0-9]+')
+    passed=$((passed + ${p:-0})); failed=$((failed + ${f:-0}))
+  done
+done
+rm -f "$log"
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ] && [ "$crashed" -eq 0 ] && [ "$passed" -gt 0 ]
