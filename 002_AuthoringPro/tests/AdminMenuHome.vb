@@ -22,8 +22,6 @@ Public MustInherit Class AdminMenuHome
     ''' </summary>
     Protected Sub Start()
         TestHome.InstallFree()
-        ' A file dialog given no folder starts on the desktop, which must exist.
-        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", TestHome.Root)
         Dim Folder As String = Path.Combine(TestHome.Root, "tpl" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Folder)
         Template = Path.Combine(Folder, "Report.dotx")

@@ -86,6 +86,8 @@ Public Class AdminMenuTests
     <Fact>
     Public Sub EditConfig_ImportsTheTickedPartsOfAnotherConfiguration()
         Start()
+        ' The import's file dialog is given no folder: it starts on the desktop, which must exist.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", TestHome.Root)
         Try
             CreateConfig()
             Dim Other As String = Path.Combine(Path.GetDirectoryName(Template), "Other")
@@ -104,6 +106,7 @@ Public Class AdminMenuTests
             Dim Saved As Object = Activator.CreateInstance(AddInType("AuthoringPro_Config"), New Object() {ConfigFile, False})
             Assert.Null(Saved.BodyStyle(0).Ribbon.LabelName)
         Finally
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Nothing)
             Host.Stop()
         End Try
     End Sub
