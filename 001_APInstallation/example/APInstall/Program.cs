@@ -20,6 +20,12 @@ namespace APInstall
       "APInstall uninstall <edition>\n" +
       "Other parameters: RegLocation, RoamingSubDir, TargetDir (defaults: the install folder).";
 
+    // The editions an installer package is made for (those Setup knows); the add-in's own names are none.
+    static readonly string[] Editions = { "FreeEdition", "DemoFull", "DemoHomeTrial", "DemoProfessionalTrial",
+      "DemoProfessionalFull", "DemoPerfectTrial", "DemoPerfectFull", "HomeTrial", "ProfessionalTrial", "PerfectTrial",
+      "ProfessionalFull", "PerfectFull", "BaseHomeTrial", "BaseProfessionalTrial", "BasePerfectTrial",
+      "BaseProfessionalFull", "BasePerfectFull" };
+
     static int Main(string[] args)
     {
       if (args.Length == 0)
@@ -46,6 +52,8 @@ namespace APInstall
 
       try
       {
+        if (EditionName != null && Array.IndexOf(Editions, EditionName) < 0)
+          throw new ArgumentException("There is no installer package for the edition " + EditionName + ".");
         Checker.EditionType Edition = EditionName == null ? Checker.EditionType.LC_Free : (Checker.EditionType)Enum.Parse(typeof(Checker.EditionType), EditionName);
         switch (args[0])
         {
