@@ -360,7 +360,8 @@ Partial Public Class rbAuthoringPro
         Dim Edition As AP_Licence.Checker.EditionType = AP_Licence.Checker.Edition
         Dim msg As String = AP_Common.Get_ProductName() + " " + AP_Common.Get_ProgramVersion() + vbCrLf + AP_Common.Get_CompanyName() + vbCrLf + vbCrLf
 
-        msg += String.Format(My.Resources.AP_Message.About_Edition, Edition.ToString())
+        ' The licence's own name, the first of the names that the edition goes by.
+        msg += String.Format(My.Resources.AP_Message.About_Edition, GetType(AP_Licence.Checker.EditionType).GetFields(System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.Static).First(Function(f) f.GetValue(Nothing).Equals(Edition)).Name)
         Try
             Licence.Check_Licence(Edition)
         Catch ex As Exception
