@@ -373,6 +373,15 @@ namespace Microsoft.Office.Interop.Word
         private readonly Application app;
         internal WordBasicCommands(Application app) { this.app = app; }
 
+        /// <summary>Takes out the cover page inserted from a building block, if the active document has one.</summary>
+        public void RemoveCoverPage()
+        {
+            var doc = app.ActiveDocument;
+            var r = doc.CoverPage;
+            doc.CoverPage = null;
+            if (r != null && !r.Gone && r.end > r.start) doc.Edit(r.story, r.start, r.end, "");
+        }
+
         /// <summary>Marks the active document as final and saves it.</summary>
         public void MarkAsReadOnly()
         {

@@ -5,7 +5,8 @@
 //   #style <name><TAB><type><TAB><base><TAB><next><TAB><list level><TAB><number format><TAB><font><TAB><paragraph format>
 //   #property <name><TAB><value>            a built-in document property
 //   #variable <name><TAB><value>            a document variable
-//   #buildingblock <type><TAB><category><TAB><name><TAB><description>   then paragraph lines up to #end
+//   #buildingblock <type><TAB><category><TAB><name><TAB><description>   then paragraph lines (and #field lines at
+//                                           offsets in the block's text) up to #end
 //   #header <index><TAB><linked 0/1>        then paragraph lines up to #end (of the current section)
 //   #footer <index><TAB><linked 0/1>        likewise
 //   #section <page setup><TAB><restart 0/1><TAB><starting number>   ends a section (a section break when text follows)
@@ -109,12 +110,19 @@ namespace Microsoft.Office.Interop.Word
                     case "#footer":
                     {
                         var paras = new List<(string, string)>();
-                        while (++i < lines.Length && lines[i] != "#end") paras.Add(ParaLine(lines[i]));
+                        var fields = new List<(int, int, string)>();
+                        while (++i < lines.Length && lines[i] != "#end")
+                        {
+                            // a building block's #field lines give its fields, at offsets in the block's text
+                            if (lines[i].StartsWith("#field ")) { var w = lines[i].Substring(7).Split(new[] { '\t' }, 2); var n = w[0].Split(' '); fields.Add((int.Parse(n[0]), int.Parse(n[1]), w.Length > 1 ? w[1] : "")); }
+                            else paras.Add(ParaLine(lines[i]));
+                        }
                         var a = Args(rest, 4);
                         if (key == "#buildingblock")
                         {
                             var bb = new BuildingBlock(doc, (WdBuildingBlockTypes)Enum.Parse(typeof(WdBuildingBlockTypes), a[0]), a[1], a[2], a[3]);
                             bb.Paras.AddRange(paras);
+                            bb.Fields.AddRange(fields);
                             doc.BuildingBlockList.Add(bb);
                         }
                         else hf.Add((key == "#header", int.Parse(a[0]), a[1] == "1", paras));
@@ -234,6 +242,7 @@ namespace Microsoft.Office.Interop.Word
             {
                 sb.Append("#buildingblock ").Append(string.Join("\t", b.TypeId, b.CategoryName, b.Name, b.Description)).Append('\n');
                 foreach (var p in b.Paras) sb.Append(p.Style).Append('\t').Append(Escape(p.Text.TrimEnd('\r'))).Append('\n');
+                foreach (var f in b.Fields) sb.Append("#field ").Append(f.Start).Append(' ').Append(f.End).Append('\t').Append(f.Code).Append('\n');
                 sb.Append("#end\n");
             }
             var spans = doc.SectionSpans();

@@ -75,6 +75,8 @@ namespace Microsoft.Office.Interop.Word
         internal readonly List<Footnote> EndnoteList = new List<Footnote>();
         internal readonly Dictionary<string, string> Macros = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
         internal readonly List<BuildingBlock> BuildingBlockList = new List<BuildingBlock>();
+        /// <summary>The cover page inserted last from a building block (WordBasic.RemoveCoverPage takes it out).</summary>
+        internal Range CoverPage;
         internal string TemplatePath = "";
         internal string path = "", name;
         internal bool IsTemplate;
@@ -141,7 +143,7 @@ namespace Microsoft.Office.Interop.Word
         public Range Range(object Start = null, object End = null) =>
             new Range(Main, Start == null ? 0 : Convert.ToInt32(Start), End == null ? Main.Length : Convert.ToInt32(End));
 
-        public Fields Fields => new Fields(() => FieldList.Where(f => f.Result.story == Main && !f.Result.Gone).OrderBy(f => f.Result.start).ToList(), this);
+        public Fields Fields => new Fields(() => FieldList.Where(f => f.Result.story == Main && !f.Res.Gone).OrderBy(f => f.Result.start).ToList(), this);
         public Tables Tables => new Tables(() => TableList.Where(t => !t.Range.Gone).OrderBy(t => t.Range.start).ToList());
         public InlineShapes InlineShapes => new InlineShapes(() => InlineShapeList.Where(s => s.Range.story == Main && !s.Range.Gone).OrderBy(s => s.Range.start).ToList());
         public Shapes Shapes => new Shapes(() => ShapeList.Where(s => s.Anchor.story == Main && !s.Anchor.Gone).ToList(), this, Main);
@@ -153,8 +155,8 @@ namespace Microsoft.Office.Interop.Word
         public Endnotes Endnotes => new Endnotes(() => EndnoteList.Where(f => !f.Reference.Gone).OrderBy(f => f.Reference.start).Cast<Endnote>().ToList());
         public ListParagraphs ListParagraphs => new ListParagraphs(() => Main.ParaSpans().Where((p, i) => !Main.Paras[i].NoList && FindStyle(Main.Paras[i].Style)?.ListTemplate != null).Select(p => new Paragraph(Main, p)).ToList());
         /// <summary>TOC fields without a \c switch are tables of contents; with \c, tables of figures.</summary>
-        public TablesOfContents TablesOfContents => new TablesOfContents(() => FieldList.Where(f => !f.Result.Gone && f.Type == WdFieldType.wdFieldTOC && !f.Code.Text.Contains("\\c")).ToList());
-        public TablesOfFigures TablesOfFigures => new TablesOfFigures(() => FieldList.Where(f => !f.Result.Gone && f.Type == WdFieldType.wdFieldTOC && f.Code.Text.Contains("\\c")).ToList());
+        public TablesOfContents TablesOfContents => new TablesOfContents(() => FieldList.Where(f => !f.Res.Gone && f.Type == WdFieldType.wdFieldTOC && !f.Code.Text.Contains("\\c")).ToList());
+        public TablesOfFigures TablesOfFigures => new TablesOfFigures(() => FieldList.Where(f => !f.Res.Gone && f.Type == WdFieldType.wdFieldTOC && f.Code.Text.Contains("\\c")).ToList());
         /// <summary>No spelling or grammar checker here: the lists are empty.</summary>
         public ProofreadingErrors SpellingErrors => new ProofreadingErrors(() => new List<Range>());
         public ProofreadingErrors GrammaticalErrors => new ProofreadingErrors(() => new List<Range>());
@@ -481,7 +483,7 @@ namespace Microsoft.Office.Interop.Word
                     int si = args.IndexOf("\\s"), level = si > 0 && si + 1 < args.Count && int.TryParse(args[si + 1], out int l) ? l : 0;
                     var heads = level == 0 ? null : Enumerable.Range(0, Main.Paras.Count).Where(i => OutlineLevelOf(Main, i) <= level).ToList();
                     int lastHead = -1;
-                    foreach (var g in FieldList.Where(x => x.Result.story == Main && !x.Result.Gone).OrderBy(x => x.Result.start))
+                    foreach (var g in FieldList.Where(x => x.Result.story == Main && !x.Res.Gone).OrderBy(x => x.Result.start))
                     {
                         var a = Tokens(g.Code.Text);
                         if (a.Count < 2 || !a[0].Equals("SEQ", StringComparison.OrdinalIgnoreCase) || !a[1].Equals(args[1], StringComparison.OrdinalIgnoreCase)) continue;
@@ -502,7 +504,7 @@ namespace Microsoft.Office.Interop.Word
                 case "PAGEREF":
                 case "NOTEREF":
                 {
-                    var b = args.Count > 1 ? BookmarkList.FirstOrDefault(x => x.Name.Equals(args[1], StringComparison.OrdinalIgnoreCase)) : null;
+                    var b = args.Count > 1 ? BookmarkList.FirstOrDefault(x => !x.Range0.Gone && x.Name.Equals(args[1], StringComparison.OrdinalIgnoreCase)) : null;
                     if (b == null) return "Error! Reference source not found.";
                     string where = b.Range.start < at ? "above" : "below";
                     string res;
@@ -541,6 +543,28 @@ namespace Microsoft.Office.Interop.Word
                         if (Main.Paras[i].Style.Equals(styleName, StringComparison.OrdinalIgnoreCase)) return refText(i);
                     return "Error! No text of specified style in document.";
                 }
+                case "TOC":
+                {
+                    // \o "1-3": headings of those outline levels; \c "Figure": the captions of that label
+                    int ci = args.IndexOf("\\c"), oi = args.IndexOf("\\o");
+                    string label = ci > 0 && ci + 1 < args.Count ? args[ci + 1] : null;
+                    var range = oi > 0 && oi + 1 < args.Count ? args[oi + 1].Split('-') : new[] { "1", "9" };
+                    int from = int.Parse(range[0]), to = int.Parse(range[range.Length - 1]);
+                    var spans = Main.ParaSpans();
+                    var texts = new List<string>();
+                    f.EntryStyles = new List<string>();
+                    for (int i = 0; i < spans.Count; i++)
+                    {
+                        if (f.Result.story == Main && spans[i].End > f.Result.start && spans[i].Start <= f.Result.end) continue;
+                        string t = Main.Text(spans[i].Start, spans[i].End - 1), page = "\t" + AdjustedPageAt(Main, spans[i].Start);
+                        int level = OutlineLevelOf(Main, i);
+                        if (label != null ? !t.StartsWith(label + " ") : level < from || level > to || t.Trim().Length == 0) continue;
+                        string number = label == null ? new ListFormat(Main, spans[i].Start).ListString : "";
+                        texts.Add((number.Length > 0 ? number + " " : "") + t + page);
+                        f.EntryStyles.Add(label != null ? "Table of Figures" : "TOC " + level);
+                    }
+                    return texts.Count > 0 ? string.Join("\r", texts) : "No table of contents entries found.";
+                }
                 case "FILENAME": return Name;
                 case "TEMPLATE": return ((Template)AttachedTemplate).Name;
                 case "USERNAME": return app.UserName;
@@ -555,7 +579,12 @@ namespace Microsoft.Office.Interop.Word
         {
             var list = new List<string>();
             foreach (Match m in Regex.Matches(code ?? "", "\"([^\"]*)\"|(\\S+)"))
-                list.Add(m.Groups[1].Success ? m.Groups[1].Value : m.Groups[2].Value);
+            {
+                string t = m.Groups[1].Success ? m.Groups[1].Value : m.Groups[2].Value;
+                // a switch may run into its argument, as in \r5
+                if (!m.Groups[1].Success && t.Length > 2 && t[0] == '\\' && t[1] != '\\') { list.Add(t.Substring(0, 2)); list.Add(t.Substring(2)); }
+                else list.Add(t);
+            }
             return list;
         }
     }

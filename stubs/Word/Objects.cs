@@ -129,6 +129,7 @@ namespace Microsoft.Office.Interop.Word
         }
         public WdFieldKind Kind => WdFieldKind.wdFieldKindHot;
         public bool ShowCodes { get; set; }
+        internal List<string> EntryStyles;
         public bool Locked { get; set; }
         public int Index => doc.Fields.ToList().IndexOf(this) + 1;
         public void Select() => Res.Select();
@@ -141,6 +142,12 @@ namespace Microsoft.Office.Interop.Word
             string v = doc.Evaluate(this);
             if (v == null) return true;
             if (v != Res.Text) { int s = Res.start; int p = doc.Edit(Res.story, Res.start, Res.end, v); Res.SetRange(p, p + v.Length); Res.Gone = false; }
+            // a table of contents: each entry paragraph gets the style of its level (TOC 1 ..., Table of Figures)
+            for (int j = 0; EntryStyles != null && j < EntryStyles.Count; j++)
+            {
+                int pi = Res.story.ParaIndexAt(Res.start) + j;
+                if (pi < Res.story.Paras.Count && doc.FindStyle(EntryStyles[j]) != null) Res.story.Paras[pi].Style = EntryStyles[j];
+            }
             return !v.StartsWith("Error!");
         }
 
@@ -502,11 +509,12 @@ namespace Microsoft.Office.Interop.Word
     public class TablesOfContents : WordCollection<Field> { internal TablesOfContents(Func<IList<Field>> s) : base(s) { } }
     public class TablesOfFigures : WordCollection<Field> { internal TablesOfFigures(Func<IList<Field>> s) : base(s) { } }
 
-    /// <summary>A building block of a template: paragraphs (style, text) that Insert puts at a range.</summary>
+    /// <summary>A building block of a template: paragraphs (style, text) and fields that Insert puts at a range.</summary>
     public class BuildingBlock
     {
         private readonly Document owner;
         internal readonly List<(string Style, string Text)> Paras = new List<(string, string)>();
+        internal readonly List<(int Start, int End, string Code)> Fields = new List<(int, int, string)>();
         internal BuildingBlock(Document owner, WdBuildingBlockTypes type, string category, string name, string description)
         { this.owner = owner; TypeId = type; CategoryName = category; Name = name; Description = description; }
         internal WdBuildingBlockTypes TypeId;
@@ -523,6 +531,9 @@ namespace Microsoft.Office.Interop.Word
             if (Paras.Count > 0 && raw.EndsWith("\r") && (RichText == null || !Convert.ToBoolean(RichText))) raw = raw.Substring(0, raw.Length - 1);
             var clip = new Clip { Raw = raw, Paras = Paras.Select(p => new ParaData(doc) { Style = p.Style }).ToList() };
             int at = doc.Insert(Where.story, Where.Start, Where.End, clip);
+            foreach (var f in Fields.Where(f => f.End <= raw.Length)) doc.FieldList.Add(new Field(doc, new Range(Where.story, at + f.Start, at + f.End), f.Code));
+            // a cover page is remembered, so that WordBasic.RemoveCoverPage can take it out again
+            if (TypeId == WdBuildingBlockTypes.wdTypeCoverPage) doc.CoverPage = new Range(Where.story, at, at + raw.Length);
             return new Range(Where.story, at, at + raw.Length);
         }
     }

@@ -133,7 +133,7 @@ namespace Microsoft.Office.Interop.Word
         private int CharsEnd => end > start ? end : Math.Min(start + 1, story.Length);
         public Sections Sections => new Sections(() => Doc.SectionsOf(this).ToList());
         public Revisions Revisions => new Revisions(() => Doc.RevisionList.Where(r => r.Range.story == story && Overlaps(r.Range)).ToList());
-        public Fields Fields => new Fields(() => Doc.FieldList.Where(f => f.Result.story == story && Within(f.Result)).OrderBy(f => f.Result.start).ToList(), Doc);
+        public Fields Fields => new Fields(() => Doc.FieldList.Where(f => f.Result.story == story && Within(f.Res)).OrderBy(f => f.Result.start).ToList(), Doc);
         public Tables Tables => new Tables(() => Doc.TableList.Where(t => t.Range.story == story && Overlaps(t.Range)).ToList());
         public Cells Cells => new Cells(() => Doc.TableList.SelectMany(t => t.CellList).Where(c => c.Range.story == story && Overlaps(c.Range)).ToList());
         public InlineShapes InlineShapes => new InlineShapes(() => Doc.InlineShapeList.Where(s => s.Range.story == story && Within(s.Range)).ToList());
