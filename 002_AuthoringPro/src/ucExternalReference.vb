@@ -188,7 +188,9 @@ Public Class ucExternalReference
         lstReferenceType.SelectedIndex = 0
 
         ' This moves the file to the top of the list. Any existing entry for the same path is
-        ' removed first so the path appears only once.
+        ' removed first so the path appears only once. The handler is detached from here on, as
+        ' removing the selected entry raises SelectedIndexChanged under Mono.
+        RemoveHandler cmbOpenFileName.SelectedIndexChanged, AddressOf cmbOpenFileName_SelectedIndexChanged
         For Each OpenedItem As ExternalReferenceComboBoxItem In cmbOpenFileName.Items
             If OpenFileName = OpenedItem.FullPath Then
                 cmbOpenFileName.Items.Remove(OpenedItem)
@@ -208,9 +210,8 @@ Public Class ucExternalReference
             cmbOpenFileName.Items.RemoveAt(cmbOpenFileName.Items.Count - 1)
         End If
 
-        ' Index 0 is already the file just loaded, so the handler is detached to avoid loading it
+        ' Index 0 is already the file just loaded, so the handler stays detached to avoid loading it
         ' a second time.
-        RemoveHandler cmbOpenFileName.SelectedIndexChanged, AddressOf cmbOpenFileName_SelectedIndexChanged
         cmbOpenFileName.SelectedIndex = 0
         AddHandler cmbOpenFileName.SelectedIndexChanged, AddressOf cmbOpenFileName_SelectedIndexChanged
 
