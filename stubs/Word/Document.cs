@@ -375,8 +375,18 @@ namespace Microsoft.Office.Interop.Word
             return f;
         }
 
+        /// <summary>The reference types by the names Word's dialog gives them (English and Japanese Word).</summary>
+        private static readonly Dictionary<string, WdReferenceType> RefTypeNames = new Dictionary<string, WdReferenceType>
+        {
+            { "Numbered item", WdReferenceType.wdRefTypeNumberedItem }, { "Heading", WdReferenceType.wdRefTypeHeading },
+            { "Bookmark", WdReferenceType.wdRefTypeBookmark }, { "Footnote", WdReferenceType.wdRefTypeFootnote }, { "Endnote", WdReferenceType.wdRefTypeEndnote },
+            { "番号付きの項目", WdReferenceType.wdRefTypeNumberedItem }, { "見出し", WdReferenceType.wdRefTypeHeading },
+            { "ブックマーク", WdReferenceType.wdRefTypeBookmark }, { "脚注", WdReferenceType.wdRefTypeFootnote }, { "文末脚注", WdReferenceType.wdRefTypeEndnote },
+        };
+
         internal List<Tuple<Range, string>> CrossRefTargets(object type)
         {
+            if (type is string name && RefTypeNames.TryGetValue(name, out var named)) type = named;
             var list = new List<Tuple<Range, string>>();
             var spans = Main.ParaSpans();
             Func<int, Range> textOf = i => new Range(Main, spans[i].Start, spans[i].End - 1);
@@ -419,6 +429,7 @@ namespace Microsoft.Office.Interop.Word
 
         internal Field AddCrossReference(Range at, object type, WdReferenceKind kind, object item, bool hyperlink, bool position)
         {
+            if (type is string name && RefTypeNames.TryGetValue(name, out var named)) type = named;
             var targets = CrossRefTargets(type);
             var target = item is string s && !int.TryParse(s, out _)
                 ? targets.FirstOrDefault(t => t.Item2 == s) : targets.ElementAtOrDefault(Convert.ToInt32(item) - 1);
