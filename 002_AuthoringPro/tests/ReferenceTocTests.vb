@@ -1,0 +1,338 @@
+
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports WordHost
+Imports Xunit
+Imports Word = Microsoft.Office.Interop.Word
+
+''' <summary>
+''' The chart, cross-reference, field, TOC, cover and numbering buttons of the Free configuration as a
+''' user clicks them in the host, with their task panes and dialogs (answered by Dialogs as they come
+''' up). Each test starts Word with a new document made from the template: two headings, then text.
+''' </summary>
+Public Class ReferenceTocTests
+
+    Private Host As Host
+    Private Dialogs As Dialogs
+
+    Private Sub Start(ByVal ParamArray Steps() As Func(Of Form, Boolean))
+        TestHome.InstallFree()
+        Host = Host.Start(Nothing)
+        Host.Application.Documents.Add(TestHome.InstallFolder & "Authoring Pro.dotm")
+        With Host.Application.Selection
+            .Style = "Heading 1" : .TypeText("Introduction") : .TypeParagraph()
+            .Style = "Normal" : .TypeText("Text one.") : .TypeParagraph()
+            .Style = "Heading 1" : .TypeText("Design") : .TypeParagraph()
+            .Style = "Normal" : .TypeText("See ")
+        End With
+        Dialogs = New Dialogs(Steps)
+    End Sub
+
+    Private Sub [Stop]()
+        Dialogs.Dispose()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType.Name = "frmFindField" Then f.Close()
+        Next
+        Host.Stop()
+    End Sub
+
+    Private ReadOnly Property Doc As Word.Document
+        Get
+            Return Host.Document
+        End Get
+    End Property
+
+    Private Function Text(ByVal Paragraph As Integer) As String
+        Return Doc.Paragraphs(Paragraph).Range.Text.TrimEnd(ChrW(13))
+    End Function
+
+    Private Function StyleName(ByVal Paragraph As Integer) As String
+        Return Doc.Paragraphs(Paragraph).Style.NameLocal
+    End Function
+
+    ''' <summary>
+    ''' A caption typed as the caption buttons make it: the label, its SEQ field and the title.
+    ''' </summary>
+    Private Sub TypeCaption(ByVal Title As String)
+        With Host.Application.Selection
+            .TypeParagraph()
+            .Style = "Caption"
+            .TypeText("Figure ")
+            Doc.Fields.Add(.Range, Word.WdFieldType.wdFieldEmpty, "SEQ ""Figure"" \* ARABIC")
+            .EndKey(Word.WdUnits.wdLine)
+            .TypeText(" " & Title)
+        End With
+    End Sub
+
+    Private Sub SelectEnd()
+        Host.Application.Selection.EndKey(Word.WdUnits.wdStory)
+    End Sub
+
+    ''' <summary>
+    ''' The control of the pane the button opened.
+    ''' </summary>
+    Private Function Pane(ByVal TypeName As String) As Control
+        Return Host.AddIn.CustomTaskPanes.Single(Function(p) p.Visible AndAlso p.Control.GetType.Name = TypeName).Control
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal Parent As Control, ByVal Name As String) As T
+        Return CType(Parent.Controls.Find(Name, True).Single(), T)
+    End Function
+
+    ''' <summary>
+    ''' A click on the pane's link.
+    ''' </summary>
+    Private Shared Sub ClickLink(ByVal Parent As Control, ByVal Name As String)
+        Dim Link As LinkLabel = Find(Of LinkLabel)(Parent, Name)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Link, {New LinkLabelLinkClickedEventArgs(Link.Links(0))})
+    End Sub
+
+    <Fact>
+    Public Sub ExternalReferencePanel_InsertsAnItemOfTheRecentDocument()
+        Dim Other As String = Path.Combine(TestHome.Root, "other" & Guid.NewGuid.ToString("N") & ".docx")
+        Start()
+        Try
+            Dim OtherDoc As Word.Document = Host.Application.Documents.Add(TestHome.InstallFolder & "Authoring Pro.dotm")
+            With Host.Application.Selection
+                .Style = "Heading 1" : .TypeText("Scope") : .TypeParagraph()
+                .Style = "Heading 1" : .TypeText("Method")
+            End With
+            OtherDoc.SaveAs(Other)
+            OtherDoc.Close()
+            Dim Settings As Object = Host.AddIn.GetType.Assembly.GetType("Authoring_Pro.My.MySettings").GetProperty("Default").GetValue(Nothing)
+            Settings.ExternalReferenceRecentlyFiles = New Specialized.StringCollection From {Other}
+            Host.Click("btnExternalReferencePanel")
+            Dim Panel As Control = Pane("ucExternalReference")
+            Find(Of ComboBox)(Panel, "cmbOpenFileName").SelectedIndex = 0
+            Assert.Equal("Heading 1", Find(Of ListBox)(Panel, "lstReferenceType").SelectedItem)
+            Dim Items As ListView = Find(Of ListView)(Panel, "lvReferenceItem")
+            Assert.Equal(2, Items.Items.Count)
+            Items.Items(1).Selected = True
+            Find(Of ListBox)(Panel, "lstReferenceKind").SelectedIndex = 2
+            SelectEnd()
+            ClickLink(Panel, "llblInsertExternalReference")
+            Assert.Matches("^See .*2 Method", Text(4))
+            Assert.Equal(1, Host.Application.Documents.Count)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UpdateField_ListsAReferenceWhoseHeadingIsGone()
+        Start()
+        Try
+            SelectEnd()
+            Host.Application.Selection.InsertCrossReference(Word.WdReferenceType.wdRefTypeHeading, Word.WdReferenceKind.wdContentText, "2")
+            TypeCaption("Overview")
+            Assert.Equal("Design", Doc.Fields(1).Result.Text)
+            Doc.Paragraphs(3).Range.Delete()
+            Host.Click("btnUpdateField")
+            Dim List As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType.Name = "frmFindField")
+            Assert.Equal("(0/1)", Find(Of Label)(List, "lblFieldCount").Text)
+            Find(Of Button)(List, "cmdNext").PerformClick()
+            Assert.Equal("(1/1)", Find(Of Label)(List, "lblFieldCount").Text)
+            Assert.Equal(Doc.Fields(1).Result.Start, Host.Application.Selection.Start)
+            Assert.StartsWith("Error!", Doc.Fields(1).Result.Text)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Toc_InsertedInItsTaggedControl_ThenUpdated()
+        Start()
+        Try
+            Doc.Range(0, 0).Select()
+            Host.Click("btnTOC1")
+            Assert.Equal("Authoring Pro Contents", Doc.ContentControls(1).Tag)
+            Assert.Equal("1 Introduction" & vbTab & "1", Text(2))
+            Assert.Equal("TOC 1", StyleName(2))
+            Assert.Equal("2 Design" & vbTab & "1", Text(3))
+            SelectEnd()
+            With Host.Application.Selection
+                .TypeParagraph() : .InsertBreak(Word.WdBreakType.wdPageBreak) : .TypeParagraph()
+                .Style = "Heading 1" : .TypeText("Results")
+            End With
+            Host.Click("btnTOC2")
+            Assert.Equal("3 Results" & vbTab & "2", Text(4))
+            Assert.Equal(1, Doc.TablesOfContents.Count)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Toc_ReplacedOnlyAfterThePrompt()
+        Start(Dialogs.Answer("Cancel"), Dialogs.Answer("Yes"))
+        Try
+            Doc.Range(0, 0).Select()
+            Host.Click("btnTOC1")
+            Doc.Range(Doc.Paragraphs(6).Range.Start, Doc.Paragraphs(6).Range.End - 1).Text = "Methods"
+            SelectEnd()
+            Host.Click("btnTOC1")
+            Assert.Equal("2 Design" & vbTab & "1", Text(3))
+            Assert.Equal(1, Doc.ContentControls.Count)
+            Host.Click("btnTOC1")
+            Assert.Equal(0, Dialogs.Left)
+            Assert.Equal(1, Doc.ContentControls.Count)
+            Assert.Equal(1, Doc.TablesOfContents.Count)
+            Assert.Equal("2 Methods" & vbTab & "1", Text(3))
+            Assert.Equal(Text(1), "Contents")
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Cover_ChosenInTheDialog_IsInsertedAtTheTopOnce()
+        Start(Dialogs.ClickButton("OK"), Dialogs.ClickButton("OK"))
+        Try
+            SelectEnd()
+            Host.Click("btnCover")
+            Assert.Equal("Title", Text(1))
+            Assert.Equal("Title", StyleName(1))
+            Assert.Equal("Introduction", Text(4))
+            Host.Click("btnCover")
+            Assert.Equal(0, Dialogs.Left)
+            Assert.Equal("Title", Text(1))
+            Assert.Equal("Introduction", Text(4))
+            Assert.Equal(7, Doc.Paragraphs.Count)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HeadingSetting_PrefixAndStartNumberGoToTheHeadingNumbers()
+        Start(Dialogs.HeadingSetting("A", 3), Dialogs.Answer("Yes"), Dialogs.Answer("No"))
+        Try
+            Host.Click("btnHeadingSetting1")
+            Assert.Equal(0, Dialogs.Left)
+            Assert.Equal("A.3", Doc.Paragraphs(1).Range.ListFormat.ListString)
+            Assert.Equal("A.4", Doc.Paragraphs(3).Range.ListFormat.ListString)
+            Assert.Equal("A.", Doc.Variables("AP_HeadingHeadString").Value)
+            Assert.Equal("3", Doc.Variables("AP_HeadingStartNumber").Value)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CaptionNumbering_RestartsTheFirstFigureAtTheNumberGiven()
+        Start(Dialogs.Input("5"))
+        Try
+            SelectEnd()
+            TypeCaption("Overview")
+            TypeCaption("Detail")
+            Host.Click("btnHeadingSetting2")
+            Assert.Equal(0, Dialogs.Left)
+            Assert.Equal("Figure 5 Overview", Text(5))
+            Assert.Equal("Figure 6 Detail", Text(6))
+            Assert.Contains("\r5", Doc.Fields(1).Code.Text)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+End Class
+
+''' <summary>
+''' The user at the modal dialogs a click opens: each step acts on the modal window that came up
+''' (after it is shown); a window no step expects is closed after some seconds.
+''' </summary>
+Friend NotInheritable Class Dialogs
+    Implements IDisposable
+
+    Private ReadOnly Steps As New Queue(Of Func(Of Form, Boolean))
+    Private ReadOnly Timer As New Timer With {.Interval = 100}
+    Private Handled As Form
+    Private Idle As Integer
+    ''' <summary>
+    ''' The windows no step expected (closed after some seconds): title and message.
+    ''' </summary>
+    Public ReadOnly Unexpected As New List(Of String)
+
+    Public Sub New(ByVal Steps() As Func(Of Form, Boolean))
+        For Each s In Steps
+            Me.Steps.Enqueue(s)
+        Next
+        AddHandler Timer.Tick, AddressOf Tick
+        Timer.Start()
+    End Sub
+
+    Public ReadOnly Property Left As Integer
+        Get
+            Return Steps.Count
+        End Get
+    End Property
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
+        If Top Is Nothing OrElse Top Is Handled Then Exit Sub
+        Idle += 1
+        If Steps.Count = 0 Then
+            If Idle > 30 Then
+                Dim Message As FieldInfo = Top.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Unexpected.Add(Top.Text & ": " & If(Message Is Nothing, "", CStr(Message.GetValue(Top))))
+                Top.Close()
+            End If
+            Exit Sub
+        End If
+        Dim [Step] As Func(Of Form, Boolean) = Steps.Peek()
+        Handled = Top
+        Idle = 0
+        Top.BeginInvoke(New Action(Sub()
+                                       If [Step](Top) Then Steps.Dequeue() Else Handled = Nothing
+                                   End Sub))
+    End Sub
+
+    Private Shared Function All(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(All(c)))
+    End Function
+
+    ''' <summary>
+    ''' Clicks the button of that text (a message box's answer, a dialog's OK).
+    ''' </summary>
+    Public Shared Function ClickButton(ByVal ButtonText As String) As Func(Of Form, Boolean)
+        Return Function(f As Form)
+                   Dim b As Button = All(f).OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = ButtonText)
+                   If b Is Nothing Then Return False
+                   b.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    Public Shared Function Answer(ByVal ButtonText As String) As Func(Of Form, Boolean)
+        Return ClickButton(ButtonText)
+    End Function
+
+    ''' <summary>
+    ''' In an input box, types the text and clicks OK.
+    ''' </summary>
+    Public Shared Function Input(ByVal Value As String) As Func(Of Form, Boolean)
+        Return Function(f As Form)
+                   Dim Box As TextBox = All(f).OfType(Of TextBox).FirstOrDefault()
+                   If Box Is Nothing Then Return False
+                   Box.Text = Value
+                   Return ClickButton("OK")(f)
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' In the heading setting dialog, gives the prefix and the start number and clicks OK.
+    ''' </summary>
+    Public Shared Function HeadingSetting(ByVal Prefix As String, ByVal StartNumber As Integer) As Func(Of Form, Boolean)
+        Return Function(f As Form)
+                   If f.GetType.Name <> "frmHeadingSetting" Then Return False
+                   All(f).OfType(Of TextBox).Single(Function(c) c.Name = "txtHeadingHeadString").Text = Prefix
+                   All(f).OfType(Of NumericUpDown).Single(Function(c) c.Name = "nudHeadingStartNumber").Value = StartNumber
+                   Return ClickButton("OK")(f)
+               End Function
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Timer.Stop()
+        Timer.Dispose()
+    End Sub
+End Class
