@@ -338,7 +338,7 @@ namespace Microsoft.Office.Interop.Word
                     {
                         items.Items.Clear();
                         object t = types.SelectedIndex < 5 ? (object)types.SelectedIndex : types.SelectedItem;
-                        foreach (var i in (string[])sel.Doc.GetCrossReferenceItems(t)) items.Items.Add(i);
+                        foreach (var i in (Array)sel.Doc.GetCrossReferenceItems(t)) items.Items.Add(i);
                     };
                     form.Controls.Add(items); form.Controls.Add(types); form.Controls.Add(insert);
                     form.AcceptButton = insert;

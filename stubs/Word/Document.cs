@@ -204,7 +204,14 @@ namespace Microsoft.Office.Interop.Word
 
         /// <summary>The items Word offers for a cross reference of this type (headings, numbered
         /// items, bookmarks, foot/endnotes, or a caption label such as "Figure").</summary>
-        public object GetCrossReferenceItems(object ReferenceType) => CrossRefTargets(ReferenceType).Select(t => t.Item2).ToArray();
+        /// <summary>The items' texts in a 1-based array, as Word gives them.</summary>
+        public object GetCrossReferenceItems(object ReferenceType)
+        {
+            var texts = CrossRefTargets(ReferenceType).Select(t => t.Item2).ToArray();
+            var items = Array.CreateInstance(typeof(string), new[] { texts.Length }, new[] { 1 });
+            for (int i = 0; i < texts.Length; i++) items.SetValue(texts[i], i + 1);
+            return items;
+        }
 
         // ---- model work -------------------------------------------------------------------------
 
