@@ -89,6 +89,29 @@ Public Class ReferenceTocTests
     End Sub
 
     <Fact>
+    Public Sub CrossReferencePanel_InsertsARefFieldToTheChosenHeading()
+        Start()
+        Try
+            Host.Click("btnCrossReferencePanel")
+            Dim Panel As Control = Pane("ucInsertCrossReference")
+            Find(Of ListBox)(Panel, "lstReferenceType").SelectedIndex = 1
+            Dim Items As ListBox = Find(Of ListBox)(Panel, "lstReferenceItem")
+            Assert.Equal(2, Items.Items.Count)
+            Items.ClearSelected()
+            Items.SelectedIndex = 1
+            SelectEnd()
+            ClickLink(Panel, "llblInsertCrossReference")
+            Assert.Empty(Dialogs.Unexpected)
+            Dim Ref As Word.Field = Doc.Fields(1)
+            Assert.Equal(Word.WdFieldType.wdFieldRef, Ref.Type)
+            Assert.Equal("Design", Ref.Result.Text)
+            Assert.Equal("See Design", Text(4))
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ExternalReferencePanel_InsertsAnItemOfTheRecentDocument()
         Dim Other As String = Path.Combine(TestHome.Root, "other" & Guid.NewGuid.ToString("N") & ".docx")
         Start()
