@@ -112,6 +112,37 @@ Public Class ReferenceTocTests
     End Sub
 
     <Fact>
+    Public Sub ExternalReferencePanel_InsertsAnItemOfTheRecentDocument()
+        Dim Other As String = Path.Combine(TestHome.Root, "other" & Guid.NewGuid.ToString("N") & ".docx")
+        Start()
+        Try
+            Dim OtherDoc As Word.Document = Host.Application.Documents.Add(TestHome.InstallFolder & "Authoring Pro.dotm")
+            With Host.Application.Selection
+                .Style = "Heading 1" : .TypeText("Scope") : .TypeParagraph()
+                .Style = "Heading 1" : .TypeText("Method")
+            End With
+            OtherDoc.SaveAs(Other)
+            OtherDoc.Close()
+            Dim Settings As Object = Host.AddIn.GetType.Assembly.GetType("Authoring_Pro.My.MySettings").GetProperty("Default").GetValue(Nothing)
+            Settings.ExternalReferenceRecentlyFiles = New Specialized.StringCollection From {Other}
+            Host.Click("btnExternalReferencePanel")
+            Dim Panel As Control = Pane("ucExternalReference")
+            Find(Of ComboBox)(Panel, "cmbOpenFileName").SelectedIndex = 0
+            Assert.Equal("Heading 1", Find(Of ListBox)(Panel, "lstReferenceType").SelectedItem)
+            Dim Items As ListView = Find(Of ListView)(Panel, "lvReferenceItem")
+            Assert.Equal(2, Items.Items.Count)
+            Items.Items(1).Selected = True
+            Find(Of ListBox)(Panel, "lstReferenceKind").SelectedIndex = 2
+            SelectEnd()
+            ClickLink(Panel, "llblInsertExternalReference")
+            Assert.Matches("^See .*2 Method", Text(4))
+            Assert.Equal(1, Host.Application.Documents.Count)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UpdateField_ListsAReferenceWhoseHeadingIsGone()
         Start()
         Try
