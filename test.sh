@@ -2,20 +2,29 @@
 # Builds every project and runs every test project: the README's test command, which .ci/run runs.
 # Each test (each test method, with all its cases) runs in a test host of its own: Mono 6.8 aborts a
 # test host that has started and stopped the add-in with its Windows Forms many times over (SGen
-# "no object of size ..." in a collection). Should a test host crash all the same, that test, and only
-# such a test, is run again, five times at most. A failed test is not run again.
+# "no object of size ..." in a collection). Should a test host crash (or hang) all the same, that test,
+# and only such a test, is run again, five times at most. A failed test is not run again.
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build AuthoringPro.slnx -nologo -v q || exit 1
-passed=0; failed=0; crashed=0
+passed=0; failed=0; crashed=0; limit=300
 log=$(mktemp)
 for project in $(dotnet sln AuthoringPro.slnx list | grep -E '\.Tests\.(cs|vb)proj$'); do
   tests=$(dotnet test "$project" --no-build --list-tests 2>/dev/null |
     awk '/^    [A-Za-z_]/ { n = $1; sub(/\(.*/, "", n); print n }' | sort -u)
   for test in $tests; do
     for try in 1 2 3 4 5; do
-      xvfb-run -a dotnet test "$project" --no-build --filter "FullyQualifiedName=$test" 2>&1 | tee "$log"
+      # In a session of its own, so that a test host still running after $limit seconds (Mono has
+      # also been seen to hang in one) is stopped with its Xvfb; that counts as a crash.
+      setsid xvfb-run -a dotnet test "$project" --no-build --filter "FullyQualifiedName=$test" > "$log" 2>&1 &
+      pid=$!
+      ( sleep "$limit"; kill -KILL -- -"$pid" 2> /dev/null ) &
+      watchdog=$!
+      wait "$pid"; rc=$?
+      kill "$watchdog" 2> /dev/null; wait "$watchdog" 2> /dev/null
+      [ "$rc" -eq 137 ] && echo "Test host process crashed: stopped after $limit s" >> "$log"
+      cat "$log"
       grep -q "Test host process crashed" "$log" || break
       echo "test.sh: the test host of $test crashed (try $try)"
     done
