@@ -143,6 +143,31 @@ Public Class ReferenceTocTests
     End Sub
 
     <Fact>
+    Public Sub InsertChartPanel_InsertsAPictureWithTheCaptionOfTheConfiguration()
+        Dim Picture As String = Path.Combine(TestHome.Root, "figure.png")
+        Start(Dialogs.OpenFile(Picture))
+        Try
+            ' The file dialog opens on the desktop folder, here the test's folder.
+            File.WriteAllText(Path.Combine(Environment.GetEnvironmentVariable("XDG_CONFIG_HOME"), "user-dirs.dirs"), "XDG_DESKTOP_DIR=""" & TestHome.Root & """")
+            Using Image As New Drawing.Bitmap(16, 16)
+                Image.Save(Picture, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            SelectEnd()
+            Host.Application.Selection.TypeParagraph()
+            Host.Click("btnInsertPasteChart1")
+            Dim Panel As Control = Pane("ucInsertChart")
+            ClickLink(Panel, "llblInsertFigure")
+            Assert.Equal(0, Dialogs.Left)
+            Assert.Equal("Figure 1", Text(5).Trim())
+            Assert.Equal("Caption", StyleName(5))
+            Assert.Equal("SEQ ""Figure"" \* ARABIC", Doc.Fields(1).Code.Text.Trim())
+            Assert.Equal(1, Doc.Paragraphs(6).Range.InlineShapes.Count)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UpdateField_ListsAReferenceWhoseHeadingIsGone()
         Start()
         Try
@@ -351,6 +376,18 @@ Friend NotInheritable Class Dialogs
                    All(f).OfType(Of TextBox).Single(Function(c) c.Name = "txtHeadingHeadString").Text = Prefix
                    All(f).OfType(Of NumericUpDown).Single(Function(c) c.Name = "nudHeadingStartNumber").Value = StartNumber
                    Return ClickButton("OK")(f)
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' In the file dialog, gives the file's full path as its name and clicks Open.
+    ''' </summary>
+    Public Shared Function OpenFile(ByVal FileName As String) As Func(Of Form, Boolean)
+        Return Function(f As Form)
+                   Dim Box As ComboBox = All(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                   If Box Is Nothing Then Return False
+                   Box.Text = FileName
+                   Return ClickButton("Open")(f)
                End Function
     End Function
 
