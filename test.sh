@@ -8,7 +8,7 @@ set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build AuthoringPro.slnx -nologo -v q || exit 1
-passed=0; failed=0; crashed=0; limit=300
+passed=0; failed=0; crashed=0; limit=120
 log=$(mktemp)
 for project in $(dotnet sln AuthoringPro.slnx list | grep -E '\.Tests\.(cs|vb)proj$'); do
   tests=$(dotnet test "$project" --no-build --list-tests 2>/dev/null |
