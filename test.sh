@@ -3,7 +3,7 @@
 # Each test (each test method, with all its cases) runs in a test host of its own: Mono 6.8 aborts a
 # test host that has started and stopped the add-in with its Windows Forms many times over (SGen
 # "no object of size ..." in a collection). Should a test host crash (or hang) all the same, that test,
-# and only such a test, is run again, five times at most. A failed test is not run again.
+# and only such a test, is run again, seven times at most. A failed test is not run again.
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
@@ -14,7 +14,7 @@ for project in $(dotnet sln AuthoringPro.slnx list | grep -E '\.Tests\.(cs|vb)pr
   tests=$(dotnet test "$project" --no-build --list-tests 2>/dev/null |
     awk '/^    [A-Za-z_]/ { n = $1; sub(/\(.*/, "", n); print n }' | sort -u)
   for test in $tests; do
-    for try in 1 2 3 4 5; do
+    for try in 1 2 3 4 5 6 7 8; do
       # In a session of its own, so that a test host still running after $limit seconds (Mono has
       # also been seen to hang in one) is stopped with its Xvfb; that counts as a crash.
       setsid xvfb-run -a dotnet test "$project" --no-build --filter "FullyQualifiedName=$test" > "$log" 2>&1 &
