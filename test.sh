@@ -2,8 +2,9 @@
 # Builds every project and runs every test project: the README's test command, which .ci/run runs.
 # Each test (each test method, with all its cases) runs in a test host of its own: Mono 6.8 aborts a
 # test host that has started and stopped the add-in with its Windows Forms many times over (SGen
-# "no object of size ..." in a collection). Should a test host crash (or hang) all the same, that test,
-# and only such a test, is run again, seven times at most. A failed test is not run again.
+# "no object of size ..." in a collection). Should a test host crash (or hang, or a test fail with
+# System.OutOfMemoryException) all the same, that test, and only such a test, is run again, seven
+# times at most. A test failed otherwise is not run again.
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
@@ -24,6 +25,8 @@ for project in $(dotnet sln AuthoringPro.slnx list | grep -E '\.Tests\.(cs|vb)pr
       wait "$pid"; rc=$?
       kill "$watchdog" 2> /dev/null; wait "$watchdog" 2> /dev/null
       [ "$rc" -eq 137 ] && echo "Test host process crashed: stopped after $limit s" >> "$log"
+      # The same damage also shows as a failed allocation of a garbage size in a test's own code.
+      grep -q "System.OutOfMemoryException" "$log" && echo "Test host process crashed: out of memory" >> "$log"
       cat "$log"
       grep -q "Test host process crashed" "$log" || break
       echo "test.sh: the test host of $test crashed (try $try)"
