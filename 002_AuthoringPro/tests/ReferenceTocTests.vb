@@ -168,6 +168,28 @@ Public Class ReferenceTocTests
     End Sub
 
     <Fact>
+    Public Sub InsertTableAndPastePanels_InsertTheTemplatesTableAndTheCopiedItem_UnderTheirCaptions()
+        Start()
+        Try
+            SelectEnd()
+            Host.Application.Selection.TypeParagraph()
+            Host.Click("btnInsertPasteChart2")
+            ClickLink(Pane("ucInsertChart"), "llblInsertTable")
+            Assert.Equal("Table 1", Text(5).Trim())
+            Assert.Equal("Item", Doc.Tables(1).Cell(1, 1).Range.Text.TrimEnd(ChrW(13)))
+            Doc.Paragraphs(1).Range.Copy()
+            SelectEnd()
+            Host.Click("btnInsertPasteChart3")
+            ClickLink(Pane("ucPasteChart"), "llblPaste")
+            Dim Caption As Integer = Enumerable.Range(1, Doc.Paragraphs.Count).Last(Function(i) StyleName(i) = "Caption")
+            Assert.Equal("Figure 1", Text(Caption).Trim())
+            Assert.Equal(1, Doc.Paragraphs(Caption + 1).Range.InlineShapes.Count)
+        Finally
+            [Stop]()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UpdateField_ListsAReferenceWhoseHeadingIsGone()
         Start()
         Try

@@ -6,7 +6,7 @@
 //   #property <name><TAB><value>            a built-in document property
 //   #variable <name><TAB><value>            a document variable
 //   #buildingblock <type><TAB><category><TAB><name><TAB><description>   then paragraph lines (and #field lines at
-//                                           offsets in the block's text) up to #end
+//                                           offsets in the block's text, #table lines before their cells) up to #end
 //   #header <index><TAB><linked 0/1>        then paragraph lines up to #end (of the current section)
 //   #footer <index><TAB><linked 0/1>        likewise
 //   #section <page setup><TAB><restart 0/1><TAB><starting number>   ends a section (a section break when text follows)
@@ -111,10 +111,13 @@ namespace Microsoft.Office.Interop.Word
                     {
                         var paras = new List<(string, string)>();
                         var fields = new List<(int, int, string)>();
+                        var blockTables = new List<(int, int, int)>();
                         while (++i < lines.Length && lines[i] != "#end")
                         {
                             // a building block's #field lines give its fields, at offsets in the block's text
                             if (lines[i].StartsWith("#field ")) { var w = lines[i].Substring(7).Split(new[] { '\t' }, 2); var n = w[0].Split(' '); fields.Add((int.Parse(n[0]), int.Parse(n[1]), w.Length > 1 ? w[1] : "")); }
+                            // and its #table lines its tables, whose cells are the paragraphs that follow
+                            else if (lines[i].StartsWith("#table ")) { var n = lines[i].Substring(7).Split(' '); blockTables.Add((paras.Count, int.Parse(n[0]), int.Parse(n[1]))); }
                             else paras.Add(ParaLine(lines[i]));
                         }
                         var a = Args(rest, 4);
@@ -123,6 +126,7 @@ namespace Microsoft.Office.Interop.Word
                             var bb = new BuildingBlock(doc, (WdBuildingBlockTypes)Enum.Parse(typeof(WdBuildingBlockTypes), a[0]), a[1], a[2], a[3]);
                             bb.Paras.AddRange(paras);
                             bb.Fields.AddRange(fields);
+                            bb.Tables.AddRange(blockTables);
                             doc.BuildingBlockList.Add(bb);
                         }
                         else hf.Add((key == "#header", int.Parse(a[0]), a[1] == "1", paras));
@@ -241,7 +245,11 @@ namespace Microsoft.Office.Interop.Word
             foreach (var b in doc.BuildingBlockList)
             {
                 sb.Append("#buildingblock ").Append(string.Join("\t", b.TypeId, b.CategoryName, b.Name, b.Description)).Append('\n');
-                foreach (var p in b.Paras) sb.Append(p.Style).Append('\t').Append(Escape(p.Text.TrimEnd('\r'))).Append('\n');
+                for (int k = 0; k < b.Paras.Count; k++)
+                {
+                    foreach (var t in b.Tables.Where(t => t.Para == k)) sb.Append("#table ").Append(t.Rows).Append(' ').Append(t.Cols).Append('\n');
+                    sb.Append(b.Paras[k].Style).Append('\t').Append(Escape(b.Paras[k].Text.TrimEnd('\r'))).Append('\n');
+                }
                 foreach (var f in b.Fields) sb.Append("#field ").Append(f.Start).Append(' ').Append(f.End).Append('\t').Append(f.Code).Append('\n');
                 sb.Append("#end\n");
             }

@@ -509,12 +509,13 @@ namespace Microsoft.Office.Interop.Word
     public class TablesOfContents : WordCollection<Field> { internal TablesOfContents(Func<IList<Field>> s) : base(s) { } }
     public class TablesOfFigures : WordCollection<Field> { internal TablesOfFigures(Func<IList<Field>> s) : base(s) { } }
 
-    /// <summary>A building block of a template: paragraphs (style, text) and fields that Insert puts at a range.</summary>
+    /// <summary>A building block of a template: paragraphs (style, text), fields and tables that Insert puts at a range.</summary>
     public class BuildingBlock
     {
         private readonly Document owner;
         internal readonly List<(string Style, string Text)> Paras = new List<(string, string)>();
         internal readonly List<(int Start, int End, string Code)> Fields = new List<(int, int, string)>();
+        internal readonly List<(int Para, int Rows, int Cols)> Tables = new List<(int, int, int)>();
         internal BuildingBlock(Document owner, WdBuildingBlockTypes type, string category, string name, string description)
         { this.owner = owner; TypeId = type; CategoryName = category; Name = name; Description = description; }
         internal WdBuildingBlockTypes TypeId;
@@ -532,6 +533,8 @@ namespace Microsoft.Office.Interop.Word
             var clip = new Clip { Raw = raw, Paras = Paras.Select(p => new ParaData(doc) { Style = p.Style }).ToList() };
             int at = doc.Insert(Where.story, Where.Start, Where.End, clip);
             foreach (var f in Fields.Where(f => f.End <= raw.Length)) doc.FieldList.Add(new Field(doc, new Range(Where.story, at + f.Start, at + f.End), f.Code));
+            int first = Where.story.ParaIndexAt(at);
+            foreach (var t in Tables) doc.TableList.Add(new Table(Where.story, first + t.Para, t.Rows, t.Cols, null));
             // a cover page is remembered, so that WordBasic.RemoveCoverPage can take it out again
             if (TypeId == WdBuildingBlockTypes.wdTypeCoverPage) doc.CoverPage = new Range(Where.story, at, at + raw.Length);
             return new Range(Where.story, at, at + raw.Length);
