@@ -39,6 +39,8 @@ namespace WordHost
                     host.Document.ActiveWindow.Selection.SetRange(end, end);
                 }
             };
+            // a task pane changes the document without a ribbon click: the list is drawn again when the pointer comes back
+            paragraphs.MouseEnter += (s, e) => DrawParagraphs();
             Controls.Add(paragraphs);
             Controls.Add(panes);
             Controls.Add(ribbon);
