@@ -100,86 +100,14 @@ Public MustInherit Class AdminMenuHome
     End Function
 
     ''' <summary>
-    ''' The user at the dialogs a click opens: each step acts on the modal window that came up last
-    ''' (after the click that opened it has returned to the window's message loop). Seen lists what
-    ''' each step saw: a message box's text, another window's type name.
+    ''' The user at the dialogs a click opens (Dialogs), with the steps of the admin menu's windows.
     ''' </summary>
     Protected NotInheritable Class User
-        Implements IDisposable
-
-        Private ReadOnly Steps As New List(Of Func(Of Form, Boolean))
-        Private ReadOnly Timer As New Timer With {.Interval = 100}
-        Private Handled As Form
-        Private Idle As Integer
-        Public ReadOnly Seen As New List(Of String)
+        Inherits Dialogs
 
         Public Sub New(ByVal ParamArray Steps() As Func(Of Form, Boolean))
-            For Each s In Steps
-                Me.Steps.Add(s)
-            Next
-            Current = Me
-            AddHandler Timer.Tick, AddressOf Tick
-            Timer.Start()
+            MyBase.New(Steps)
         End Sub
-
-        ''' <summary>
-        ''' The steps not taken.
-        ''' </summary>
-        Public ReadOnly Property Left As Integer
-            Get
-                Return Steps.Count
-            End Get
-        End Property
-
-        Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-            Dim Top As Form = Nothing
-            For Each f As Form In Application.OpenForms
-                If f.Visible AndAlso f.Modal Then Top = f
-            Next
-            If Top Is Nothing OrElse Top Is Handled Then Exit Sub
-            ' A window no step takes would block the test: it is closed after five seconds.
-            Idle += 1
-            If Idle > 50 Then
-                Seen.Add("unexpected " & Top.GetType.Name & " " & Top.Text & " " & CStr(Field(Top, "msgbox_text")))
-                Idle = 0
-                Top.Close()
-                Exit Sub
-            End If
-            If Steps.Count = 0 Then Exit Sub
-            ' A step leaves the list while it runs: a window it opens goes to the next one.
-            Dim [Step] As Func(Of Form, Boolean) = Steps(0)
-            Steps.RemoveAt(0)
-            Handled = Top
-            Top.BeginInvoke(New Action(Sub()
-                                           If [Step](Top) Then
-                                               Idle = 0
-                                           Else
-                                               Steps.Insert(0, [Step])
-                                               Handled = Nothing
-                                           End If
-                                       End Sub))
-        End Sub
-
-        Private Shared Function Field(ByVal o As Object, ByVal Name As String, Optional ByVal Type As Type = Nothing) As Object
-            Dim f As FieldInfo = If(Type, o.GetType()).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance)
-            Return If(f Is Nothing, Nothing, f.GetValue(o))
-        End Function
-
-        ''' <summary>
-        ''' Clicks the message box's button of that text.
-        ''' </summary>
-        Public Shared Function Answer(ByVal ButtonText As String) As Func(Of Form, Boolean)
-            Return Function(f As Form)
-                       For Each b As Button In f.Controls.OfType(Of Button)()
-                           If b.Text = ButtonText Then
-                               Current.Seen.Add(CStr(Field(f, "msgbox_text")))
-                               b.PerformClick()
-                               Return True
-                           End If
-                       Next
-                       Return False
-                   End Function
-        End Function
 
         ''' <summary>
         ''' Closes the window of that type name.
@@ -302,16 +230,5 @@ Public MustInherit Class AdminMenuHome
                        Return True
                    End Function
         End Function
-
-        ''' <summary>
-        ''' The User whose steps run now (one at a time).
-        ''' </summary>
-        Private Shared Current As User
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Timer.Stop()
-            Timer.Dispose()
-            Current = Nothing
-        End Sub
     End Class
 End Class
