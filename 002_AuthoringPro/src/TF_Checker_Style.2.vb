@@ -400,13 +400,4 @@ Partial Public Class TF_Checker_Style
         End Try
     End Function
 
-    ''' <summary>
-    ''' Word hands a style out as a Style object or as its name; "" when there is none.
-    ''' </summary>
-    Private Shared Function StyleNameOf(ByVal Style As Object) As String
-        If Style Is Nothing Then Return ""
-        If TypeOf Style Is String Then Return CStr(Style)
-        Return CType(Style, Word.Style).NameLocal
-    End Function
-
 End Class

@@ -247,6 +247,15 @@ Public Module WD_Common
             Tof.Update()
         Next
     End Sub
+
+    ''' <summary>
+    ''' Word hands a style out as a Style object or as its name; "" when there is none.
+    ''' </summary>
+    Public Function StyleNameOf(ByVal Style As Object) As String
+        If Style Is Nothing Then Return ""
+        If TypeOf Style Is String Then Return CStr(Style)
+        Return CType(Style, Word.Style).NameLocal
+    End Function
 #End Region
 
 #Region "Document contents"
