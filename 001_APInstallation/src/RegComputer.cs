@@ -172,7 +172,7 @@ namespace AP_Installation
       Process UserReg = System.Diagnostics.Process.Start(TargetDir + this.UserRegisterName, ExecParams);
       UserReg.WaitForExit();
 
-      if (UserReg.ExitCode == -1)
+      if (UserReg.ExitCode == -1 || UserReg.ExitCode == 255)
       {
         throw new System.Configuration.Install.InstallException(My.Resources.AP_Installation_Message.Error1015);
       }

@@ -137,6 +137,15 @@ namespace AP_Tests
             Directory.CreateDirectory(TempHome.InstallFolder);
             File.WriteAllText(TempHome.InstallFolder + "vl.loc", DesCrypt.EncryptString(VolumeDir, CryptKey.VLLocation));
             Refused(() => new UnRegComputer().Executer(Parameters()), "Error1011", VolumeDir + "user");
+
+            // AP_UserRegister.exe, started from the install folder, fails on a damaged user file.
+            File.WriteAllText(VolumeDir + "user", "damaged");
+            string targetDir = TempHome.InstallFolder.Replace('\\', Path.DirectorySeparatorChar);
+            foreach (string file in new[] { "AP_UserRegister.exe", "AP_Licence.dll" })
+                File.Copy(Path.Combine(Path.GetDirectoryName(typeof(CustomActionTests).Assembly.Location), file), targetDir + file);
+            StringDictionary parameters = Parameters();
+            parameters["TargetDir"] = targetDir;
+            Refused(() => new UnRegComputer().Executer(parameters), "Error1017");
         }
     }
 }

@@ -1,4 +1,4 @@
-Imports System.Globalization
+﻿Imports System.Globalization
 Imports Microsoft.Office.Interop
 
 ''' <summary>
@@ -186,7 +186,7 @@ Public Module WD_Common
     ''' <summary>
     ''' Sets the chapter heading prefix and start number on the numbering linked to the heading
     ''' styles: the old prefix (dVarHeadingHeadString, still unchanged here) is replaced by the new
-    ''' one in every level's number format, and level 1 starts at StartNumber.
+    ''' one in the number format of every level of that list, and level 1 starts at StartNumber.
     ''' </summary>
     Public Sub HeadingSetting(ByVal HeadString As String, ByVal StartNumber As Integer)
         Dim OldHeadString As String = dVarHeadingHeadString
@@ -203,16 +203,21 @@ Public Module WD_Common
         End If
 
         Dim Changed As Boolean = False
+        Dim Templates As New List(Of Word.ListTemplate)
         For Each Style As Word.Style In Styles
             Dim Template As Word.ListTemplate = Style.ListTemplate
             If Template Is Nothing Then Continue For
-            Dim LevelNumber As Integer = Style.ListLevelNumber
-            Dim ListLevel As Word.ListLevel = Template.ListLevels(LevelNumber)
-            Dim Format As String = ListLevel.NumberFormat
-            If OldHeadString <> "" AndAlso Format.StartsWith(OldHeadString) Then Format = Format.Substring(OldHeadString.Length)
-            ListLevel.NumberFormat = HeadString & Format
-            If LevelNumber = 1 Then ListLevel.StartAt = StartNumber
-            Style.LinkToListTemplate(Template, LevelNumber)
+            If Not Templates.Contains(Template) Then
+                Templates.Add(Template)
+                For LevelNumber As Integer = 1 To Template.ListLevels.Count
+                    Dim ListLevel As Word.ListLevel = Template.ListLevels(LevelNumber)
+                    Dim Format As String = ListLevel.NumberFormat
+                    If OldHeadString <> "" AndAlso Format.StartsWith(OldHeadString) Then Format = Format.Substring(OldHeadString.Length)
+                    ListLevel.NumberFormat = HeadString & Format
+                    If LevelNumber = 1 Then ListLevel.StartAt = StartNumber
+                Next
+            End If
+            Style.LinkToListTemplate(Template, Style.ListLevelNumber)
             Changed = True
         Next
         If Not Changed Then Throw New Exception(My.Resources.AP_ErrorMessage.String23)

@@ -159,7 +159,7 @@ Public Class AdminMenuTests
         Try
             Using U As New User(User.Answer("OK"))
                 Host.Click("btnAbort")
-                Assert.Equal("Authoring Pro " & AddInType("AP_Common").GetMethod("Get_ProgramVersion").Invoke(Nothing, Nothing) & vbCrLf & "torviVia" & vbCrLf & vbCrLf & String.Format(Text("AP_Message", "About_Edition"), "LC_Free"), U.Seen(0))
+                Assert.Equal("Authoring Pro 1.1.0" & vbCrLf & "torviVia" & vbCrLf & vbCrLf & String.Format(Text("AP_Message", "About_Edition"), "LC_Free"), U.Seen(0))
             End Using
         Finally
             Host.Stop()

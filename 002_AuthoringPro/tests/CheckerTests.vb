@@ -297,6 +297,10 @@ Public Class CheckerTests
             Click(Pane, "btnInclude")
             Assert.False(CBool(Font.Excluded))
             Assert.Equal("0", CType(Member(Pane, "lblExclude"), ToolStripItem).Text)
+            Using New User("No")
+                Click(Pane, "mniSaveLog")
+            End Using
+            Assert.DoesNotContain("Quoted from the source", File.ReadAllText(CStr(Member(Pane, "SaveLogFileName"))))
         Finally
             Host.Stop()
         End Try

@@ -278,9 +278,11 @@ Public Class ReferenceTocTests
     Public Sub HeadingSetting_PrefixAndStartNumberGoToTheHeadingNumbers()
         Start(Dialogs.HeadingSetting("A", 3), Dialogs.Answer("Yes"), Dialogs.Answer("No"))
         Try
+            Doc.Paragraphs(2).Style = "Heading 3"
             Host.Click("btnHeadingSetting1")
             Assert.Equal(0, Dialogs.Left)
             Assert.Equal("A.3", Doc.Paragraphs(1).Range.ListFormat.ListString)
+            Assert.StartsWith("A.3.", Doc.Paragraphs(2).Range.ListFormat.ListString)
             Assert.Equal("A.4", Doc.Paragraphs(3).Range.ListFormat.ListString)
             Assert.Equal("A.", Doc.Variables("AP_HeadingHeadString").Value)
             Assert.Equal("3", Doc.Variables("AP_HeadingStartNumber").Value)

@@ -46,7 +46,7 @@ namespace APInstall
         else
           EditionName = args[i];
       }
-      string InstallFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + Parameters["RoamingSubDir"] + "\\";
+      string InstallFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + Parameters["RoamingSubDir"].Replace('\\', Path.DirectorySeparatorChar) + Path.DirectorySeparatorChar;
       if (Parameters["TargetDir"] == null)
         Parameters["TargetDir"] = InstallFolder;
 

@@ -4,3 +4,4 @@ Imports System.Reflection
 <Assembly: AssemblyTitle("Authoring Pro")>
 <Assembly: AssemblyProduct("Authoring Pro")>
 <Assembly: AssemblyCompany("torviVia")>
+<Assembly: AssemblyVersion("1.1.0.0")>

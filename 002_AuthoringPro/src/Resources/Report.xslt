@@ -50,7 +50,7 @@
                   <td><xsl:value-of select="ObjType"/></td>
                   <td><xsl:call-template name="yes"><xsl:with-param name="v" select="Converted"/></xsl:call-template></td>
                   <td><xsl:call-template name="yes"><xsl:with-param name="v" select="Excluded"/></xsl:call-template></td>
-                  <td><xsl:value-of select="ExcludedReason"/></td>
+                  <td><xsl:if test="Excluded = 'true'"><xsl:value-of select="ExcludedReason"/></xsl:if></td>
                 </tr>
               </xsl:for-each>
             </table>
