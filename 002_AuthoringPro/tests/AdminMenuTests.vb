@@ -170,6 +170,7 @@ Public Class AdminMenuTests
     Public Sub Language_Japanese_IsKeptAndSetAtTheNextStart()
         Start()
         Try
+            Assert.Equal("Heading", Host.Find("tgrpHeading").Label)
             Using U As New User(User.Answer("Yes"), User.Answer("OK"))
                 Host.Click("btnLanguage")
                 Assert.Equal(Text("AP_Message", "Language_Changed"), U.Seen(1))
@@ -179,6 +180,14 @@ Public Class AdminMenuTests
             Threading.Thread.CurrentThread.CurrentUICulture = Globalization.CultureInfo.InvariantCulture
             Host = Host.Start(TestHome.NewDocument(Template, "Normal" & vbTab & "Text."))
             Assert.Equal("ja-JP", Threading.Thread.CurrentThread.CurrentUICulture.Name)
+            Assert.Equal("みだし", Host.Find("tgrpHeading").Label)
+            Using U As New User(User.Answer("No"), User.Answer("OK"))
+                Host.Click("btnLanguage")
+                Assert.Equal("言語を設定しました。Word の次回起動時に有効になります。", U.Seen(1))
+            End Using
+            Host.Stop()
+            Host = Host.Start(TestHome.NewDocument(Template, "Normal" & vbTab & "Text."))
+            Assert.Equal("Heading", Host.Find("tgrpHeading").Label)
         Finally
             Host.Stop()
             Threading.Thread.CurrentThread.CurrentUICulture = Globalization.CultureInfo.InvariantCulture

@@ -45,14 +45,17 @@ Public Module TestHome
 
     ''' <summary>
     ''' Nothing installed, then the Free edition: the add-in's files (this test's build output holds
-    ''' them) copied into the install folder and the installer's Setup run.
+    ''' them, the ja-JP satellite in its sub-folder) copied into the install folder and the installer's Setup run.
     ''' </summary>
     Public Sub InstallFree()
         Registry.CurrentUser.DeleteSubKeyTree(RegLocation, False)
         If Directory.Exists(Profile) Then Directory.Delete(Profile, True)
         Directory.CreateDirectory(InstallFolder)
-        For Each File1 As String In Directory.GetFiles(Path.GetDirectoryName(GetType(TestHome).Assembly.Location))
-            File.Copy(File1, InstallFolder & Path.GetFileName(File1), True)
+        Dim Source As String = Path.GetDirectoryName(GetType(TestHome).Assembly.Location)
+        For Each File1 As String In Directory.GetFiles(Source, "*", SearchOption.AllDirectories)
+            Dim Target As String = InstallFolder & File1.Substring(Source.Length + 1)
+            Directory.CreateDirectory(Path.GetDirectoryName(Target))
+            File.Copy(File1, Target, True)
         Next
         Dim Parameters As New StringDictionary
         Parameters("RegLocation") = RegLocation
