@@ -18,8 +18,10 @@ Public Class AP_Common
     ''' <returns>バージョン番号</returns>
     ''' <remarks></remarks>
     Public Shared Function Get_ProgramVersion() As String
-        ' Major.Minor.Build only; the revision part is left out.
-        Return String.Concat(New String() {My.Application.Info.Version.Major.ToString, ".", My.Application.Info.Version.Minor.ToString, ".", My.Application.Info.Version.Build.ToString})
+        ' Major.Minor.Build only; the revision part is left out. The add-in's own assembly, as for the
+        ' company and product names: My.Application.Info reads a managed host program's assembly.
+        Dim Version As Version = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version
+        Return String.Concat(New String() {Version.Major.ToString, ".", Version.Minor.ToString, ".", Version.Build.ToString})
     End Function
     ''' <summary>
     ''' プログラムの会社名
