@@ -207,6 +207,19 @@ Public Class HeaderFooterPageTests
     End Sub
 
     <Fact>
+    Public Sub RotateNewPage_AtAnInsertionPointTurnsOnlyTheNewSection()
+        Dim Doc As Word.Document = Start("Normal" & vbTab & "One", "Normal" & vbTab & "Two")
+        ' as a row of the host's list leaves it: the insertion point at the end of the paragraph's text
+        Dim EndOfOne As Integer = Doc.Paragraphs(1).Range.End - 1
+        Doc.ActiveWindow.Selection.SetRange(EndOfOne, EndOfOne)
+        Host.Click("btnRotateNewPage")
+        Assert.Equal(3, Doc.Sections.Count)
+        Assert.Equal(Word.WdOrientation.wdOrientLandscape, Doc.Sections(2).PageSetup.Orientation)
+        Assert.Equal(Word.WdOrientation.wdOrientPortrait, Doc.Sections(3).PageSetup.Orientation)
+        Assert.Contains("Two", Doc.Sections(3).Range.Text)
+    End Sub
+
+    <Fact>
     Public Sub RotateNowPage_TurnsOnlyTheSelectionsSection()
         Dim Doc As Word.Document = Start("Normal" & vbTab & "One", "#section " & vbTab & "0" & vbTab & "1", "Normal" & vbTab & "Two")
         Doc.Sections(2).Range.Paragraphs(1).Range.Select()

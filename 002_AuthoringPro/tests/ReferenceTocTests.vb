@@ -133,9 +133,14 @@ Public Class ReferenceTocTests
             Assert.Equal(2, Items.Items.Count)
             Items.Items(1).Selected = True
             Find(Of ListBox)(Panel, "lstReferenceKind").SelectedIndex = 2
+            Find(Of CheckBox)(Panel, "chkBlueFont").Checked = True
             SelectEnd()
             ClickLink(Panel, "llblInsertExternalReference")
             Assert.Matches("^See .*2 Method", Text(4))
+            ' The reference is blue, the paragraph mark after it is not.
+            Dim Mark As Integer = Doc.Paragraphs(4).Range.End - 1
+            Assert.Equal(Word.WdColor.wdColorBlue, Doc.Range(Mark - 1, Mark).Font.Color)
+            Assert.NotEqual(Word.WdColor.wdColorBlue, Doc.Range(Mark, Mark + 1).Font.Color)
             Assert.Equal(1, Host.Application.Documents.Count)
         Finally
             [Stop]()

@@ -39,8 +39,11 @@ namespace WordHost
                     host.Document.ActiveWindow.Selection.SetRange(end, end);
                 }
             };
-            // a task pane changes the document without a ribbon click: the list is drawn again when the pointer comes back
-            paragraphs.MouseEnter += (s, e) => DrawParagraphs();
+            // a task pane changes the document without a ribbon click: the list is drawn again once when the pointer
+            // comes back (drawing it raises MouseLeave/MouseEnter again with the pointer still on it)
+            bool pointerOut = false;
+            paragraphs.MouseLeave += (s, e) => pointerOut |= !paragraphs.ClientRectangle.Contains(paragraphs.PointToClient(Cursor.Position));
+            paragraphs.MouseEnter += (s, e) => { if (pointerOut) { pointerOut = false; DrawParagraphs(); } };
             Controls.Add(paragraphs);
             Controls.Add(panes);
             Controls.Add(ribbon);

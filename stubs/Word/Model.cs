@@ -285,11 +285,13 @@ namespace Microsoft.Office.Interop.Word
             Buf = Buf.Insert(pos, text);
             Version++;
             int n = text.Length;
+            // As in Word, a collapsed range at pos (an insertion point, an empty bookmark) stays before
+            // the text; the range or selection that inserts it sets its own place after it.
             foreach (var r in LiveRanges())
             {
-                bool collapsedHere = r.start == pos && r.end == pos;
+                if (r.start == pos && r.end == pos) continue;
                 if (r.start >= pos) r.start += n;
-                if (r.end > pos || collapsedHere) r.end += n;
+                if (r.end > pos) r.end += n;
             }
             Doc.OnChanged();
             return pos;

@@ -68,7 +68,10 @@ namespace Microsoft.Office.Interop.Word
     public class Fields : WordCollection<Field>
     {
         private readonly Document doc;
+        private readonly Selection selection;
         internal Fields(Func<IList<Field>> s, Document doc) : base(s) { this.doc = doc; }
+        /// <summary>Selection.Fields: a field added at the selection leaves it after the field.</summary>
+        internal Fields(Fields of, Document doc, Selection selection) : base(() => of.List) { this.doc = doc; this.selection = selection; }
 
         /// <summary>Inserts a field at Range: Type gives the keyword (wdFieldEmpty: Text is the whole code).</summary>
         public Field Add(Range Range, object Type = null, object Text = null, object PreserveFormatting = null)
@@ -76,7 +79,10 @@ namespace Microsoft.Office.Interop.Word
             var t = Type == null ? WdFieldType.wdFieldEmpty : (WdFieldType)Convert.ToInt32(Type);
             string kw = t == WdFieldType.wdFieldEmpty ? "" : Field.Keyword(t);
             string code = " " + (kw + " " + Convert.ToString(Text ?? "")).Trim() + " ";
-            return doc.AddField(Range, code);
+            bool atSelection = selection != null && selection.r.story == Range.story && selection.r.start == Range.start && selection.r.end == Range.end;
+            var field = doc.AddField(Range, code);
+            if (atSelection) selection.r.SetRange(field.Res.end, field.Res.end);
+            return field;
         }
 
         public int Update() { foreach (var f in this) f.Update(); return 0; }

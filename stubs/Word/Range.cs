@@ -55,7 +55,7 @@ namespace Microsoft.Office.Interop.Word
         }
 
         public void InsertAfter(string Text) { int s = start, e = end; int p = Doc.Edit(story, end, end, Text ?? ""); start = Math.Min(s, p); end = p + (Text ?? "").Length; }
-        public void InsertBefore(string Text) { int p = Doc.Edit(story, start, start, Text ?? ""); start = p; }
+        public void InsertBefore(string Text) { int p = Doc.Edit(story, start, start, Text ?? ""); end = Math.Max(end, p + (Text ?? "").Length); start = p; }
         public void InsertParagraphAfter() => InsertAfter("\r");
         public void InsertParagraphBefore() => InsertBefore("\r");
 
@@ -562,7 +562,7 @@ namespace Microsoft.Office.Interop.Word
         public Paragraphs Paragraphs => r.Paragraphs;
         public Sections Sections => r.Sections;
         public PageSetup PageSetup => new PageSetup { Targets = r.Sections.Select(s => (FormatBag)s.PageSetup).ToList() };
-        public Fields Fields => r.Fields;
+        public Fields Fields => new Fields(r.Fields, Doc, this);
         public InlineShapes InlineShapes => r.InlineShapes;
         public ShapeRange ShapeRange => r.ShapeRange;
         public Tables Tables => r.Tables;
