@@ -62,8 +62,9 @@ Public Class AP_Common
             Return True
         End If
 
-        Dim fs1 As System.IO.FileStream
-        Dim fs2 As System.IO.FileStream
+        Dim fs1 As System.IO.FileStream = Nothing
+        Dim fs2 As System.IO.FileStream = Nothing
+        Try
         'ファイルを開く
         fs1 = New System.IO.FileStream(file1, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         fs2 = New System.IO.FileStream(file2, System.IO.FileMode.Open, System.IO.FileAccess.Read)
@@ -89,6 +90,10 @@ Public Class AP_Common
         fs2.Close()
 
         Return (b1 - b2) = 0
+        Finally
+            If fs1 IsNot Nothing Then fs1.Close()
+            If fs2 IsNot Nothing Then fs2.Close()
+        End Try
     End Function
     ''' <summary>
     ''' ファイル選択ダイアログを開き、選択されたファイルパスを返す
@@ -881,7 +886,7 @@ Public Class AP_Common
     ''' <returns>行数</returns>
     ''' <remarks></remarks>
     Public Shared Function GetLinesOfTextFile(ByVal nFilePath As String) As Long
-        Dim sr As New System.IO.StreamReader(nFilePath)
+        Using sr As New System.IO.StreamReader(nFilePath)
         Dim nLines As Long
         ' Peek stops at end of file, so a final line break adds no extra line. "a" LF "b" LF
         ' counts 2, and an empty file counts 0.
@@ -890,6 +895,7 @@ Public Class AP_Common
             nLines += 1
         Loop
         Return nLines
+        End Using
     End Function
     ''' <summary>
     ''' パス文字列をネットワークパスに可能な限り置き換える
@@ -973,7 +979,11 @@ Public Class AP_Common
             Case Else
                 LangValue = "en"
         End Select
-        ApKey.SetValue(RegLang, LangValue)
+        Try
+            ApKey.SetValue(RegLang, LangValue)
+        Finally
+            ApKey.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' レジストリから言語設定を読み込む
@@ -1003,6 +1013,8 @@ Public Class AP_Common
             End Select
         Catch ex As Exception
             'Value が見当たらない、Regキーが見当たらない場合
+        Finally
+            If ApKey IsNot Nothing Then ApKey.Close()
         End Try
 
         ' Only an exact "ja-JP" or "en" culture name is returned. For example, "en-US" gives "en".
