@@ -81,7 +81,13 @@ Public Class AuthoringPro_Config
 
         Dim bf As New BinaryFormatter()
         fs = New System.IO.FileStream(OpenConfigFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-        Dim ts As AuthoringPro_Config = DirectCast(bf.Deserialize(fs), AuthoringPro_Config)
+        Dim ts As AuthoringPro_Config
+        Try
+            ts = DirectCast(bf.Deserialize(fs), AuthoringPro_Config)
+        Catch
+            fs.Close()
+            Throw
+        End Try
 
         If Me.EditMode = False Then
             fs.Close()
@@ -94,8 +100,11 @@ Public Class AuthoringPro_Config
             If System.IO.Directory.Exists(refTemplatePath) Then
                 If System.IO.File.Exists(refTemplatePath & My.Settings.TemplateConfigName) Then
                     fs = New System.IO.FileStream(refTemplatePath & My.Settings.TemplateConfigName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    ts = DirectCast(bf.Deserialize(fs), AuthoringPro_Config)
-                    fs.Close()
+                    Try
+                        ts = DirectCast(bf.Deserialize(fs), AuthoringPro_Config)
+                    Finally
+                        fs.Close()
+                    End Try
                 Else
                     MsgBox(String.Format(My.Resources.AP_ErrorMessage.String25, refTemplatePath & My.Settings.TemplateConfigName), MsgBoxStyle.Critical)
                 End If
@@ -471,6 +480,7 @@ Public Class AuthoringPro_Config
         End With
         Me.OpenConfigFileName = SaveConfigFileName
         Me.Save(False, False)
+        Return True
 
     End Function
 
