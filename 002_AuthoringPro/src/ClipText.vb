@@ -259,9 +259,13 @@ Public Class TF_Converter_Field_UnReference
 
     Public Overrides Function Export() As Object
         MyBase.Export()
-        ' The -1 marker is replaced with a listed enum value before export. Import sets it back
+        ' The -1 marker is replaced with a listed enum value in the exported copy. Import sets it back
         ' when original type text is present.
-        If Me.ReferenceType = -1 Then Me.ReferenceType = Word.WdReferenceType.wdRefTypeNumberedItem
+        If Me.ReferenceType = -1 Then
+            Dim ExportCopy As TF_Converter_Field_UnReference = CType(Me.MemberwiseClone(), TF_Converter_Field_UnReference)
+            ExportCopy.ReferenceType = Word.WdReferenceType.wdRefTypeNumberedItem
+            Return ExportCopy
+        End If
         Return Me
     End Function
     Public Overrides Sub Import()
