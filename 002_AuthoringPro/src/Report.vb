@@ -704,8 +704,11 @@ SaveAs:
         Dim SerializeXml As New XmlSerializer(GetType(Report))
         Dim rp As Report
         Dim Stream = New FileStream(FileName, FileMode.Open)
-        rp = SerializeXml.Deserialize(Stream)
-        Stream.Close()
+        Try
+            rp = SerializeXml.Deserialize(Stream)
+        Finally
+            Stream.Close()
+        End Try
 
         'Report.xml에 저장되어 있는 Summary와 List를 선언부로 복사
         Me.Summary = rp.Summary
