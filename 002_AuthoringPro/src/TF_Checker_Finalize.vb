@@ -292,7 +292,7 @@ Public Class TF_Checker_Finalize
         End If
 
         ' The property entry is listed once, however many of these flags are set.
-        If bAuthor OrElse bTitle OrElse bSubject OrElse bKeyword OrElse bCategory _
+        If bAuthor OrElse bManager OrElse bCompany OrElse bTitle OrElse bSubject OrElse bKeyword OrElse bCategory _
             OrElse bStatus OrElse bComment Then
             S &= My.Resources.AP_Message.String530 & "/"
         End If
