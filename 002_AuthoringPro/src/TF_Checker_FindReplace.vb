@@ -430,7 +430,7 @@ NextFind:
 
                     '検索文字
                     If .FindPattern.FindString IsNot Nothing Then
-                        ResultString &= """" & .FindPattern.FindString & ""","
+                        ResultString &= """" & .FindPattern.FindString.Replace("""", """""") & ""","
                     Else
                         ResultString &= ""","
                     End If
@@ -440,7 +440,7 @@ NextFind:
                     If .ReplacePattern IsNot Nothing Then
                         For Each ReplacePattern As FindReplace_Parameter.ReplacePattern_Parameter In .ReplacePattern
                             If ReplacePattern.ReplaceString IsNot Nothing Then
-                                ReplaceString &= ReplacePattern.ReplaceString.Replace(",", "[comma]") & ","
+                                ReplaceString &= ReplacePattern.ReplaceString.Replace(",", "[comma]").Replace("""", """""") & ","
                             Else
                                 ReplaceString &= ","
                             End If
@@ -450,7 +450,7 @@ NextFind:
 
                     '詳細メッセージ
                     If .DetailMessage IsNot Nothing Then
-                        ResultString &= """" & .DetailMessage & """"
+                        ResultString &= """" & .DetailMessage.Replace("""", """""") & """"
                     Else
                         ResultString &= """"""
                     End If
@@ -518,7 +518,7 @@ NextFind:
 
                         '検索文字
                         If .FindPattern.FindString IsNot Nothing Then
-                            ResultString &= """" & .FindPattern.FindString & ""","
+                            ResultString &= """" & .FindPattern.FindString.Replace("""", """""") & ""","
                         Else
                             ResultString &= ""","
                         End If
@@ -577,7 +577,7 @@ NextFind:
                         '置換文字列の書き込み
                         Dim ReplaceString As String = ""
                         If ReplacePattern.ReplaceString IsNot Nothing Then
-                            ReplaceString &= ReplacePattern.ReplaceString.Replace(",", "[comma]") & ","
+                            ReplaceString &= ReplacePattern.ReplaceString.Replace(",", "[comma]").Replace("""", """""") & ","
                         Else
                             ReplaceString &= ","
                         End If
@@ -587,14 +587,14 @@ NextFind:
                         ResultString &= ReplacePattern.UpperCase.ToString & ","
                         ResultString &= ReplacePattern.WidthHalfWidth.ToString & ","
                         ResultString &= ReplacePattern.WidthFullWidth.ToString & ","
-                        ResultString &= """" & ReplacePattern.Message & """" & ", "
+                        ResultString &= """" & ReplacePattern.Message & """" & ","
 
                         ResultString &= .UnReplace.ToString & ","
-                        ResultString &= """" & .Message & """" & ", "
+                        ResultString &= """" & .Message & """" & ","
 
                         '詳細メッセージ
                         If .DetailMessage IsNot Nothing Then
-                            ResultString &= """" & .DetailMessage & """"
+                            ResultString &= """" & .DetailMessage.Replace("""", """""") & """"
                         Else
                             ResultString &= """"""
                         End If
@@ -831,7 +831,7 @@ NextFind:
                     MatchSuffix = currentRow(7).Equals("true", StringComparison.OrdinalIgnoreCase)
                     MatchWildCards = currentRow(8).Equals("true", StringComparison.OrdinalIgnoreCase)
                     '除外文字列
-                    ExcludeList = currentRow(9).Split(","c)
+                    ExcludeList = Array.ConvertAll(Of String, String)(currentRow(9).Split(","c), Function(s) s.Replace("[comma]", ","))
                     '検索文字のあいまい指定
                     MatchFuzzy = currentRow(10).Equals("true", StringComparison.OrdinalIgnoreCase)
                     MatchSoundsLike = currentRow(11).Equals("true", StringComparison.OrdinalIgnoreCase)
@@ -842,7 +842,7 @@ NextFind:
                     MatchMultiLine = currentRow(15).Equals("true", StringComparison.OrdinalIgnoreCase)
                     'オブジェクトタイプ
                     ExcludeStyle = currentRow(16).Equals("true", StringComparison.OrdinalIgnoreCase)
-                    StyleList = currentRow(17).Split(","c)
+                    StyleList = Array.ConvertAll(Of String, String)(currentRow(17).Split(","c), Function(s) s.Replace("[comma]", ","))
                     StyleName = currentRow(18)
                     ExcludeBody = currentRow(19).Equals("true", StringComparison.OrdinalIgnoreCase)
                     ExcludeTable = currentRow(20).Equals("true", StringComparison.OrdinalIgnoreCase)
