@@ -136,8 +136,12 @@ Imports Microsoft.Office.Interop.Word
             CurrentStartSectionIndex = objRange.Sections.First.Index
 
             ' 次の段落のセクション番号を格納
-            NextStartSectionIndex = _
-                    objRange.Paragraphs.First.Next.Range.Sections.First.Index
+            If objRange.Paragraphs.First.Next Is Nothing Then
+                NextStartSectionIndex = CurrentStartSectionIndex
+            Else
+                NextStartSectionIndex = _
+                        objRange.Paragraphs.First.Next.Range.Sections.First.Index
+            End If
 
             ' If the break and the paragraph after it are in the same section, the character
             ' is a plain page break. Otherwise it ends a section.
@@ -323,6 +327,8 @@ L_SkipPageBreakCheck:
                 NextStartColumnIndex = CInt(objRange.Paragraphs.First.Next.Range.Information( _
                         WdInformation.wdActiveEndPageNumber))
             Catch ex As Exception
+                NextStartColumnIndex = CInt(objRange.Paragraphs.First.Range.Information( _
+                        WdInformation.wdActiveEndPageNumber))
             End Try
 
             ' A column break is reported only when the following paragraph lands on a

@@ -508,6 +508,19 @@ Public Class CheckerTests
     End Sub
 
     <Fact>
+    Public Sub PageBreak_InTheLastParagraph_IsListed()
+        Start(Line("Body", "One"), Line("Body", "Two\f"))
+        Try
+            Config.Checker(0).PageBreak.PageBreak = LevelError
+            Dim Pane As Object = OpenPane()
+            Check(Pane)
+            Assert.Equal({"TF_Converter_PageBreak_HardBreak"}, Kinds(Pane))
+        Finally
+            Host.Stop()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ErrorLevels_GroupTheListErrorsFirst()
         Start(Line("Normal", "Not a template style."), "#format Size=14" & vbTab, Line("Body", "Too big."), Line("Heading 1", "One"), Line("Heading 3", "Three"))
         Try
