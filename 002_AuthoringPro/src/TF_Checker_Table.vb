@@ -111,6 +111,7 @@ Public Class TF_Checker_Table
                     If oCell.RowIndex <> bRowIndex Then
                         bRowIndex = oCell.RowIndex
                         If Largest < TotalWidth Then Largest = TotalWidth
+                        TotalWidth = 0
 
                         If oCell.Width = 9999999 Then Continue For
                         TotalWidth = oCell.Width
