@@ -42,17 +42,19 @@ Public Class TF_Converter_Figure_PlacementFloatOverText
                 ' change, then restored.
                 Rev.RevOff()
                 InlineShape.ConvertToShape()
-                Rev.RevRestore()
             Catch ex As Exception
                 Throw New Exception(My.Resources.AP_ErrorMessage.String96)
+            Finally
+                Rev.RevRestore()
             End Try
         ElseIf Not Shape Is Nothing Then
             Try
                 Rev.RevOff()
                 Shape.WrapFormat.Type = Word.WdWrapType.wdWrapNone
-                Rev.RevRestore()
             Catch ex As Exception
                 Throw New Exception(My.Resources.AP_ErrorMessage.String96)
+            Finally
+                Rev.RevRestore()
             End Try
         End If
     End Sub
