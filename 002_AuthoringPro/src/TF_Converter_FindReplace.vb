@@ -82,6 +82,7 @@ Partial Public Class TF_Converter_FindReplace : Inherits Converter_Core
             Dim FindResult As Boolean = wdApp.Selection.Find.Execute(Replace:=Word.WdReplace.wdReplaceOne)
             ' False means nothing matched inside the widened selection.
             If FindResult = False Then
+                If Flag = True Then wdApp.ActiveDocument.TrackRevisions = True
                 Throw New ApplicationException(My.Resources.AP_ErrorMessage.String105) '選択範囲が変更されました再選択してください。
             ElseIf Flag = True Then
                 '通常一致なら、通常1Ｆょうないのはず
@@ -142,8 +143,8 @@ Partial Public Class TF_Converter_FindReplace : Inherits Converter_Core
             For Each Revision As Word.Revision In Revisions
                 Try
                     If Revision.Author = AP_Author AndAlso Revision.Type <> Word.WdRevisionType.wdRevisionSectionProperty Then
-                        ReturnValue = True
                         Revision.Reject()
+                        ReturnValue = True
                     End If
                 Catch ex As Exception
 
@@ -166,8 +167,8 @@ Partial Public Class TF_Converter_FindReplace : Inherits Converter_Core
             For Each Revision As Word.Revision In Revisions
                 Try
                     If Revision.Author = AP_Author AndAlso Revision.Type <> Word.WdRevisionType.wdRevisionSectionProperty Then
-                        ReturnValue2 = True
                         Revision.Reject()
+                        ReturnValue2 = True
                     End If
                 Catch ex As Exception
                     '動作すると落ちるみたい
