@@ -68,6 +68,7 @@ Public Class TF_Converter_Table_BorderColor
                                 FixValue = frm.SelectedItem
                             Else
                                 If Me.AcceptValue.Count = 0 Then
+                                    Continue For
                                 ElseIf Me.AcceptValue.Count = 1 Then
                                     ' With a single allowed colour, that colour is applied without
                                     ' asking.
