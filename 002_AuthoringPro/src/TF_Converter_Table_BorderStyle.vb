@@ -64,6 +64,7 @@ Public Class TF_Converter_Table_BorderStyle
                             FixValue = frm.SelectedItem
                         Else
                             If Me.AcceptValue.Count = 0 Then
+                                Continue For
                             ElseIf Me.AcceptValue.Count = 1 Then
                                 ' With a single allowed style, that style is applied without
                                 ' asking.
