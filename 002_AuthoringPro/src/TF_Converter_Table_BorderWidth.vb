@@ -65,6 +65,7 @@ Public Class TF_Converter_Table_BorderWidth
                                 FixValue = frm.SelectedItem
                             Else
                                 If Me.AcceptValue.Count = 0 Then
+                                    Continue For
                                 ElseIf Me.AcceptValue.Count = 1 Then
                                     ' With a single allowed width, that width is applied without
                                     ' asking.
