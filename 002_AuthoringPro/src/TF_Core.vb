@@ -44,17 +44,21 @@ Imports System.IO
                                 ' With no reference template, the path starts at the config file's
                                 ' folder. The parts are joined by plain concatenation, and no
                                 ' separator is added here.
-                                Dim ImageStream As New FileStream(Path.GetDirectoryName(OpenConfigFileName) + My.MySettings.Default.LoadTemplateIcon + Me.Ribbon.ImageFileName, System.IO.FileMode.Open, FileAccess.Read, FileShare.Read)
-                                .Image = Image.FromStream(ImageStream)
-                                ImageStream.Close()
+                                Using ImageStream As New FileStream(Path.GetDirectoryName(OpenConfigFileName) + My.MySettings.Default.LoadTemplateIcon + Me.Ribbon.ImageFileName, System.IO.FileMode.Open, FileAccess.Read, FileShare.Read)
+                                    Using LoadedImage As Image = Image.FromStream(ImageStream)
+                                        .Image = New Bitmap(LoadedImage)
+                                    End Using
+                                End Using
                             Else
                                 ' The icon folder comes from the reference template path with
                                 ' everything from the last "." removed. For example,
                                 ' "C:\T\Base.dotx" becomes "C:\T\Base", then the LoadTemplateIcon
                                 ' setting and ImageFileName are appended.
-                                Dim ImageStream As New FileStream(ReferenceTemplateName.Substring(0, ReferenceTemplateName.LastIndexOf(".")) + My.MySettings.Default.LoadTemplateIcon + Me.Ribbon.ImageFileName, System.IO.FileMode.Open, FileAccess.Read, FileShare.Read)
-                                .Image = Image.FromStream(ImageStream)
-                                ImageStream.Close()
+                                Using ImageStream As New FileStream(ReferenceTemplateName.Substring(0, ReferenceTemplateName.LastIndexOf(".")) + My.MySettings.Default.LoadTemplateIcon + Me.Ribbon.ImageFileName, System.IO.FileMode.Open, FileAccess.Read, FileShare.Read)
+                                    Using LoadedImage As Image = Image.FromStream(ImageStream)
+                                        .Image = New Bitmap(LoadedImage)
+                                    End Using
+                                End Using
                             End If
                         Catch ex As Exception
 
