@@ -87,6 +87,8 @@ Public Class TF_PageSetup
             ' error message, before any section is touched.
             OrderedDoc = WD_Common.wdApp.Documents.Add(ActiveTemplateFullName, , , False)
         Catch e As System.Exception
+            objDisplayManagement.Play()
+            objDisplayManagement.Restore()
             WD_Common.Display_Management.ShowErrorMessage(My.Resources.AP_ErrorMessage.String55, e)
             Exit Sub
         End Try
