@@ -130,16 +130,20 @@ CheckSelection:
             End If
 
             Dim ExternalTOC As New frmExternalTocSetting
-            ExternalTOC.Text = Get_RibbonButtonName()
-            ExternalTOC.ExternalToc = TempList
-            Dim Result As DialogResult = ExternalTOC.ShowDialog
-            If Result = Windows.Forms.DialogResult.Cancel Then
-                Exit Sub
-            End If
+            Dim ExternalTOCInfo As List(Of frmExternalTocSetting.ExternalTocInfo)
+            Try
+                ExternalTOC.Text = Get_RibbonButtonName()
+                ExternalTOC.ExternalToc = TempList
+                Dim Result As DialogResult = ExternalTOC.ShowDialog
+                If Result = Windows.Forms.DialogResult.Cancel Then
+                    Exit Sub
+                End If
 
-            Dim ExternalTOCInfo As List(Of frmExternalTocSetting.ExternalTocInfo) = ExternalTOC.Get_ExternalToc()
-            ' The settings are read before the form is disposed.
-            ExternalTOC.Dispose()
+                ExternalTOCInfo = ExternalTOC.Get_ExternalToc()
+            Finally
+                ' The settings are read before the form is disposed.
+                ExternalTOC.Dispose()
+            End Try
 
             Display_Management.ShowMessage(My.Resources.AP_Message.String394, False, True, False, False)
             Display_Management.ShowProgress(0)
