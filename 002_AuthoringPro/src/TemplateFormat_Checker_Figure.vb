@@ -171,13 +171,13 @@ Public Class TF_Checker_Figure
                                         Continue For
                                 End Select
                             End If
-                            ' If reading the wrap type throws, the error is swallowed and the
-                            ' shape is still compared below using whatever WrapType holds at that
-                            ' point.
+                            ' If reading the wrap type throws, the shape is skipped and is not
+                            ' compared below.
                             Dim WrapType As Word.WdWrapType
                             Try
                                 WrapType = shp.WrapFormat.Type
                             Catch ex As Exception
+                                Continue For
                             End Try
                             ' Any floating wrap (square, tight, behind, in front and so on) is
                             ' reported when the template asks for inline placement.
@@ -331,6 +331,7 @@ Public Class TF_Checker_Figure
                     Try
                         WrapType = shp.WrapFormat.Type
                     Catch ex As Exception
+                        Continue For
                     End Try
                     ' Floating shapes get style and alignment checks only when their wrap is
                     ' inline. The checks use the anchor paragraph.
@@ -680,9 +681,10 @@ Public Class TF_Converter_Figure_PlacementInLine
         Try
             Rev.RevOff()
             InlineShape = Shape.ConvertToInlineShape()
-            Rev.RevRestore()
         Catch ex As Exception
             Throw New Exception(My.Resources.AP_ErrorMessage.String96)
+        Finally
+            Rev.RevRestore()
         End Try
         If Style <> "" Then InlineShape.Range.Style = Style
         Call New TF_Converter_Figure_Alignment(pErrorLevel, InlineShape, Alignment).FunctionExecuter()
