@@ -62,7 +62,7 @@ Public Class frmAP_InputBox
             'Find out if SHIFT and CTRL keys are pressed
             If (.Modifiers And Keys.Shift) = Keys.Shift _
             AndAlso (.Modifiers And Keys.Control) = Keys.Control _
-            AndAlso (.KeyData And Keys.OemBackslash) = Keys.OemBackslash Then
+            AndAlso (.KeyCode = Keys.OemBackslash OrElse .KeyCode = Keys.OemPipe) Then
 
                 'Shift+Ctrl+\ pressed
                 'Insert the special marker character at the current cursor location
@@ -84,6 +84,7 @@ Public Class frmAP_InputBox
                 'Shift+Ctrl+space pressed
                 'Insert a NON_BREAKING_SPACE character (instead of a regular space)
                 TextBox1.SelectedText = ChrW(160)
+                .SuppressKeyPress = True
                 MsgBox(My.Resources.AP_Message.String1387, vbInformation)
             End If
 
