@@ -31,9 +31,11 @@ Public Class frmExternalTocSetting
                         doc = wdApp.Documents.Add(sPath, , , False)
                     Catch ex As Exception
                         ShowErrorMessage(String.Format(My.Resources.AP_ErrorMessage.String75, sPath), ex)
-                        ' A file that cannot be opened stops the loading of the remaining paths;
-                        ' rows already added stay in the list.
-                        Return
+                        ' A file that cannot be opened is skipped and the remaining paths still
+                        ' load; rows already added stay in the list.
+                        ShowProgress(iCount / value.Count * 100)
+                        iCount += 1
+                        Continue For
                     End Try
                     Try
                         iTotalPages = CInt(doc.Range.Information(WdInformation.wdNumberOfPagesInDocument))
@@ -96,9 +98,7 @@ Public Class frmExternalTocSetting
                     Return
                 Else
                     bFlag = True
-                    ' The scan stops at the first changed file that is not open, and the
-                    ' confirmation below is asked once, however many files changed.
-                    Exit For
+                    ' The confirmation below is asked once, however many files changed.
                 End If
             End If
         Next
