@@ -109,7 +109,7 @@ Public Class frmFindField
 
             wdApp.ActiveWindow.ScrollIntoView(wdApp.Selection)
          Catch ex As Exception
-            If Err.Number = 5825 Then
+            If Err.Number = 5825 Or Err.Number = 5891 Then
                pFindField.RemoveAt(FieldIndex)
                cmdPrev_Click(sender, e)
             Else
