@@ -22,7 +22,7 @@ Partial Public Class frmFindReplacePattern
             chkFindUnderLine.CheckState = System.Windows.Forms.CheckState.Indeterminate AndAlso _
             chkFindSuperscript.CheckState = System.Windows.Forms.CheckState.Indeterminate AndAlso _
             chkFindSubscript.CheckState = System.Windows.Forms.CheckState.Indeterminate Then
-            tabFindPattern.Select()
+            TabControl1.SelectedTab = tabFindPattern
             MsgBox(My.Resources.AP_Message.String1245, MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -44,7 +44,7 @@ Partial Public Class frmFindReplacePattern
                 If AP_Common.Check_FormatPosition(txtFindItalic.Text, My.Resources.AP_Message.String1247 & chkFindItalic.Text, Nothing) = False Then
                     ' The tab is selected first, then the text, then focus is set, so the rejected
                     ' value is highlighted and ready to retype.
-                    tabFindPattern.Select()
+                    TabControl1.SelectedTab = tabFindPattern
 
                     txtFindItalic.SelectAll()
                     txtFindItalic.Focus()
@@ -56,7 +56,7 @@ Partial Public Class frmFindReplacePattern
         If chkFindBold.CheckState <> CheckState.Indeterminate Then
             If txtFindBold.Text <> "" Then
                 If AP_Common.Check_FormatPosition(txtFindBold.Text, My.Resources.AP_Message.String1247 & chkFindBold.Text, Nothing) = False Then
-                    tabFindPattern.Select()
+                    TabControl1.SelectedTab = tabFindPattern
 
                     txtFindBold.SelectAll()
                     txtFindBold.Focus()
@@ -68,7 +68,7 @@ Partial Public Class frmFindReplacePattern
         If chkFindUnderLine.CheckState <> CheckState.Indeterminate Then
             If txtFindUnderLine.Text <> "" Then
                 If AP_Common.Check_FormatPosition(txtFindUnderLine.Text, My.Resources.AP_Message.String1247 & chkFindUnderLine.Text, Nothing) = False Then
-                    tabFindPattern.Select()
+                    TabControl1.SelectedTab = tabFindPattern
 
                     txtFindUnderLine.SelectAll()
                     txtFindUnderLine.Focus()
@@ -80,7 +80,7 @@ Partial Public Class frmFindReplacePattern
         If chkFindSuperscript.CheckState <> CheckState.Indeterminate Then
             If txtFindSuperscript.Text <> "" Then
                 If AP_Common.Check_FormatPosition(txtFindSuperscript.Text, My.Resources.AP_Message.String1247 & chkFindSuperscript.Text, Nothing) = False Then
-                    tabFindPattern.Select()
+                    TabControl1.SelectedTab = tabFindPattern
 
                     txtFindSuperscript.SelectAll()
                     txtFindSuperscript.Focus()
@@ -92,7 +92,7 @@ Partial Public Class frmFindReplacePattern
         If chkFindSubscript.CheckState <> CheckState.Indeterminate Then
             If txtFindSubscript.Text <> "" Then
                 If AP_Common.Check_FormatPosition(txtFindSubscript.Text, My.Resources.AP_Message.String1247 & chkFindSubscript.Text, Nothing) = False Then
-                    tabFindPattern.Select()
+                    TabControl1.SelectedTab = tabFindPattern
 
                     txtFindSubscript.SelectAll()
                     txtFindSubscript.Focus()
