@@ -1174,7 +1174,7 @@ Partial Class frmInsertPasteChartEditor
         Me.TableLayoutPanel15.Controls.Add(Me.Label14, 0, 0)
         Me.TableLayoutPanel15.Controls.Add(Me.Label17, 1, 0)
         Me.TableLayoutPanel15.Controls.Add(Me.TableLayoutPanel21, 0, 1)
-        Me.TableLayoutPanel15.Controls.Add(Me.chkfSelectGallaryName, 0, 1)
+        Me.TableLayoutPanel15.Controls.Add(Me.chkfSelectGallaryName, 1, 1)
         Me.TableLayoutPanel15.Font = Nothing
         Me.TableLayoutPanel15.Name = "TableLayoutPanel15"
         Me.Hint.SetToolTip(Me.TableLayoutPanel15, resources.GetString("TableLayoutPanel15.ToolTip"))
