@@ -170,6 +170,7 @@ Public Class frmMultiChecker
 
         Dim LoadFolder As String = Get_LoadTemplateFolderName()
         If Not IO.Directory.Exists(LoadFolder) Then
+            If Not Existed Then fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
             MsgBox(String.Format(My.Resources.AP_ErrorMessage.String112, lvItem.ToolTipText), MsgBoxStyle.Critical)
             Throw New Exception
         End If
@@ -180,22 +181,22 @@ Public Class frmMultiChecker
             ' and the caller stops adding the remaining files.
             config = New AuthoringPro_Config(LoadFolder & My.Settings.TemplateConfigName, False)
         Catch ex As Exception
-            fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
+            If Not Existed Then fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
             MsgBox(String.Format(My.Resources.AP_ErrorMessage.String113, lvItem.ToolTipText), MsgBoxStyle.Critical)
             Throw New Exception
         End Try
 
         If config.Checker Is Nothing Then
             MsgBox(String.Format(My.Resources.AP_ErrorMessage.String114, lvItem.ToolTipText), MsgBoxStyle.Critical)
-            fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
+            If Not Existed Then fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
             Throw New Exception
         ElseIf config.Checker.Count = 0 Then
             MsgBox(String.Format(My.Resources.AP_ErrorMessage.String114, lvItem.ToolTipText), MsgBoxStyle.Critical)
-            fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
+            If Not Existed Then fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
             Throw New Exception
         ElseIf Not config.Checker.Item(0).Ribbon.Visible Then
             MsgBox(String.Format(My.Resources.AP_ErrorMessage.String114, lvItem.ToolTipText), MsgBoxStyle.Critical)
-            fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
+            If Not Existed Then fileDoc.Close(Word.WdSaveOptions.wdDoNotSaveChanges)
             Throw New Exception
         End If
 
@@ -421,9 +422,10 @@ SelectCanceled:
         FormHide()
     End Sub
     Private Sub FormHide()
+        Dim closedItems As New List(Of ListViewItem)
         For Each lvItem As ListViewItem In lvCheckerFiles.Items
             ' Only documents this window opened and that have not been checked are closed. Their
-            ' rows stay in the list.
+            ' rows are removed from the list.
             If Not CBool(lvItem.SubItems(4).Tag) Then
                 Dim fileDoc As Word.Document = lvItem.SubItems(0).Tag
                 Try
@@ -437,8 +439,13 @@ SelectCanceled:
                     ck.Dispose()
                 Catch ex As Exception
                 End Try
+                closedItems.Add(lvItem)
             End If
         Next
+        For Each lvItem As ListViewItem In closedItems
+            lvItem.Remove()
+        Next
+        If lvCheckerFiles.Items.Count = 0 Then lvCheckerFiles.BackgroundImage = My.Resources.AP_Resources.MultiCheckerList
 
         ' The position is saved only in the normal state, so minimised or maximised bounds are
         ' never stored.
