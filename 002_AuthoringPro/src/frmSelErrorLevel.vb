@@ -48,18 +48,21 @@ Public Class frmSelErrorLevel
         e.DrawBackground()
         e.DrawFocusRectangle()
         Dim bounds As System.Drawing.Rectangle = e.Bounds
+        If e.Index < 0 Then Return
         Dim cmbItemName As String = sender.Items(e.Index)
+        Using textBrush As New SolidBrush(e.ForeColor)
         Try
             ' With no icons loaded, text starts at the left edge. Otherwise it is shifted right by
             ' the icon width, e.g. 16 pixels.
             If imgErrorLevel.Images.Count <> 0 Then
                 imgErrorLevel.Draw(e.Graphics, bounds.Left, bounds.Top, e.Index)
-                e.Graphics.DrawString(cmbItemName, e.Font, New SolidBrush(e.ForeColor), bounds.Left + imgErrorLevel.Images(e.Index).Width, bounds.Top)
+                e.Graphics.DrawString(cmbItemName, e.Font, textBrush, bounds.Left + imgErrorLevel.ImageSize.Width, bounds.Top)
             Else
-                e.Graphics.DrawString(cmbItemName, e.Font, New SolidBrush(e.ForeColor), bounds.Left, bounds.Top)
+                e.Graphics.DrawString(cmbItemName, e.Font, textBrush, bounds.Left, bounds.Top)
             End If
         Catch ex As Exception
-            e.Graphics.DrawString(cmbItemName, e.Font, New SolidBrush(e.ForeColor), bounds.Left, bounds.Top)
+            e.Graphics.DrawString(cmbItemName, e.Font, textBrush, bounds.Left, bounds.Top)
         End Try
+        End Using
     End Sub
 End Class
