@@ -128,11 +128,24 @@ Public Class frmSelectIcon
             ' A path that does not exist leaves the previous preview in place. Only a load that
             ' throws clears it.
             If IO.File.Exists(c.Text) Then
-                picImageFileIcon.Image = Image.FromFile(c.Text)
+                Using img As Image = Image.FromFile(c.Text)
+                    SetImageFileIcon(New Bitmap(img))
+                End Using
             End If
         Catch ex As Exception
-            picImageFileIcon.Image = Nothing
+            SetImageFileIcon(Nothing)
         End Try
+    End Sub
+
+    Private Sub SetImageFileIcon(ByVal img As Image)
+        Dim old As Image = picImageFileIcon.Image
+        picImageFileIcon.Image = img
+        If old IsNot Nothing Then old.Dispose()
+    End Sub
+
+    Private Sub frmSelectIcon_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        Dim old As Image = picImageFileIcon.Image
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
