@@ -179,7 +179,9 @@ Public Class frmSettingFont
 
         'Rectangle クラスでBoundsのメソッドを参照
         Dim rect As Rectangle = e.Bounds
+        If e.Index < 0 Then Return
         Dim text As String = sender.Items(e.Index)
+        Using brush As New SolidBrush(e.ForeColor)
         Try
             ' The item index doubles as the image index; an item with no matching image throws and
             ' the Catch draws its text only.
@@ -187,15 +189,16 @@ Public Class frmSettingFont
                 '描画する絵の指定
                 imgErrorLevel.Draw(e.Graphics, rect.Left, rect.Top, e.Index)
                 '文字列の書き込み
-                e.Graphics.DrawString(text, e.Font, New SolidBrush(e.ForeColor), rect.Left + imgErrorLevel.Images(e.Index).Width, rect.Top)
+                e.Graphics.DrawString(text, e.Font, brush, rect.Left + imgErrorLevel.Images(e.Index).Width, rect.Top)
             Else
                 '文字列の書き込み
-                e.Graphics.DrawString(text, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+                e.Graphics.DrawString(text, e.Font, brush, rect.Left, rect.Top)
             End If
         Catch ex As Exception
             '文字列の書き込み
-            e.Graphics.DrawString(text, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+            e.Graphics.DrawString(text, e.Font, brush, rect.Left, rect.Top)
         End Try
+        End Using
     End Sub
     Private Sub EditorDataGridView_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles EditorDataGridView.EditingControlShowing
         Try
