@@ -443,25 +443,28 @@ Public Class frmSettingPageSetup
         e.DrawBackground()
         e.DrawFocusRectangle()
         Dim rect As Rectangle = e.Bounds
+        If e.Index < 0 Then Return
         Dim str As String = sender.Items(e.Index)
 
+        Using textBrush As New SolidBrush(e.ForeColor)
         Try
             ' With no images loaded, only the text is drawn.
             If Me.imgErrorLevel.Images.Count = 0 Then
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+                e.Graphics.DrawString(str, e.Font, textBrush, rect.Left, rect.Top)
 
             Else
                 Me.imgErrorLevel.Draw(e.Graphics, rect.Left, rect.Top, e.Index)
                 ' The text starts right after the icon, so it does not overlap it.
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left + Me.imgErrorLevel.Images(e.Index).Width, rect.Top)
+                e.Graphics.DrawString(str, e.Font, textBrush, rect.Left + Me.imgErrorLevel.Images(e.Index).Width, rect.Top)
             End If
 
         Catch ex As Exception
             ' Reached when the item index has no image, as for the fourth level. The item is then
             ' drawn as text only.
-            e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+            e.Graphics.DrawString(str, e.Font, textBrush, rect.Left, rect.Top)
 
         End Try
+        End Using
        
     End Sub
     ''' <summary>
