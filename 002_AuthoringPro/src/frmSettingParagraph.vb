@@ -194,21 +194,24 @@ Public Class frmSettingParagraph
         e.DrawFocusRectangle()
 
         Dim rect As Rectangle = e.Bounds
+        If e.Index < 0 Then Exit Sub
         Dim str As String = sender.Items(e.Index)
 
+        Using br As New SolidBrush(e.ForeColor)
         Try
             ' An item index with no matching image makes Draw throw. The Catch then draws the text
             ' alone, without an icon.
             If imgErrorLevel.Images.Count <> 0 Then
                 imgErrorLevel.Draw(e.Graphics, rect.Left, rect.Top, e.Index)
                 ' The text is shifted right by the icon's width so it does not overlap the icon.
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left + imgErrorLevel.Images(e.Index).Width, rect.Top)
+                e.Graphics.DrawString(str, e.Font, br, rect.Left + imgErrorLevel.Images(e.Index).Width, rect.Top)
             Else
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+                e.Graphics.DrawString(str, e.Font, br, rect.Left, rect.Top)
             End If
         Catch ex As Exception
-            e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+            e.Graphics.DrawString(str, e.Font, br, rect.Left, rect.Top)
         End Try
+        End Using
 
     End Sub
     '-----------------------------------------------------------------------
