@@ -155,6 +155,7 @@ Public Class frmSettingStyleFormat
         Dim rc As Rectangle = e.Bounds
         ' 値を描画
         Dim disp As String = sender.Items(e.Index)
+        Using br As New SolidBrush(e.ForeColor)
         Try
 
             ' アイテムごとの画像を描画
@@ -162,20 +163,21 @@ Public Class frmSettingStyleFormat
 
                 imgErrorLevel.Draw(e.Graphics, rc.Left, rc.Top, e.Index)
 
-                e.Graphics.DrawString(disp, e.Font, New SolidBrush(e.ForeColor), rc.Left + imgErrorLevel.Images(e.Index).Width, rc.Top)
+                e.Graphics.DrawString(disp, e.Font, br, rc.Left + imgErrorLevel.Images(e.Index).Width, rc.Top)
 
             Else
 
-                e.Graphics.DrawString(disp, e.Font, New SolidBrush(e.ForeColor), rc.Left, rc.Top)
+                e.Graphics.DrawString(disp, e.Font, br, rc.Left, rc.Top)
 
             End If
 
         Catch ex As Exception
             ' If there is no image at this item's index, the exception lands here and the item is
             ' drawn as text only.
-            e.Graphics.DrawString(disp, e.Font, New SolidBrush(e.ForeColor), rc.Left, rc.Top)
+            e.Graphics.DrawString(disp, e.Font, br, rc.Left, rc.Top)
 
         End Try
+        End Using
     End Sub
 
     Private Sub EditorDataGridView_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles EditorDataGridView.EditingControlShowing
