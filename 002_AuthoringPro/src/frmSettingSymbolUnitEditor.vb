@@ -114,7 +114,7 @@ Public Class frmSettingSymbolUnitEditor
     Private Sub llblUp_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblUp.LinkClicked
         Dim oItem As ListViewItem
         For Each oItem In Me.lvSymbolUnit.SelectedItems
-            If oItem.Index > 0 Then
+            If oItem.Index > 0 AndAlso Not Me.lvSymbolUnit.Items(oItem.Index - 1).Selected Then
                 Dim cloneCat As ListViewItem = DirectCast(oItem.Clone, ListViewItem)
                 Me.lvSymbolUnit.Items.Insert(oItem.Index - 1, cloneCat)
                 cloneCat.Selected = True
@@ -137,7 +137,7 @@ Public Class frmSettingSymbolUnitEditor
 
         Dim p As ListViewItem
         For Each p In sItems
-            If p.Index < Me.lvSymbolUnit.Items.Count - 1 Then
+            If p.Index < Me.lvSymbolUnit.Items.Count - 1 AndAlso Not Me.lvSymbolUnit.Items(p.Index + 1).Selected Then
                 Dim cloneCat As ListViewItem = DirectCast(p.Clone, ListViewItem)
                 ' Index + 2 because the original still holds its slot. Item 3 of 6 is inserted at
                 ' 5 and ends at 4 after the original is removed.
