@@ -226,6 +226,7 @@ Partial Public Class rbAuthoringPro
                     End If
 
             End Select
+            Return True
         Catch ex As System.Exception
             ' This reports template and configuration errors, including a missing config file. The
             ' tabs may be left as they were before the failing step.
