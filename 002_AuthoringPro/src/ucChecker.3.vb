@@ -18,6 +18,7 @@ Partial Public Class ucChecker
 
         SaveLogFileName = ""
         Status = 0
+        Cancel = False
         ' 実行チェックセット
         Me.ExecuteChecker = SelChecker
         ' ログレポート SubItem生成(全初期化処理)
@@ -250,6 +251,7 @@ Partial Public Class ucChecker
                             Display_Management.ShowMessage(My.Resources.AP_Message.String1092, False, False, True, False)
                             ' Cancel in the dialog ends the whole walk, and the findings after
                             ' this one are not visited.
+                            sfrm.Dispose()
                             Exit Sub
                     End Select
 
@@ -658,6 +660,7 @@ Partial Public Class ucChecker
                 Dim efrm As New frmExcludeReason(allConverted)
                 ' Cancelling the reason dialog leaves every selected finding as it was.
                 If efrm.ShowDialog() = DialogResult.Cancel Then
+                    efrm.Dispose()
                     Exit Sub
                 End If
                 ExcludeReason = efrm.ExcludeReason
@@ -671,10 +674,10 @@ Partial Public Class ucChecker
                     lstItem.ForeColor = Color.LightGray
                     ' 検索対象からの削除
                     CType(lstItem.Tag, iConverter).Excluded = True
-                    CType(lstItem.Tag, iConverter).ExcludedReason = ExcludeReason
                     If ExcludeReason = "" Then
                         ExcludeReason = My.Resources.AP_Message.String120
                     End If
+                    CType(lstItem.Tag, iConverter).ExcludedReason = ExcludeReason
                     lstItem.ToolTipText = My.Resources.AP_Message.String432 + ": " + ExcludeReason
                     ' 除外済みカウンタのインクリメント
                     Me.ItemCounter(3) += 1
