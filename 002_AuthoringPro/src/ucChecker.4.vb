@@ -179,6 +179,8 @@ Partial Class ucChecker
             btnExclude.Enabled = False
             btnInclude.Enabled = False
             btnAddComment.Enabled = False
+            btnRestore.Enabled = False
+            btnDelComment.Enabled = False
             Exit Sub
         End If
         ' AfterFind 0 allows Find only for a single selected item. AfterFind 1 allows it when any
