@@ -302,7 +302,11 @@ Partial Public Class ucChecker
 
     Private Sub mniOldLogItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Item As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
-        Process.Start(CType(Item.Tag, CheckerLog).LogFileName)
+        Try
+            Process.Start(CType(Item.Tag, CheckerLog).LogFileName)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Private Sub mniOldLogAllClear_Click(ByVal sender As Object, ByVal e As System.EventArgs)
