@@ -23,14 +23,14 @@ Partial Public Class ucChecker
                 End If
             End If
 
-            WD_Common.Display_Management.ShowMessage(My.Resources.AP_Message.String1148, False, True, True, False)
-            Reporter = Reporter.Import(RestorePath & "\Report")
-            AP_Author = "Authoing Pro: " & Reporter.Summary.StartTime.ToString(My.Resources.AP_Message.String1133)
             If File.Exists(RestorePath & "\List") = False Then
                 MsgBox(String.Format(My.Resources.AP_Message.String1147, RestorePath & "\List"), MsgBoxStyle.Critical)
                 WD_Common.dVarWorkSave = ""
                 Exit Sub
             End If
+            WD_Common.Display_Management.ShowMessage(My.Resources.AP_Message.String1148, False, True, True, False)
+            Reporter = Reporter.Import(RestorePath & "\Report")
+            AP_Author = "Authoing Pro: " & Reporter.Summary.StartTime.ToString(My.Resources.AP_Message.String1133)
 
             Dim Bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
             Dim Fs As FileStream = Nothing
