@@ -128,6 +128,7 @@ Public Class ucCheckerEditor
                     pItems(e.RowIndex).Final = .Final
                 End If
             End With
+            frmFinal.Dispose()
         End If
 
     End Sub
