@@ -178,19 +178,22 @@ Public Class ucChecker_ChartHeadingEditor
         e.DrawFocusRectangle()
         Dim rect As Rectangle = e.Bounds
 
+        If e.Index < 0 Then Return
         Dim str As String = sender.Items(e.Index)
+        Using textBrush As New SolidBrush(e.ForeColor)
         Try
             ' The image index follows the item index. The fourth item (NoCheck) has no image, so
             ' it fails here and the catch draws the text only.
             If imgErrorLevel.Images.Count Then
                 imgErrorLevel.Draw(e.Graphics, rect.Left, rect.Top, e.Index)
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left + imgErrorLevel.Images.Item(e.Index).Width, rect.Top)
+                e.Graphics.DrawString(str, e.Font, textBrush, rect.Left + imgErrorLevel.Images.Item(e.Index).Width, rect.Top)
             Else
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+                e.Graphics.DrawString(str, e.Font, textBrush, rect.Left, rect.Top)
             End If
         Catch ex As Exception
-            e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), rect.Left, rect.Top)
+            e.Graphics.DrawString(str, e.Font, textBrush, rect.Left, rect.Top)
         End Try
+        End Using
     End Sub
 
     Private Sub EditorDataGridView_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles EditorDataGridView.EditingControlShowing
@@ -207,6 +210,7 @@ Public Class ucChecker_ChartHeadingEditor
             RemoveHandler cb.DrawItem, drawItemHandler
             AddHandler cb.DrawItem, drawItemHandler
             Me.dataGridViewComboBox = e.Control '現在編集中のコントロールを格納しておく
+            RemoveHandler dataGridViewComboBox.SelectedIndexChanged, AddressOf Me.dataGridViewComboBox_SelectedIndexChanged
             AddHandler dataGridViewComboBox.SelectedIndexChanged, AddressOf Me.dataGridViewComboBox_SelectedIndexChanged
         End If
     End Sub
