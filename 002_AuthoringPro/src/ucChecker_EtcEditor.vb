@@ -118,20 +118,23 @@ Public Class ucChecker_EtcEditor
         ' The item index is also the image index, so the images must be added in the same order as
         ' the level items. An item with no image at its index makes Draw throw, and the Catch then
         ' draws the text alone at the left edge.
+        If e.Index < 0 Then Return
         no = sender.Items(e.Index)
 
-        Try
-            If imgErrorLevel.Images.Count <> 0 Then ' Picture無かったらイメージ部分描画しない
-                imgErrorLevel.Draw(e.Graphics, rec.Left, rec.Top, e.Index)
-                ' The text starts right after the icon, offset by that image's width, so it does
-                ' not overlap the 16-pixel image.
-                e.Graphics.DrawString(no, e.Font, New System.Drawing.SolidBrush(e.ForeColor), rec.Left + imgErrorLevel.Images.Item(e.Index).Width, rec.Top)
-            Else
-                e.Graphics.DrawString(no, e.Font, New System.Drawing.SolidBrush(e.ForeColor), rec.Left, rec.Top)
-            End If
-        Catch ex As Exception
-            e.Graphics.DrawString(no, e.Font, New System.Drawing.SolidBrush(e.ForeColor), rec.Left, rec.Top)
-        End Try
+        Using brush As New System.Drawing.SolidBrush(e.ForeColor)
+            Try
+                If imgErrorLevel.Images.Count <> 0 Then ' Picture無かったらイメージ部分描画しない
+                    imgErrorLevel.Draw(e.Graphics, rec.Left, rec.Top, e.Index)
+                    ' The text starts right after the icon, offset by that image's width, so it does
+                    ' not overlap the 16-pixel image.
+                    e.Graphics.DrawString(no, e.Font, brush, rec.Left + imgErrorLevel.ImageSize.Width, rec.Top)
+                Else
+                    e.Graphics.DrawString(no, e.Font, brush, rec.Left, rec.Top)
+                End If
+            Catch ex As Exception
+                e.Graphics.DrawString(no, e.Font, brush, rec.Left, rec.Top)
+            End Try
+        End Using
 
     End Sub
 End Class
