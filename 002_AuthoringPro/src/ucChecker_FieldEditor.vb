@@ -12,6 +12,9 @@ Public Class ucChecker_FieldEditor
             Me.cmbErrorFieldErrorLevel.SelectedIndex = pItems.ErrorField
             Me.cmbHyperLinkErrorLevel.SelectedIndex = pItems.HyperLinkField
             Me.cmbUnReferenceErrorLevel.SelectedIndex = pItems.UnReference
+            ' Checking items fires lvUnReferenceType_ItemChecked, which replaces the saved lists,
+            ' so the custom entries are read before any item is checked.
+            Dim originalTypes As New List(Of String)(pItems.UnReferenceOriginalType)
             For Each rt As Microsoft.Office.Interop.Word.WdReferenceType In pItems.UnReferenceType
                 Try
                     ' The reference type value is used as a list position; a value beyond the list
@@ -20,7 +23,7 @@ Public Class ucChecker_FieldEditor
                 Catch ex As Exception
                 End Try
             Next
-            For Each ot As String In pItems.UnReferenceOriginalType
+            For Each ot As String In originalTypes
                 ' リストに存在する内容ならチェックを入れるだけ
                 For Each lvi As ListViewItem In Me.lvUnReferenceType.Items
                     If lvi.Text.Equals(ot) Then
@@ -142,16 +145,18 @@ Continue_es:
         If e.Index < 0 Then Exit Sub
         Dim r As Rectangle = e.Bounds
         Dim s As String = CStr(sender.Items(e.Index))
-        Try
-            If Not Me.imgErrorLevel.Images.Count = 0 Then
-                Me.imgErrorLevel.Draw(e.Graphics, r.Left, r.Top, e.Index)
-                e.Graphics.DrawString(s, e.Font, New SolidBrush(e.ForeColor), r.Left + Me.imgErrorLevel.Images.Item(e.Index).Width, r.Top)
-            Else
-                e.Graphics.DrawString(s, e.Font, New SolidBrush(e.ForeColor), r.Left, r.Top)
-            End If
-        Catch ex As Exception
-            ' Index 3 has no image, so drawing it throws and the text is drawn without an icon.
-            e.Graphics.DrawString(s, e.Font, New SolidBrush(e.ForeColor), r.Left, r.Top)
-        End Try
+        Using br As New SolidBrush(e.ForeColor)
+            Try
+                If Not Me.imgErrorLevel.Images.Count = 0 Then
+                    Me.imgErrorLevel.Draw(e.Graphics, r.Left, r.Top, e.Index)
+                    e.Graphics.DrawString(s, e.Font, br, r.Left + Me.imgErrorLevel.ImageSize.Width, r.Top)
+                Else
+                    e.Graphics.DrawString(s, e.Font, br, r.Left, r.Top)
+                End If
+            Catch ex As Exception
+                ' Index 3 has no image, so drawing it throws and the text is drawn without an icon.
+                e.Graphics.DrawString(s, e.Font, br, r.Left, r.Top)
+            End Try
+        End Using
     End Sub
 End Class
