@@ -145,17 +145,21 @@ Public Class ucChecker_FigureEditor
         e.DrawFocusRectangle()
 
         Dim r As Rectangle = e.Bounds
+        If e.Index < 0 Then Return
         Dim szAdd As String = sender.Items(e.Index)
+        Dim brText As New SolidBrush(e.ForeColor)
         Try
             If imgErrorLevel.Images.Count <> 0 Then
                 imgErrorLevel.Draw(e.Graphics, r.Left, r.Top, e.Index)
                 ' The text starts after the icon, 16 pixels to the right.
-                e.Graphics.DrawString(szAdd, e.Font, New SolidBrush(e.ForeColor), r.Left + imgErrorLevel.Images.Item(e.Index).Width, r.Top)
+                e.Graphics.DrawString(szAdd, e.Font, brText, r.Left + imgErrorLevel.Images.Item(e.Index).Width, r.Top)
             Else
-                e.Graphics.DrawString(szAdd, e.Font, New SolidBrush(e.ForeColor), r.Left, r.Top)
+                e.Graphics.DrawString(szAdd, e.Font, brText, r.Left, r.Top)
             End If
         Catch ex As Exception
-            e.Graphics.DrawString(szAdd, e.Font, New SolidBrush(e.ForeColor), r.Left, r.Top)
+            e.Graphics.DrawString(szAdd, e.Font, brText, r.Left, r.Top)
+        Finally
+            brText.Dispose()
         End Try
     End Sub
 
