@@ -181,6 +181,7 @@ Public Class ucChecker_FindReplaceEditor
 
     Private Sub llblSelectedAdd_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblSelectedAdd.LinkClicked
         ' The new rule goes at the current row's index, so the current rule moves one row down.
+        If EditorDataGridView.CurrentRow Is Nothing Then Return
         Dim idx As Integer = EditorDataGridView.CurrentRow.Index
         With pItems
             '検索置換規則を１つ追加
@@ -242,6 +243,7 @@ Public Class ucChecker_FindReplaceEditor
     End Sub
 
     Private Sub llblUp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblUp.LinkClicked
+        If EditorDataGridView.CurrentRow Is Nothing Then Return
         'まず、選択している行を取得し、
         Dim idx As Integer = EditorDataGridView.CurrentRow.Index
         '最上位行なら何もしない
@@ -259,11 +261,12 @@ Public Class ucChecker_FindReplaceEditor
             EditorDataGridView.Rows.RemoveAt(idx)
             EditorDataGridView.Rows.Insert(idx - 1, DataGridViewCol)
             ' The moved row is re-selected in the column the user was in.
-            EditorDataGridView.Rows(idx - 1).Cells(EditorDataGridView.CurrentCell.ColumnIndex).Selected = True
+            EditorDataGridView.CurrentCell = EditorDataGridView.Rows(idx - 1).Cells(EditorDataGridView.CurrentCell.ColumnIndex)
         End With
     End Sub
 
     Private Sub llblDown_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblDown.LinkClicked
+        If EditorDataGridView.CurrentRow Is Nothing Then Return
         'まず、選択している行を取得し、
         Dim idx As Integer = EditorDataGridView.CurrentRow.Index
         '最下位行なら何もしない
@@ -289,11 +292,12 @@ Public Class ucChecker_FindReplaceEditor
             Else
                 EditorDataGridView.Rows.Insert(idx + 1, DataGridViewCol)
             End If
-            EditorDataGridView.Rows(idx + 1).Cells(EditorDataGridView.CurrentCell.ColumnIndex).Selected = True
+            EditorDataGridView.CurrentCell = EditorDataGridView.Rows(idx + 1).Cells(EditorDataGridView.CurrentCell.ColumnIndex)
         End With
     End Sub
 
     Private Sub llblFirst_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblFirst.LinkClicked
+        If EditorDataGridView.CurrentRow Is Nothing Then Return
         'まず、選択している行を取得し、
         Dim idx As Integer = EditorDataGridView.CurrentRow.Index
         '最上位行なら何もしない
@@ -307,11 +311,12 @@ Public Class ucChecker_FindReplaceEditor
             Dim DataGridViewCol As DataGridViewRow = EditorDataGridView.Rows(idx)
             EditorDataGridView.Rows.RemoveAt(idx)
             EditorDataGridView.Rows.Insert(0, DataGridViewCol)
-            EditorDataGridView.Rows(0).Cells(EditorDataGridView.CurrentCell.ColumnIndex).Selected = True
+            EditorDataGridView.CurrentCell = EditorDataGridView.Rows(0).Cells(EditorDataGridView.CurrentCell.ColumnIndex)
         End With
     End Sub
 
     Private Sub llblLast_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblLast.LinkClicked
+        If EditorDataGridView.CurrentRow Is Nothing Then Return
         'まず、選択している行を取得し、
         Dim idx As Integer = EditorDataGridView.CurrentRow.Index
         '最下位行なら何もしない
@@ -326,7 +331,7 @@ Public Class ucChecker_FindReplaceEditor
             EditorDataGridView.Rows.RemoveAt(idx)
             EditorDataGridView.Rows.Add(DataGridViewCol)
             ' After Add the moved row is the last one, at Rows.Count - 1.
-            EditorDataGridView.Rows(EditorDataGridView.Rows.Count - 1).Cells(EditorDataGridView.CurrentCell.ColumnIndex).Selected = True
+            EditorDataGridView.CurrentCell = EditorDataGridView.Rows(EditorDataGridView.Rows.Count - 1).Cells(EditorDataGridView.CurrentCell.ColumnIndex)
         End With
     End Sub
 
@@ -415,7 +420,9 @@ Public Class ucChecker_FindReplaceEditor
         '描画する項目の文字列を取得する
         Dim Rect As Rectangle = e.Bounds
         ' sender is the editing combo box, and its Items follow the order set in New.
+        If e.Index < 0 Then Return
         Dim s As String = sender.Items(e.Index)
+        Using br As New SolidBrush(e.ForeColor)
         Try
             If imgErrorLevel.Images.Count <> 0 Then
                 ' The image shares the item's index. If drawing throws, the Catch below still
@@ -424,13 +431,14 @@ Public Class ucChecker_FindReplaceEditor
 
 
                 ' The text starts after the image's width, so the two do not overlap.
-                e.Graphics.DrawString(s, e.Font, New SolidBrush(e.ForeColor), Rect.Left + +imgErrorLevel.Images(e.Index).Width, Rect.Top)
+                e.Graphics.DrawString(s, e.Font, br, Rect.Left + +imgErrorLevel.Images(e.Index).Width, Rect.Top)
             Else
-                e.Graphics.DrawString(s, e.Font, New SolidBrush(e.ForeColor), Rect.Left, Rect.Top)
+                e.Graphics.DrawString(s, e.Font, br, Rect.Left, Rect.Top)
             End If
         Catch ex As Exception
-            e.Graphics.DrawString(s, e.Font, New SolidBrush(e.ForeColor), Rect.Left, Rect.Top)
+            e.Graphics.DrawString(s, e.Font, br, Rect.Left, Rect.Top)
         End Try
+        End Using
     End Sub
 
     Private Sub EditorDataGridView_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles EditorDataGridView.EditingControlShowing
@@ -457,6 +465,7 @@ Public Class ucChecker_FindReplaceEditor
             'フォーカスがなくなったと判定するために
             '   ComboBoxをフィールドに記憶しておく
             dataGridViewComboBox = DirectCast(e.Control, DataGridViewComboBoxEditingControl)
+            RemoveHandler dataGridViewComboBox.SelectedIndexChanged, AddressOf dataGridViewComboBox_SelectedIndexChanged
             ' ハンドラを追加する
             AddHandler dataGridViewComboBox.SelectedIndexChanged, AddressOf dataGridViewComboBox_SelectedIndexChanged
         End If
