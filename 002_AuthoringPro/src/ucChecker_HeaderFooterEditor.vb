@@ -115,18 +115,21 @@ Public Class ucChecker_HeaderFooterEditor
         e.DrawBackground()
         e.DrawFocusRectangle()
         Dim rect As Rectangle = e.Bounds
+        If e.Index < 0 Then Return
         Dim text As String = CStr(sender.Items(e.Index))
+        Using brush As New System.Drawing.SolidBrush(e.ForeColor)
         Try
             ' With no icons loaded, text is drawn without the icon offset.
             If Me.imgErrorLevel.Images.Count <> 0 Then
                 Me.imgErrorLevel.Draw(e.Graphics, rect.Left, rect.Top, e.Index)
-                e.Graphics.DrawString(text, e.Font, New System.Drawing.SolidBrush(e.ForeColor), rect.Left + imgErrorLevel.Images(e.Index).Width, rect.Top)
+                e.Graphics.DrawString(text, e.Font, brush, rect.Left + imgErrorLevel.ImageSize.Width, rect.Top)
             Else
-                e.Graphics.DrawString(text, e.Font, New System.Drawing.SolidBrush(e.ForeColor), rect.Left, rect.Top)
+                e.Graphics.DrawString(text, e.Font, brush, rect.Left, rect.Top)
             End If
         Catch ex As Exception
-            e.Graphics.DrawString(text, e.Font, New System.Drawing.SolidBrush(e.ForeColor), rect.Left, rect.Top)
+            e.Graphics.DrawString(text, e.Font, brush, rect.Left, rect.Top)
         End Try
+        End Using
 
     End Sub
 End Class
