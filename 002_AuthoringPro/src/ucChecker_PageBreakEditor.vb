@@ -54,23 +54,28 @@ Public Class ucChecker_PageBreakEditor
         e.DrawBackground()
         e.DrawFocusRectangle()
 
+        If e.Index < 0 Then Return
+
         Dim r = e.Bounds
         Dim s As String = sender.Items(e.Index)
+        Dim br As New SolidBrush(e.ForeColor)
 
         Try
             If imgErrorLevel.Images.Count = 0 Then
                 e.Graphics.DrawString(s, e.Font, _
-                    New SolidBrush(e.ForeColor), r.Left, r.Top)
+                    br, r.Left, r.Top)
             Else
                 ' The fourth entry has no icon, so Draw throws and the Catch draws the text alone.
                 imgErrorLevel.Draw(e.Graphics, r.Left, r.Top, e.Index)
                 ' The text starts after the icon; a 16-pixel icon puts it at r.Left + 16.
                 e.Graphics.DrawString(s, e.Font, _
-                    New SolidBrush(e.ForeColor), r.Left + imgErrorLevel.Images(e.Index).Width, r.Top)
+                    br, r.Left + imgErrorLevel.Images(e.Index).Width, r.Top)
             End If
         Catch ex As Exception
             e.Graphics.DrawString(s, e.Font, _
-                New SolidBrush(e.ForeColor), r.Left, r.Top)
+                br, r.Left, r.Top)
+        Finally
+            br.Dispose()
         End Try
 
     End Sub
