@@ -71,20 +71,23 @@ Public Class ucChecker_SpecialFontEditor
         e.DrawFocusRectangle()
         ' アイコンの描画
         Dim rectIcon As New Rectangle(e.Bounds.Location, e.Bounds.Size)
+        If e.Index < 0 Then Exit Sub
         Dim text As String = sender.Items(e.Index)
         ' If any drawing step fails, only the text is drawn, at the left edge.
-        Try
-            If Me.imgErrorLevel.Images.Count <> 0 Then
-                'アイコンの描画
-                Me.imgErrorLevel.Draw(e.Graphics, rectIcon.Left, rectIcon.Top, e.Index)
+        Using textBrush As New SolidBrush(e.ForeColor)
+            Try
+                If Me.imgErrorLevel.Images.Count <> 0 Then
+                    'アイコンの描画
+                    Me.imgErrorLevel.Draw(e.Graphics, rectIcon.Left, rectIcon.Top, e.Index)
 
-                'テキストの描画
-                e.Graphics.DrawString(text, e.Font, New SolidBrush(e.ForeColor), rectIcon.Left + imgErrorLevel.Images(e.Index).Width, rectIcon.Top)
-            Else
-                e.Graphics.DrawString(text, e.Font, New SolidBrush(e.ForeColor), rectIcon.Left, rectIcon.Top)
-            End If
-        Catch ex As Exception
-            e.Graphics.DrawString(text, e.Font, New SolidBrush(e.ForeColor), rectIcon.Left, rectIcon.Top)
-        End Try
+                    'テキストの描画
+                    e.Graphics.DrawString(text, e.Font, textBrush, rectIcon.Left + imgErrorLevel.Images(e.Index).Width, rectIcon.Top)
+                Else
+                    e.Graphics.DrawString(text, e.Font, textBrush, rectIcon.Left, rectIcon.Top)
+                End If
+            Catch ex As Exception
+                e.Graphics.DrawString(text, e.Font, textBrush, rectIcon.Left, rectIcon.Top)
+            End Try
+        End Using
     End Sub
 End Class
