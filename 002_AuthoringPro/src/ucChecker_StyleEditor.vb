@@ -448,20 +448,23 @@ Public Class ucChecker_StyleEditor
         e.DrawBackground()
         e.DrawFocusRectangle()
         Dim bounds As Rectangle = e.Bounds
+        If e.Index < 0 Then Return
         Dim str As String = CStr(sender.Items(e.Index))
-        Try
-            If imgErrorLevel.Images.Count <> 0 Then
-                imgErrorLevel.Draw(e.Graphics, bounds.Left, bounds.Top, e.Index)
-                ' Text starts after the icon's width.
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), bounds.Left + imgErrorLevel.Images(e.Index).Width, bounds.Top)
-            Else
-                e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), bounds.Left, bounds.Top)
-            End If
+        Using textBrush As New SolidBrush(e.ForeColor)
+            Try
+                If imgErrorLevel.Images.Count <> 0 Then
+                    imgErrorLevel.Draw(e.Graphics, bounds.Left, bounds.Top, e.Index)
+                    ' Text starts after the icon's width.
+                    e.Graphics.DrawString(str, e.Font, textBrush, bounds.Left + imgErrorLevel.Images(e.Index).Width, bounds.Top)
+                Else
+                    e.Graphics.DrawString(str, e.Font, textBrush, bounds.Left, bounds.Top)
+                End If
 
 
-        Catch ex As Exception
-            e.Graphics.DrawString(str, e.Font, New SolidBrush(e.ForeColor), bounds.Left, bounds.Top)
-        End Try
+            Catch ex As Exception
+                e.Graphics.DrawString(str, e.Font, textBrush, bounds.Left, bounds.Top)
+            End Try
+        End Using
     End Sub
 
     ''' <summary>
