@@ -27,12 +27,14 @@ Friend Class ucCommon
                 ElseIf Ribbon.IconType = RibbonProperty.RibbonProperty_IconType.RibbonProperty_IconType_ImageFile Then
                     ' Only the file name is stored on the ribbon, so the full path is rebuilt here
                     ' from the template folder and the icon folder setting.
-                    Dim fs As FileStream = New FileStream( _
+                    Using fs As FileStream = New FileStream( _
                                     Get_LoadTemplateFolderName() _
                                     & My.Settings.LoadTemplateIcon _
                                     & Ribbon.ImageFileName, FileMode.Open, FileAccess.Read, FileShare.Read)
-                    ImageCell.Value = Image.FromStream(fs)
-                    fs.Close()
+                        Using LoadedImage As Image = Image.FromStream(fs)
+                            ImageCell.Value = New Bitmap(LoadedImage)
+                        End Using
+                    End Using
                 End If
             Catch er As Exception
                 ' A missing file, unreadable image or unknown Office image ID all end up as an
@@ -90,7 +92,7 @@ Friend Class ucCommon
             If .ShowDialog() = DialogResult.OK Then
                 Dim ImageCell As DataGridViewImageCell = DirectCast(dgvRow.Cells(Icon), DataGridViewImageCell)
                 Try
-                    Ribbon.IconType = .IconType
+                    If .IconType <> RibbonProperty.RibbonProperty_IconType.RibbonProperty_IconType_ImageFile Then Ribbon.IconType = .IconType
                     If .IconType = RibbonProperty.RibbonProperty_IconType.RibbonProperty_IconType_OfficeImageID Then
                         Ribbon.OfficeImageID = .OfficeImageID
                         ImageCell.Value = ConvertImage.Convert(wdApp.ActiveDocument.CommandBars.GetImageMso( _
@@ -124,6 +126,7 @@ Friend Class ucCommon
                                         Exit While
                                     Catch ex As Exception
                                         MsgBox(String.Format(My.Resources.AP_ErrorMessage.String137, .ImageFile, ImageBasePath), MsgBoxStyle.Critical)
+                                        frm.Dispose()
                                         Exit Sub
                                     End Try
                                 End If
@@ -134,6 +137,7 @@ Friend Class ucCommon
                         ' Only the file name is kept. The folder is added again when the row is
                         ' loaded.
                         Ribbon.ImageFileName = ImageBasePath.Substring(ImageBasePath.LastIndexOf("\") + 1)
+                        Ribbon.IconType = .IconType
                     Else
 
                         If .IconType = RibbonProperty.RibbonProperty_IconType.RibbonProperty_IconType_None Then
