@@ -136,6 +136,7 @@ Public Class ucCustomEditor
                 ' before it is assigned.
                 If Not col.Items.Contains(e.FormattedValue) Then col.Items.Add(e.FormattedValue)
                 dgv(e.ColumnIndex, e.RowIndex).Value = e.FormattedValue
+                pItems(e.RowIndex).MacroName = e.FormattedValue.ToString()
             End If
 
         End If
