@@ -111,8 +111,10 @@ Public Class ucExternalReference
         Else
             str = sender.Text
         End If
-        e.Graphics.DrawString(str, e.Font, (New SolidBrush(e.ForeColor)), _
-                              e.Bounds.Left, e.Bounds.Top)
+        Using TextBrush As New SolidBrush(e.ForeColor)
+            e.Graphics.DrawString(str, e.Font, TextBrush, _
+                                  e.Bounds.Left, e.Bounds.Top)
+        End Using
 
         '-----フォーカス枠描画----
         e.DrawFocusRectangle()
@@ -222,7 +224,7 @@ Public Class ucExternalReference
     ''' The active document and its selection are captured first and restored in Finally, so that
     ''' later insertion goes into the user's document and not into the referenced one. The three
     ''' reference lists are cleared before the dialog runs, so no entries from the previous file
-    ''' remain.
+    ''' remain, and are restored if loading does not complete.
     ''' </summary>
     Private Sub GetReferenceInfo(ByVal FileName As String)
 
@@ -258,6 +260,9 @@ Public Class ucExternalReference
             End Try
         End If
         'BackGroundWorkerで実行（ReadOnly）
+        Dim PrevReferenceType As New List(Of String)(ReferenceType)
+        Dim PrevReferenceKind As New List(Of List(Of String))(ReferenceKind)
+        Dim PrevReferenceItem As New List(Of List(Of ExternalReferenceItem))(ReferenceItem)
         ReferenceType.Clear()
         ReferenceKind.Clear()
         ReferenceItem.Clear()
@@ -276,6 +281,12 @@ Public Class ucExternalReference
             End If
 
         Catch ex As Exception
+            ReferenceType.Clear()
+            ReferenceType.AddRange(PrevReferenceType)
+            ReferenceKind.Clear()
+            ReferenceKind.AddRange(PrevReferenceKind)
+            ReferenceItem.Clear()
+            ReferenceItem.AddRange(PrevReferenceItem)
 
             Throw
 
