@@ -430,8 +430,8 @@ Partial Public Class ucInsertCrossReference
                                 ' Error 4198 is retried only when the referenced list paragraph
                                 ' ends where the document's last paragraph ends. A temporary
                                 ' paragraph is appended, the insertion is repeated, and then the
-                                ' last paragraph is deleted. Any other 4198 case skips the item
-                                ' without a message.
+                                ' last paragraph is deleted. Any other 4198 case is passed on
+                                ' as an error.
                                 If wdApp.ActiveDocument.ListParagraphs.Item(i + 1).Range.End = wdApp.ActiveDocument.Paragraphs.Last.Range.End Then
                                     wdApp.ActiveDocument.Paragraphs.Add()
                                     wdApp.Selection.InsertCrossReference(GetReferenceTypeToString(lstReferenceType.SelectedIndex),
@@ -443,6 +443,8 @@ Partial Public Class ucInsertCrossReference
                                                                          txtSeparateNumbers.Text)
                                     wdApp.ActiveDocument.Paragraphs.Last.Range.Delete()
                                     wdApp.ScreenRefresh()
+                                Else
+                                    Throw
                                 End If
                             Else
                                 Throw
@@ -475,6 +477,8 @@ Partial Public Class ucInsertCrossReference
                                                                          txtSeparateNumbers.Text)
                                     wdApp.ActiveDocument.Paragraphs.Last.Range.Delete()
                                     wdApp.ScreenRefresh()
+                                Else
+                                    Throw
                                 End If
                             Else
                                 Throw
@@ -871,6 +875,7 @@ Result:
         If MyIndex = -1 Then
             '選択項目がない場合はツールチップ表示を消す
             Hint.SetToolTip(lstReferenceItem, "")
+            SaveIndex = -1
         Else
             '同じ内容の場合はツールチップを更新しない
             If SaveIndex.Equals(MyIndex) Then
@@ -919,7 +924,7 @@ Result:
         Dim SelectItem As String
 
         For Each SelectItem In My.Settings.ReferenceSetting
-            If SelectItem.IndexOf(Type) = 0 Then
+            If SelectItem.IndexOf(Type & ":") = 0 Then
                 MyItems = SelectItem.Split(":"c)
                 If MyItems.Count <> 0 Then
                     Try
@@ -967,7 +972,7 @@ Result:
             Index = 0
             MyTarget = -1
             For Each SelectItem In My.Settings.ReferenceSetting
-                If SelectItem.IndexOf(Type) = 0 Then
+                If SelectItem.IndexOf(Type & ":") = 0 Then
                     MyTarget = Index
                     Exit For
                 End If
