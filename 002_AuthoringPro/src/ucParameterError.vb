@@ -51,9 +51,9 @@ Public Class ucParameterError
             Return pItems
         End Get
         Set(ByVal value As List(Of TF_ParameterError))
-            ' Rows are appended, never cleared, so setting Items twice shows both lists; Nothing
-            ' fails at the For Each.
+            ' Rows are cleared before the new list is shown; Nothing fails at the For Each.
             pItems = value
+            EditorDataGridView.Rows.Clear()
             Dim i As Integer
             For Each item As TF_ParameterError In pItems
                 i = EditorDataGridView.Rows.Add()
