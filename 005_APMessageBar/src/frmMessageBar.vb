@@ -75,6 +75,7 @@ Friend Class frmMessageBar
     Private Sub Set_DisplayMessage(ByVal Message As String, ByVal VisibleClose As Boolean)
 
         Opacity = 1#
+        ProgressMode = False
         prgMessageBar.Visible = False
         lblMessage.Left = DefaultMessageLabelLeft
         lblMessage.Text = Message
@@ -122,8 +123,8 @@ Friend Class frmMessageBar
             ProgressMode = True
         End If
 
-        ' Only exactly 100 ends the run; a larger Percent shows as 100 but keeps ProgressMode set.
-        If Percent = 100 Then
+        ' A Percent of 100 or more ends the run.
+        If Percent >= 100 Then
             ProgressMode = False
         End If
 
@@ -200,7 +201,7 @@ Friend Class frmMessageBar
         Const SC_CLOSE As Integer = &HF060
 
         'フォームを閉じようとしたとき
-        If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32() = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso m.WParam.ToInt32() = SC_CLOSE Then
             ' The system close command becomes a hide, keeping the form alive for reuse.
             VisibleMode = False
             Me.Visible = False

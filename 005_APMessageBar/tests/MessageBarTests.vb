@@ -81,7 +81,7 @@ Public Class MessageBarTests
     End Sub
 
     <Fact>
-    Public Sub Progress_Over100_ShowsAs100_AndOnly100EndsTheRun()
+    Public Sub Progress_Over100_ShowsAs100_AndEndsTheRun()
         Bar.Show_Progress(10, "10%")
         Dim prg As ProgressBar = CType(BarForm().Controls("prgMessageBar"), ProgressBar)
         Assert.True(BarForm().Visible)
@@ -91,7 +91,15 @@ Public Class MessageBarTests
 
         Bar.Show_Progress(150, "150%")
         Assert.Equal(100, prg.Value)
-        Assert.True(ProgressMode())
+        Assert.False(ProgressMode())
+
+        ' A message during a run hides the bar; the next progress shows it again.
+        Bar.Show_Progress(10, "10%")
+        Bar.Show_Indelible("message")
+        Assert.False(prg.Visible)
+        Bar.Show_Progress(20, "20%")
+        Assert.True(prg.Visible)
+
 
         Bar.Show_Progress(100, "100%")
         Assert.Equal(100, prg.Value)
