@@ -144,8 +144,7 @@ Public Class frmSelectIcon
     End Sub
 
     Private Sub frmSelectIcon_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim old As Image = picImageFileIcon.Image
-        If old IsNot Nothing Then old.Dispose()
+        SetImageFileIcon(Nothing)
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
