@@ -80,6 +80,7 @@ Public Class AuthoringPro_Config
         End If
 
         Dim bf As New BinaryFormatter()
+        bf.Binder = New AddInTypeBinder
         fs = New System.IO.FileStream(OpenConfigFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         Dim ts As AuthoringPro_Config
         Try

@@ -962,6 +962,7 @@ NextFind:
     Private Sub ImportToBinary(ByVal FileName As String)
         Using istream As New IO.FileStream(FileName, IO.FileMode.Open, IO.FileAccess.Read)
             Dim binaryReader As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            binaryReader.Binder = New AddInTypeBinder
             Dim ImportParameter As TF_Checker_FindReplace = binaryReader.Deserialize(istream)
             DoubleCheck = ImportParameter.DoubleCheck
             CheckerFindReplace = ImportParameter.CheckerFindReplace

@@ -12,7 +12,7 @@ Imports Microsoft.Office.Interop
     Public Value As Single
 
     ''' <summary>
-    ''' Restores the captured Value. The template document is not consulted for this setting.
+    ''' Writes Value, the distance expected when the check ran: the template's or the fixed value.
     ''' </summary>
     Overrides Sub PageSetup_FunctionExecuter()
         Section.PageSetup.FooterDistance = Value

@@ -13,8 +13,7 @@ Imports Microsoft.Office.Interop
     Public Value As Single
 
     ''' <summary>
-    ''' Unlike the tray and alignment items, this writes the captured Value back instead of the
-    ''' template's distance.
+    ''' Writes Value, the distance expected when the check ran: the template's or the fixed value.
     ''' </summary>
     Overrides Sub PageSetup_FunctionExecuter()
         Section.PageSetup.HeaderDistance = Value

@@ -4,8 +4,8 @@ Imports System.Xml.Serialization
 Imports Microsoft.Office.Interop
 
 ''' <summary>
-''' Reports the section's printing layout options as one item. All five fields are captured together
-''' from the same PageSetup.
+''' Reports the printing layout options as one item. All five fields are captured together
+''' from the template's PageSetup.
 ''' </summary>
 <Serializable()> Public Class TF_Converter_PageSetup_Printing
     Inherits TF_Converter_PageSetup
@@ -17,8 +17,7 @@ Imports Microsoft.Office.Interop
     Public BookFoldPrintingSheets As Integer
 
     ''' <summary>
-    ''' Writes back the values captured in the constructor, not the template's, so the section keeps
-    ''' the printing options it had when it was checked.
+    ''' Writes the values captured in the constructor from the template's PageSetup.
     ''' </summary>
     Overrides Sub PageSetup_FunctionExecuter()
         Section.PageSetup.MirrorMargins = MirrorMargins

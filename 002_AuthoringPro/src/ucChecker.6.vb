@@ -33,6 +33,7 @@ Partial Public Class ucChecker
             AP_Author = "Authoing Pro: " & Reporter.Summary.StartTime.ToString(My.Resources.AP_Message.String1133)
 
             Dim Bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            Bf.Binder = New AddInTypeBinder
             Dim Fs As FileStream = Nothing
             Dim ArrL As ArrayList = Nothing
             Try

@@ -520,6 +520,26 @@ Public Class CheckerTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A template's configuration and an exported find/replace parameter file that hold another type
+    ''' are refused before that type is created.
+    ''' </summary>
+    <Fact>
+    Public Sub ConfigAndParameterFiles_HoldingAnotherType_AreRefused()
+        Start(Line("Body", "Text."))
+        Try
+            Dim Foreign As String = Folder & "/Foreign.dat"
+            Using Stream As New FileStream(Foreign, FileMode.Create)
+                Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(Stream, New Dictionary(Of String, String) From {{"Key", "Value"}})
+            End Using
+            Assert.Throws(Of Runtime.Serialization.SerializationException)(Sub() [New]("TF_Checker_FindReplace").Import(Foreign))
+            Dim Load As Exception = Assert.Throws(Of TargetInvocationException)(Function() Activator.CreateInstance(AddInType("AuthoringPro_Config"), Foreign, False))
+            Assert.IsType(Of Runtime.Serialization.SerializationException)(Load.InnerException)
+        Finally
+            Host.Stop()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ErrorLevels_GroupTheListErrorsFirst()
         Start(Line("Normal", "Not a template style."), "#format Size=14" & vbTab, Line("Body", "Too big."), Line("Heading 1", "One"), Line("Heading 3", "Three"))
